@@ -1,0 +1,47 @@
+''' <summary>
+''' The program's main window: the company in use and a menu that opens each form.
+''' </summary>
+Public Class MdiPrincipal
+    Inherits System.Windows.Forms.Form
+    Friend WithEvents CboEmpresas As ComboBox
+    Friend WithEvents Menu As MenuStrip
+
+    Public Sub New()
+        IsMdiContainer = True
+        Text = My.Application.Info.ProductName
+        WindowState = FormWindowState.Maximized
+        CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
+        Menu = New MenuStrip With {.Name = "Menu"}
+        Menu.Items.Add("Salir", Nothing, Sub() Close())
+        Controls.Add(CboEmpresas)
+        Controls.Add(Menu)
+        MainMenuStrip = Menu
+    End Sub
+
+    Private Sub MdiPrincipal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If Not IniciaSesion() Then
+            MsgBox("El usuario " & Configuration.ConfigurationManager.AppSettings("Usuario") & " no existe", MsgBoxStyle.Critical, My.Application.Info.ProductName)
+            Close()
+            Exit Sub
+        End If
+        Dim Da As New SqlClient.SqlDataAdapter("SELECT Id, Id_Empresa FROM Gob_Empresas ORDER BY Id_Empresa", Glb_cnnServer)
+        Dim Dt As New DataTable
+        Da.Fill(Dt)
+        CboEmpresas.DisplayMember = "Id_Empresa"
+        CboEmpresas.ValueMember = "Id"
+        CboEmpresas.DataSource = Dt
+    End Sub
+
+    Private Sub CboEmpresas_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboEmpresas.SelectedIndexChanged
+        Glb_Id_Empresa = CboEmpresas.Text
+    End Sub
+
+    ''' <summary>
+    ''' Opens a form of the menu as a child of this window.
+    ''' </summary>
+    Private Sub Abrir(ByVal Forma As Form)
+        Forma.MdiParent = Me
+        Forma.Show()
+        Forma.BringToFront()
+    End Sub
+End Class
