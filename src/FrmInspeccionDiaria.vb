@@ -59,7 +59,7 @@ Public Class FrmInspeccionDiaria
     Private Sub Reset()
         txtContrato.Clear()
         TxtIdMaquinaria.Clear()
-        Format(DpFechaRec.Value, "yyyy/MM/dd")
+        DpFechaRec.Value = Date.Today
         txtIDEmpleado.Clear()
         TxtInicio.Clear()
         TxtFin.Clear()
@@ -70,6 +70,12 @@ Public Class FrmInspeccionDiaria
         TxtModelo.Clear()
         txtHoras.Clear()
         txtMarca.Clear()
+        txtExtrasInicio.Clear()
+        txtExtrasFin.Clear()
+        txtExtrasTotal.Clear()
+        txtMttoCorrectivo.Clear()
+        TxtId_Cliente.Clear()
+        txtCodint.Clear()
 
         ChkTodasCorrectivo.Checked = False
         ChkTodasDiaria.Checked = False
@@ -512,7 +518,7 @@ L0:
         If txtClienteFiltro.Text <> "" Then
             sSql = sSql & " and C.Nombre like @Nombre "
         End If
-        If CboModeloFiltro.Text <> "" Then
+        If TxtModeloFiltro.Text <> "" Then
             sSql = sSql & " and MM.modelo = @Modelo"
         End If
         Dim cmd As New SqlClient.SqlCommand(sSql, Glb_cnnServer)
@@ -526,8 +532,8 @@ L0:
             ' client name.
             cmd.Parameters.AddWithValue("@Nombre", "%" & Trim(txtClienteFiltro.Text) & "%")
         End If
-        If CboModeloFiltro.Text <> "" Then
-            cmd.Parameters.AddWithValue("@Modelo", CboModeloFiltro.Text)
+        If TxtModeloFiltro.Text <> "" Then
+            cmd.Parameters.AddWithValue("@Modelo", TxtModeloFiltro.Text)
         End If
         Dim dr As SqlClient.SqlDataReader
         dr = cmd.ExecuteReader()
@@ -550,8 +556,8 @@ L0:
                               Trim(dr("TipoMaquinaria")),
                               Trim(dr("empleado")),
                               Format(dr("Fecha"), "dd/MM/yyyy hh:mm:ss"),
-                              Trim(dr("Id_Usuario")),
-                              Format(dr("fum"), "dd/MM/yyyy hh:mm:ss"))
+                              Format(dr("fum"), "dd/MM/yyyy hh:mm:ss"),
+                              Trim(dr("Id_Usuario")))
 
             End While
         End If

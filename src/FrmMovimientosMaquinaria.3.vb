@@ -27,7 +27,7 @@ Partial Public Class FrmMovimientosMaquinaria
         iAccionMovMaq = 1
         Call ActivaOpciones()
         Call ActivaControles()
-        Reset()
+        Resetear()
         Call ResetTABS()
 
         ' The round trip through text drops the fractional seconds, so 14:05:09.734 becomes

@@ -497,7 +497,7 @@ Err_Renamed:
 
         End Select
 
-        Reset()
+        Resetear()
         DesActivaControles()
         ' Mode 0 makes ResetTABS show the query tab again, re-enable the list actions and clear
         ' the capture fields.

@@ -12,6 +12,8 @@ Public Class MdiPrincipal
         WindowState = FormWindowState.Maximized
         CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
         Menu = New MenuStrip With {.Name = "Menu"}
+        Menu.Items.Add("Movimientos de Maquinaria", Nothing, Sub() Abrir(New FrmMovimientosMaquinaria))
+        Menu.Items.Add("Inspeccion Diaria", Nothing, Sub() Abrir(New FrmInspeccionDiaria))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)
