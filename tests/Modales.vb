@@ -1,0 +1,103 @@
+Imports System.Configuration
+Imports System.Reflection
+Imports Npgsql
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helper: opens the program's main window, answers the modal message boxes and dialogs the
+''' forms open during a test, and reads the database.
+''' </summary>
+Public Module Modales
+    ''' <summary>
+    ''' Text of each message box answered since the last call to Responder.
+    ''' </summary>
+    Public ReadOnly Property Mensajes As New List(Of String)
+    Private ReadOnly Respuestas As New Queue(Of Object)
+    Private ReadOnly EnCurso As New HashSet(Of Form)
+    <ThreadStatic> Private Reloj As Timer
+    <ThreadStatic> Private Principal As MdiPrincipal
+
+    ''' <summary>
+    ''' Answers the modal windows that open from now on, in order. A String clicks the message box
+    ''' button with that text ("OK", "Yes", "No", "Cancel"); an Action(Of Form) runs on the dialog
+    ''' (it fills the dialog and clicks its button). A window with no answer left is closed: a
+    ''' message box with its first button, a dialog with Cancel.
+    ''' </summary>
+    Public Sub Responder(ParamArray orden() As Object)
+        Mensajes.Clear()
+        Respuestas.Clear()
+        For Each r In orden
+            Respuestas.Enqueue(r)
+        Next
+        If Reloj Is Nothing Then
+            Reloj = New Timer With {.Interval = 50}
+            AddHandler Reloj.Tick, AddressOf Contestar
+            Reloj.Start()
+        End If
+    End Sub
+
+    Private Sub Contestar(sender As Object, e As EventArgs)
+        Dim Ventana = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not EnCurso.Contains(f))
+        If Ventana Is Nothing Then Exit Sub
+        EnCurso.Add(Ventana)
+        Try
+            Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue, Nothing)
+            Dim Botones = Ventana.Controls.OfType(Of Button).ToList
+            If Ventana.GetType.FullName.EndsWith("MessageBoxForm") Then
+                Mensajes.Add(CStr(Ventana.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ventana)))
+                Dim Boton = Botones.FirstOrDefault(Function(b) TypeOf Respuesta Is String AndAlso String.Equals(b.Text, Respuesta, StringComparison.OrdinalIgnoreCase))
+                If Boton Is Nothing Then Boton = Botones.First
+                Boton.PerformClick()
+            ElseIf TypeOf Respuesta Is Action(Of Form) Then
+                CType(Respuesta, Action(Of Form))(Ventana)
+            Else
+                Ventana.DialogResult = DialogResult.Cancel
+                Ventana.Close()
+            End If
+        Finally
+            EnCurso.Remove(Ventana)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The program's main window, shown as the program starts it.
+    ''' </summary>
+    Public Function AbrirPrincipal() As MdiPrincipal
+        If Principal Is Nothing OrElse Principal.IsDisposed Then
+            Principal = New MdiPrincipal
+            Principal.Show()
+            Application.DoEvents()
+        End If
+        Return Principal
+    End Function
+
+    ''' <summary>
+    ''' Clicks the main window's menu entry with that caption and returns the child form it opened.
+    ''' </summary>
+    Public Function AbrirDesdeMenu(Of T As Form)(titulo As String) As T
+        Dim Mdi = AbrirPrincipal()
+        For Each Hija In Mdi.MdiChildren.OfType(Of T).ToList
+            Hija.Close()
+        Next
+        Mdi.Menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = titulo).PerformClick()
+        Application.DoEvents()
+        Return Mdi.MdiChildren.OfType(Of T).Last
+    End Function
+
+    ''' <summary>
+    ''' The first column of the first row the query gives, or Nothing. Values are @p0, @p1…
+    ''' </summary>
+    Public Function Escalar(sql As String, ParamArray valores() As Object) As Object
+        Using Cnn As New NpgsqlConnection(ConfigurationManager.ConnectionStrings("Taller").ConnectionString)
+            Cnn.Open()
+            Using Cmd As New NpgsqlCommand(sql, Cnn)
+                For i = 0 To valores.Length - 1
+                    Cmd.Parameters.AddWithValue("p" & i, If(valores(i), DBNull.Value))
+                Next
+                Dim Valor = Cmd.ExecuteScalar
+                Return If(Valor Is DBNull.Value, Nothing, Valor)
+            End Using
+        End Using
+    End Function
+End Module
