@@ -44,11 +44,10 @@ Partial Class FrmServicioTaller
     ''' </summary>
     Private iServicioPreFacturado As Integer
     ''' <summary>
-    ''' Typed tables from the dsAlmacen and dsTaller datasets. Both fields are Nothing until an
-    ''' instance is assigned, so no rows can be added or read before that.
+    ''' Typed tables from the dsAlmacen and dsTaller datasets, created with the form.
     ''' </summary>
-    Private dtTempPedidosAlmacen As dsAlmacen.dtPedidosAlmacenDataTable
-    Private dtTempRptServicio As dsTaller.dtMovtosTallerDataTable
+    Private dtTempPedidosAlmacen As New dsAlmacen.dtPedidosAlmacenDataTable
+    Private dtTempRptServicio As New dsTaller.dtMovtosTallerDataTable
     ''' <summary>
     ''' Nothing until assigned. A DataRow belongs to the DataTable that created it. Adding it to a
     ''' different table's Rows throws ArgumentException; ImportRow copies it instead.

@@ -109,11 +109,11 @@ Partial Public Class frmAbcCasos
     Private Id_GeneroCaso As Integer
 
     ''' <summary>
-    ''' This typed table is a form field, so it is Nothing until code creates it. Once created, it
+    ''' This typed table is a form field, created with the form. It
     ''' keeps its rows between calls unless they are cleared, and a report built from it twice
     ''' without clearing would show the first run's rows as well.
     ''' </summary>
-    Private dtTempRptServicio As dsAlmacen.dtMovtosTallerDataTable
+    Private dtTempRptServicio As New dsAlmacen.dtMovtosTallerDataTable
     ''' <summary>
     ''' This is declared as a plain DataRow, not the typed row of the report table. Code that uses
     ''' it reaches columns by name or index, so a misspelt column name fails only at run time. A row
@@ -122,8 +122,8 @@ Partial Public Class frmAbcCasos
     Private rowTemp As DataRow
 
     ''' <summary>
-    ''' Like the service table above, this stays Nothing until created and keeps any rows across
+    ''' Like the service table above, this is created with the form and keeps any rows across
     ''' calls for as long as the form lives.
     ''' </summary>
-    Private dtTempRptCasosResumido As dsControlTaldedex.dtCasosServicioResumidoDataTable
+    Private dtTempRptCasosResumido As New dsControlTaldedex.dtCasosServicioResumidoDataTable
 End Class

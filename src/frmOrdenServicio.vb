@@ -52,7 +52,7 @@ Partial Public Class frmOrdenServicio
     ''' <summary>
     ''' The typed table from dsTaller exposes its columns as typed properties of its rows.
     ''' </summary>
-    Dim dtOrdenServicio As dsTaller.dtOrdenServicioDataTable
+    Dim dtOrdenServicio As New dsTaller.dtOrdenServicioDataTable
     ''' <summary>
     ''' A DataRow belongs to the table that created it and cannot be added to a different table.
     ''' </summary>
