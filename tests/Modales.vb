@@ -86,6 +86,18 @@ Public Module Modales
     End Function
 
     ''' <summary>
+    ''' Runs the form's handler of that name, as a click, a key or a lost focus the test can't
+    ''' give would run it (TargetInvocationException unwrapped).
+    ''' </summary>
+    Public Sub Manejar(forma As Form, manejador As String, Optional e As EventArgs = Nothing)
+        Try
+            forma.GetType.GetMethod(manejador, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(forma, {forma, If(e, EventArgs.Empty)})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The first column of the first row the query gives, or Nothing. Values are @p0, @p1…
     ''' </summary>
     Public Function Escalar(sql As String, ParamArray valores() As Object) As Object
