@@ -1,0 +1,61 @@
+-- Stand-in for SQL Server (stubs/SqlServer): the T-SQL functions and operators the program's SQL uses
+-- that PostgreSQL lacks. Loaded by db/crear.sh after the citext extension, before the schema.
+-- Re-runnable. The rest of T-SQL is rewritten by stubs/SqlServer/TSql.vb before the text runs.
+
+-- text + text: T-SQL concatenates strings with +. NULL + text is NULL, as in T-SQL.
+CREATE OR REPLACE FUNCTION tsql_concatena(a text, b text) RETURNS text
+    LANGUAGE sql IMMUTABLE AS 'SELECT a || b';
+DROP OPERATOR IF EXISTS + (text, text);
+CREATE OPERATOR + (LEFTARG = text, RIGHTARG = text, FUNCTION = tsql_concatena);
+
+-- citext + citext stays citext, so the result still compares without regard to case.
+CREATE OR REPLACE FUNCTION tsql_concatena(a citext, b citext) RETURNS citext
+    LANGUAGE sql IMMUTABLE AS 'SELECT (a::text || b::text)::citext';
+DROP OPERATOR IF EXISTS + (citext, citext);
+CREATE OPERATOR + (LEFTARG = citext, RIGHTARG = citext, FUNCTION = tsql_concatena);
+
+-- GETDATE(): the date and time now (of the statement), without time zone.
+CREATE OR REPLACE FUNCTION getdate() RETURNS timestamp
+    LANGUAGE sql STABLE AS 'SELECT statement_timestamp()::timestamp';
+
+-- LEN(x): characters, trailing blanks not counted.
+CREATE OR REPLACE FUNCTION len(x text) RETURNS integer
+    LANGUAGE sql IMMUTABLE AS 'SELECT length(rtrim(x))';
+
+-- YEAR(d), MONTH(d), DAY(d).
+CREATE OR REPLACE FUNCTION year(d timestamp) RETURNS integer
+    LANGUAGE sql IMMUTABLE AS 'SELECT extract(year FROM d)::integer';
+CREATE OR REPLACE FUNCTION month(d timestamp) RETURNS integer
+    LANGUAGE sql IMMUTABLE AS 'SELECT extract(month FROM d)::integer';
+CREATE OR REPLACE FUNCTION day(d timestamp) RETURNS integer
+    LANGUAGE sql IMMUTABLE AS 'SELECT extract(day FROM d)::integer';
+
+-- DATEADD(part, n, d): TSql.vb passes the part as text ('day', 'mi', ...).
+CREATE OR REPLACE FUNCTION dateadd(parte text, n integer, d timestamp) RETURNS timestamp
+    LANGUAGE sql IMMUTABLE AS $$
+    SELECT d + n * CASE lower(parte)
+        WHEN 'year' THEN interval '1 year'   WHEN 'yy' THEN interval '1 year'  WHEN 'yyyy' THEN interval '1 year'
+        WHEN 'month' THEN interval '1 month' WHEN 'mm' THEN interval '1 month' WHEN 'm' THEN interval '1 month'
+        WHEN 'week' THEN interval '1 week'   WHEN 'wk' THEN interval '1 week'  WHEN 'ww' THEN interval '1 week'
+        WHEN 'day' THEN interval '1 day'     WHEN 'dd' THEN interval '1 day'   WHEN 'd' THEN interval '1 day'
+        WHEN 'hour' THEN interval '1 hour'   WHEN 'hh' THEN interval '1 hour'
+        WHEN 'minute' THEN interval '1 minute' WHEN 'mi' THEN interval '1 minute' WHEN 'n' THEN interval '1 minute'
+        WHEN 'second' THEN interval '1 second' WHEN 'ss' THEN interval '1 second' WHEN 's' THEN interval '1 second'
+    END $$;
+
+-- DATEDIFF(part, a, b): as T-SQL, the number of part boundaries crossed from a to b.
+CREATE OR REPLACE FUNCTION datediff(parte text, a timestamp, b timestamp) RETURNS integer
+    LANGUAGE sql IMMUTABLE AS $$
+    SELECT CASE
+        WHEN lower(parte) IN ('year', 'yy', 'yyyy') THEN extract(year FROM b)::integer - extract(year FROM a)::integer
+        WHEN lower(parte) IN ('month', 'mm', 'm') THEN (extract(year FROM b)::integer - extract(year FROM a)::integer) * 12
+                                                       + extract(month FROM b)::integer - extract(month FROM a)::integer
+        WHEN lower(parte) IN ('day', 'dd', 'd') THEN b::date - a::date
+        WHEN lower(parte) IN ('hour', 'hh') THEN (extract(epoch FROM date_trunc('hour', b) - date_trunc('hour', a)) / 3600)::integer
+        WHEN lower(parte) IN ('minute', 'mi', 'n') THEN (extract(epoch FROM date_trunc('minute', b) - date_trunc('minute', a)) / 60)::integer
+        WHEN lower(parte) IN ('second', 'ss', 's') THEN extract(epoch FROM date_trunc('second', b) - date_trunc('second', a))::integer
+    END $$;
+
+-- DATEDIFF on times of day (T-SQL takes them on one day).
+CREATE OR REPLACE FUNCTION datediff(parte text, a time, b time) RETURNS integer
+    LANGUAGE sql IMMUTABLE AS $$ SELECT datediff(parte, date '1900-01-01' + a, date '1900-01-01' + b) $$;
