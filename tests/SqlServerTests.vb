@@ -50,6 +50,18 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
+    Public Sub CoalesceConVacioDaElValorDelTipo()
+        CreaTabla()
+        Comando("INSERT INTO pruebas_sqlserver (Id) VALUES (5)").ExecuteNonQuery()
+        Dim Lector = Comando("SELECT Coalesce(Nombre,'') AS Nombre, coalesce(Fecha, '') AS Fecha, COALESCE((SELECT max(Id) FROM pruebas_sqlserver WHERE Id > 5), '') AS Siguiente " &
+                             "FROM pruebas_sqlserver WHERE Id = 5").ExecuteReader
+        Lector.Read()
+        Assert.Equal("", Lector("Nombre"))
+        Assert.Equal(New Date(1900, 1, 1), Lector("Fecha"))
+        Assert.Equal(0, Lector("Siguiente"))
+    End Sub
+
+    <Fact>
     Public Sub ConvertConEstilo()
         CreaTabla()
         Dim Lector = Comando("SELECT CONVERT(varchar(10), Fecha, 103) AS F103, CONVERT(varchar(8), Hora, 108) AS F108, " &

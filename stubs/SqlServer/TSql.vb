@@ -27,6 +27,7 @@ Namespace Global.System.Data.SqlClient
             Texto = LikeSinMayusculas(Texto)
             Texto = ParteDeFecha(Texto)
             Texto = ConvertACast(Texto)
+            Texto = CoalesceVacio(Texto, Literales)
             Texto = TopALimit(Texto)
             Texto = Parametros(Texto, Nombres)
             Return Regex.Replace(Texto, ChrW(1) & "(\d+)" & ChrW(2), Function(m) Literales(CInt(m.Groups(1).Value)))
@@ -102,6 +103,24 @@ Namespace Global.System.Data.SqlClient
                     Nuevo = "CAST(to_timestamp(" & Args(1) & ", '" & Patron(Args(2)) & "') AS " & Tipo & ")"
                 End If
                 Texto = Texto.Substring(0, Inicio) & Nuevo & Texto.Substring(Fin + 1)
+            Next
+            Return Texto
+        End Function
+
+        ''' <summary>
+        ''' COALESCE(x, '') → coalesce_vacio(x) (tsql.sql): T-SQL turns '' into x's type (0 for a number,
+        ''' 1900-01-01 for a date), where PostgreSQL rejects '' as a number or a date.
+        ''' </summary>
+        Private Shared Function CoalesceVacio(ByVal Texto As String, ByVal Literales As List(Of String)) As String
+            Dim Hallados As MatchCollection = Regex.Matches(Texto, "\bCOALESCE\s*\(", Opciones)
+            For i As Integer = Hallados.Count - 1 To 0 Step -1
+                Dim Desde As Integer = Hallados(i).Index + Hallados(i).Length
+                Dim Fin As Integer = FinDeNivel(Texto, Desde)
+                Dim Args As List(Of String) = PartesPorComa(Texto.Substring(Desde, Fin - Desde))
+                Dim Ultimo As Match = Regex.Match(Args(Args.Count - 1).Trim, "^" & ChrW(1) & "(\d+)" & ChrW(2) & "$")
+                If Args.Count = 2 AndAlso Ultimo.Success AndAlso Literales(CInt(Ultimo.Groups(1).Value)) = "''" Then
+                    Texto = Texto.Substring(0, Hallados(i).Index) & "coalesce_vacio(" & Args(0) & ")" & Texto.Substring(Fin + 1)
+                End If
             Next
             Return Texto
         End Function

@@ -1,6 +1,7 @@
 -- Stand-in for SQL Server (stubs/SqlServer): the T-SQL functions and operators the program's SQL uses
 -- that PostgreSQL lacks. Loaded by db/crear.sh after the citext extension, before the schema.
 -- Re-runnable. The rest of T-SQL is rewritten by stubs/SqlServer/TSql.vb before the text runs.
+SET client_min_messages = warning;
 
 -- text + text: T-SQL concatenates strings with +. NULL + text is NULL, as in T-SQL.
 CREATE OR REPLACE FUNCTION tsql_concatena(a text, b text) RETURNS text
@@ -59,3 +60,17 @@ CREATE OR REPLACE FUNCTION datediff(parte text, a timestamp, b timestamp) RETURN
 -- DATEDIFF on times of day (T-SQL takes them on one day).
 CREATE OR REPLACE FUNCTION datediff(parte text, a time, b time) RETURNS integer
     LANGUAGE sql IMMUTABLE AS $$ SELECT datediff(parte, date '1900-01-01' + a, date '1900-01-01' + b) $$;
+
+-- COALESCE(x, ''), which TSql.vb writes coalesce_vacio(x): T-SQL converts '' to x's type.
+CREATE OR REPLACE FUNCTION coalesce_vacio(x text) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '') $$;
+CREATE OR REPLACE FUNCTION coalesce_vacio(x citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '') $$;
+CREATE OR REPLACE FUNCTION coalesce_vacio(x smallint) RETURNS smallint LANGUAGE sql IMMUTABLE AS 'SELECT coalesce(x, 0::smallint)';
+CREATE OR REPLACE FUNCTION coalesce_vacio(x integer) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT coalesce(x, 0)';
+CREATE OR REPLACE FUNCTION coalesce_vacio(x bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS 'SELECT coalesce(x, 0)';
+CREATE OR REPLACE FUNCTION coalesce_vacio(x numeric) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT coalesce(x, 0)';
+CREATE OR REPLACE FUNCTION coalesce_vacio(x double precision) RETURNS double precision LANGUAGE sql IMMUTABLE AS 'SELECT coalesce(x, 0)';
+CREATE OR REPLACE FUNCTION coalesce_vacio(x boolean) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT coalesce(x, false)';
+CREATE OR REPLACE FUNCTION coalesce_vacio(x timestamp) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '1900-01-01') $$;
+CREATE OR REPLACE FUNCTION coalesce_vacio(x date) RETURNS date LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '1900-01-01') $$;
+CREATE OR REPLACE FUNCTION coalesce_vacio(x time) RETURNS time LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '00:00') $$;
+CREATE OR REPLACE FUNCTION coalesce_vacio(x bytea) RETURNS bytea LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '') $$;
