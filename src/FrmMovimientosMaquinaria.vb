@@ -1483,5 +1483,15 @@ Partial Public Class FrmMovimientosMaquinaria
 
     End Sub
 
+    ''' <summary>
+    ''' ResetTABS cambia de pagina quitando una y poniendo otra (Parent). Mono no muestra la pagina que
+    ''' queda seleccionada cuando se quita la que lo estaba; aqui se muestra.
+    ''' </summary>
+    Private Sub SSTab_ControlRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles SSTab.ControlRemoved
+        Dim Pagina As Integer = SSTab.SelectedIndex
+        If Pagina < 0 OrElse Pagina >= SSTab.TabCount Then Exit Sub
+        SSTab.SelectedIndex = -1
+        SSTab.SelectedIndex = Pagina
+    End Sub
 
 End Class

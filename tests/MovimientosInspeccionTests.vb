@@ -114,7 +114,7 @@ Public Class MovimientosInspeccionTests
         Assert.Equal("Saltillo", F.txtACiudad.Text)
         Assert.True(F.rbOtro.Checked)
         F.CmbE_S.Text = "SALIDA"
-        F.CboTipoMovimiento.Text = "TRASLADO"
+        F.CboTipoMovimiento.SelectedValue = 2
         F.TxtConcepto.Text = "Traslado a obra"
         F.TxtSolicita.Text = "Ventas"
         Responder("OK") : Clic(F, "CmdAceptar")
