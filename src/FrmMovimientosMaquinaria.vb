@@ -1277,7 +1277,7 @@ Partial Public Class FrmMovimientosMaquinaria
         '
         Me.rbCliente.AutoCheck = False
         Me.rbCliente.AutoSize = True
-        Me.rbCliente.Location = New System.Drawing.Point(170, 110)
+        Me.rbCliente.Location = New System.Drawing.Point(195, 110)
         Me.rbCliente.Text = "CLIENTE"
         Me.rbCliente.Name = "rbCliente"
         Me.rbCliente.TabIndex = 102
@@ -1286,7 +1286,7 @@ Partial Public Class FrmMovimientosMaquinaria
         '
         Me.rbOtro.AutoCheck = False
         Me.rbOtro.AutoSize = True
-        Me.rbOtro.Location = New System.Drawing.Point(250, 110)
+        Me.rbOtro.Location = New System.Drawing.Point(300, 110)
         Me.rbOtro.Text = "OTRO"
         Me.rbOtro.Name = "rbOtro"
         Me.rbOtro.TabIndex = 103
@@ -1295,7 +1295,7 @@ Partial Public Class FrmMovimientosMaquinaria
         '
         Me.rbNinguno.AutoCheck = False
         Me.rbNinguno.AutoSize = True
-        Me.rbNinguno.Location = New System.Drawing.Point(330, 110)
+        Me.rbNinguno.Location = New System.Drawing.Point(405, 110)
         Me.rbNinguno.Text = "NINGUNO"
         Me.rbNinguno.Name = "rbNinguno"
         Me.rbNinguno.TabIndex = 104
@@ -1303,14 +1303,14 @@ Partial Public Class FrmMovimientosMaquinaria
         'Label24
         '
         Me.Label24.AutoSize = True
-        Me.Label24.Location = New System.Drawing.Point(420, 113)
+        Me.Label24.Location = New System.Drawing.Point(530, 113)
         Me.Label24.Text = "Horas"
         Me.Label24.Name = "Label24"
         Me.Label24.TabIndex = 105
         '
         'txtHoras
         '
-        Me.txtHoras.Location = New System.Drawing.Point(470, 110)
+        Me.txtHoras.Location = New System.Drawing.Point(580, 110)
         Me.txtHoras.Size = New System.Drawing.Size(80, 20)
         Me.txtHoras.ReadOnly = True
         Me.txtHoras.Name = "txtHoras"

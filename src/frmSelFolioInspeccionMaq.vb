@@ -45,10 +45,12 @@ Public Class frmSelFolioInspeccionMaq
         '
         Me.Grid.AllowUserToAddRows = False
         Me.Grid.AllowUserToDeleteRows = False
-        Me.Grid.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Grid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Grid.Location = New System.Drawing.Point(6, 19)
         Me.Grid.Name = "Grid"
         Me.Grid.ReadOnly = True
         Me.Grid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Grid.Size = New System.Drawing.Size(836, 275)
         Me.Grid.TabIndex = 0
         '
         'Label1

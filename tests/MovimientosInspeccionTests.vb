@@ -17,17 +17,23 @@ Public Class MovimientosInspeccionTests
 
     Public Sub New()
         AbrirPrincipal()
-        IdMaq = Escalar("INSERT INTO Maquinaria (Id_Cliente, Id_Marca, Id_Modelo, Serie) SELECT '000001', (SELECT min(Id_Marca) FROM Marcas), min(Id_Modelo), @p0 FROM ModeloMaquinaria RETURNING Id_Maquinaria", Serie)
-        Modelo = Escalar("SELECT Mo.Modelo FROM Maquinaria M JOIN ModeloMaquinaria Mo ON Mo.Id_Modelo = M.Id_Modelo WHERE M.Id_Maquinaria = @p0", IdMaq)
-        Folio = Escalar("INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Fecha, Horas, DeCiudad, ACiudad, Chofer, TipoTransporte) SELECT 'T6', coalesce(max(Folio), 0) + 1, @p0, now(), 10, 'Monterrey', 'Saltillo', @p1, 'OTRO' FROM InspeccionMaq WHERE Serie = 'T6' RETURNING Folio", IdMaq, Chofer)
-        Escalar("INSERT INTO Folios_InspeccionMAQ (Serie, Folio, Id_Empleado) VALUES ('T6', @p0, 1)", Folio)
-        Escalar("INSERT INTO Contratos (Contrato, Id_Cliente, Descripcion) VALUES (@p0, '000001', 'Prueba')", Contrato)
+        Try
+            IdMaq = Escalar("INSERT INTO Maquinaria (Id_Cliente, Id_Marca, Id_Modelo, Serie) SELECT '000001', (SELECT min(Id_Marca) FROM Marcas), min(Id_Modelo), @p0 FROM ModeloMaquinaria RETURNING Id_Maquinaria", Serie)
+            Modelo = Escalar("SELECT Mo.Modelo FROM Maquinaria M JOIN ModeloMaquinaria Mo ON Mo.Id_Modelo = M.Id_Modelo WHERE M.Id_Maquinaria = @p0", IdMaq)
+            Folio = Escalar("INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Fecha, Horas, DeCiudad, ACiudad, Chofer, TipoTransporte) SELECT 'T6', coalesce(max(Folio), 0) + 1, @p0, now(), 10, 'Monterrey', 'Saltillo', @p1, 'OTRO' FROM InspeccionMaq WHERE Serie = 'T6' RETURNING Folio", IdMaq, Chofer)
+            Escalar("INSERT INTO Folios_InspeccionMAQ (Serie, Folio, Id_Empleado) VALUES ('T6', @p0, 1)", Folio)
+            Escalar("INSERT INTO Contratos (Contrato, Id_Cliente, Descripcion) VALUES (@p0, '000001', 'Prueba')", Contrato)
+        Catch
+            Dispose()
+            Throw
+        End Try
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each Forma In Application.OpenForms.OfType(Of FrmReporte).ToList
             Forma.Close()
         Next
+        If IdMaq = 0 Then Exit Sub
         Escalar("DELETE FROM MovimientosMaquinaria WHERE Id_Maquinaria = @p0", IdMaq)
         Escalar("DELETE FROM ServiciosContratoInspeccion WHERE Id_Maquinaria = @p0", IdMaq)
         Escalar("DELETE FROM Folios_InspeccionMAQ WHERE Serie = 'T6' AND Folio = @p0", Folio)
