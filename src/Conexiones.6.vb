@@ -13,19 +13,7 @@ Partial Module Conexiones
     ''' texto TipoMovimiento). Con Todos, antepone "TODOS" con valor 0.
     ''' </summary>
     Public Sub CargaTiposMovimientoMaquinaria(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
-        Dim Da As New SqlDataAdapter("SELECT Id_TipoMovimiento, TipoMovimiento FROM TiposMovimientoMaquinaria WHERE Estatus = 1 ORDER BY Id_TipoMovimiento", Glb_cnnServer)
-        Dim Dt As New DataTable
-        Da.Fill(Dt)
-        If Todos Then
-            Dim Fila As DataRow = Dt.NewRow
-            Fila("Id_TipoMovimiento") = 0
-            Fila("TipoMovimiento") = "TODOS"
-            Dt.Rows.InsertAt(Fila, 0)
-        End If
-        Cbo.DataSource = Nothing
-        Cbo.DisplayMember = "TipoMovimiento"
-        Cbo.ValueMember = "Id_TipoMovimiento"
-        Cbo.DataSource = Dt
+        LigaCombo(Cbo, LeeTablaParam("SELECT Id_TipoMovimiento, TipoMovimiento FROM TiposMovimientoMaquinaria WHERE Estatus = 1 ORDER BY Id_TipoMovimiento"), "TipoMovimiento", "Id_TipoMovimiento", IIf(Todos, "TODOS", ""))
     End Sub
 
     ''' <summary>

@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' Selector de contratos vigentes. Al aceptar deja el contrato en Glb_Contrato; "" si no se eligio.
 ''' </summary>
@@ -73,10 +71,7 @@ Public Class frmSelContrato
     Private Sub frmSelContrato_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub
         Glb_Contrato = ""
-        Dim Cmd As New SqlCommand("SELECT K.Contrato, C.Nombre AS Cliente, K.Descripcion, K.FechaInicio, K.FechaFin FROM Contratos K INNER JOIN Clientes C ON C.Id_Cliente = K.Id_Cliente WHERE K.Estatus = 'VIGENTE' ORDER BY K.Contrato", Glb_cnnServer)
-        Dim Dt As New DataTable
-        Dt.Load(Cmd.ExecuteReader)
-        Grid.DataSource = Dt
+        Grid.DataSource = LeeTablaParam("SELECT K.Contrato, C.Nombre AS Cliente, K.Descripcion, K.FechaInicio, K.FechaFin FROM Contratos K INNER JOIN Clientes C ON C.Id_Cliente = K.Id_Cliente WHERE K.Estatus = 'VIGENTE' ORDER BY K.Contrato")
     End Sub
 
     Private Sub CmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAceptar.Click

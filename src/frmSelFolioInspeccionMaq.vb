@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' Selector del Check List (folio de inspeccion) de una maquinaria. Quien lo abre pone el id de la
 ''' maquinaria en txtId_Maquinaria y el titulo en FrameOpciones; al aceptar deja el folio y sus datos
@@ -120,12 +118,8 @@ Public Class frmSelFolioInspeccionMaq
             " FROM Folios_InspeccionMAQ F" &
             " INNER JOIN InspeccionMaq I ON F.Serie = I.Serie AND F.Folio = I.Folio" &
             " LEFT JOIN Nom_Empleados NE ON NE.Id_Empleado = F.Id_Empleado" &
-            " WHERE I.Id_Maquinaria = @Id_Maquinaria ORDER BY I.Fecha DESC, F.Folio DESC"
-        Dim Cmd As New SqlCommand(Sql, Glb_cnnServer)
-        Cmd.Parameters.AddWithValue("@Id_Maquinaria", CInt(Val(txtId_Maquinaria.Text)))
-        Dim Dt As New DataTable
-        Dt.Load(Cmd.ExecuteReader)
-        Grid.DataSource = Dt
+            " WHERE I.Id_Maquinaria = @p0 ORDER BY I.Fecha DESC, F.Folio DESC"
+        Grid.DataSource = LeeTablaParam(Sql, CInt(Val(txtId_Maquinaria.Text)))
     End Sub
 
     Private Sub CmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAceptar.Click
