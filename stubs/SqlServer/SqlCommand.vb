@@ -15,6 +15,7 @@ Namespace Global.System.Data.SqlClient
     Public Class SqlCommand
         Public Property CommandText As String
         Public Property Connection As SqlConnection
+        ' Kept as set: on PostgreSQL every command on the connection runs inside its open transaction.
         Public Property Transaction As SqlTransaction
         Public ReadOnly Property Parameters As New SqlParameterCollection
 
