@@ -41,8 +41,14 @@ Public Module Modales
         Dim Ventana = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not EnCurso.Contains(f))
         If Ventana Is Nothing Then Exit Sub
         EnCurso.Add(Ventana)
+        Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue, Nothing)
+        ' The answer runs from the window's message queue, not inside this tick: Mono fires no
+        ' tick while one runs, and an answer may open the next message box.
+        Ventana.BeginInvoke(New Action(Sub() Contesta(Ventana, Respuesta)))
+    End Sub
+
+    Private Sub Contesta(Ventana As Form, Respuesta As Object)
         Try
-            Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue, Nothing)
             Dim Botones = Ventana.Controls.OfType(Of Button).ToList
             If Ventana.GetType.FullName.EndsWith("MessageBoxForm") Then
                 Mensajes.Add(CStr(Ventana.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ventana)))
