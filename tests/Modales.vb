@@ -92,6 +92,13 @@ Public Module Modales
     End Function
 
     ''' <summary>
+    ''' Clicks the form's button of that name (also one the form keeps Private).
+    ''' </summary>
+    Public Sub Clic(forma As Form, boton As String)
+        CType(forma.Controls.Find(boton, True).First, Button).PerformClick()
+    End Sub
+
+    ''' <summary>
     ''' Runs the form's handler of that name, as a click, a key or a lost focus the test can't
     ''' give would run it (TargetInvocationException unwrapped).
     ''' </summary>
