@@ -43,10 +43,6 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     ' ---- helpers ----
-    Private Shared Sub Clic(forma As Form, boton As String)
-        CType(forma.Controls.Find(boton, True)(0), Button).PerformClick()
-    End Sub
-
     ''' <summary>Answer for a picker: filter it, choose the row with a cell equal to texto, accept.</summary>
     Private Shared Function Elegir(texto As String) As Action(Of Form)
         Return Sub(d)
