@@ -76,15 +76,15 @@ Public Class FrmAntMaquinariaVenta
             ImageBytes = ImageToByteArray(pictureBox1.Image)
         End If
 
-        If Not IsNothing(pictureBox1.Image) Then
+        If Not IsNothing(PictureBox2.Image) Then
             ImageBytes2 = ImageToByteArray(PictureBox2.Image)
         End If
 
-        If Not IsNothing(pictureBox1.Image) Then
+        If Not IsNothing(PictureBox3.Image) Then
             ImageBytes3 = ImageToByteArray(PictureBox3.Image)
         End If
 
-        If Not IsNothing(pictureBox1.Image) Then
+        If Not IsNothing(PictureBox4.Image) Then
             ImageBytes4 = ImageToByteArray(PictureBox4.Image)
         End If
 

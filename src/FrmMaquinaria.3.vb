@@ -22,7 +22,7 @@ Partial Public Class FrmMaquinaria
         Dim bImagen() As Byte
 
         If Not IsNothing(PictureBox1.Image) Then
-            bImagen = Conexiones.ImageToByteArray(PictureBox1.Image)
+            bImagen = ImageToByteArray(PictureBox1.Image)
         Else
             bImagen = Nothing
         End If
@@ -70,7 +70,7 @@ Partial Public Class FrmMaquinaria
         cmd.Parameters.AddWithValue("@Es_Propia", IIf(chk_EsPropia.Checked, 1, 0))
         cmd.Parameters.AddWithValue("@Clasificacion", Trim(CboClasificacion.SelectedValue))
         cmd.Parameters.AddWithValue("@Id_Maquinaria", IdMaquinaria)
-        cmd.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+        cmd.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
         ' The parameter is typed explicitly and given DBNull so a removed picture clears the
         ' column. SqlClient treats a parameter whose value is Nothing as not supplied.
         If IsNothing(bImagen) Then
@@ -92,7 +92,7 @@ Partial Public Class FrmMaquinaria
         End If
 
         If chk_EsPropia.Checked Then
-            If InStr(txtDivisionMnueva.Text, "X") = -1 Or InStr(txtDivisionMnueva.Text, "X") = -1 Or InStr(txtDivisionMnueva.Text, "X") = -1 Then
+            If IIf(CboClasificacion.SelectedValue = 1, txtDivisionMnueva.Text & txtDeptoMnueva.Text & txtFamiliaMnueva.Text, txtDivisionMusada.Text & txtDeptoMusada.Text & txtFamiliaMusada.Text).Contains("X") Then
                 MsgBox("Reviza la Clasificacion de la Maquinaria para generar el articulo de Almacen [Division,Depto,Familia] , en el catalogo del modelo especificado", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Clasificacion del Modelo de la Maquina no Valido")
                 GoTo L1
             End If
@@ -113,9 +113,15 @@ Partial Public Class FrmMaquinaria
             sSQL += "nombre =@nombre "
             sSQL += " Where Articulo =@Articulo "
             Dim cmarticulo As SqlCommand = New SqlCommand(sSQL, Conexiones.Glb_cnnServer)
-            cmarticulo.Parameters.AddWithValue("@division", Trim(txtDivisionMnueva.Text))
-            cmarticulo.Parameters.AddWithValue("@depto", Trim(txtDeptoMnueva.Text))
-            cmarticulo.Parameters.AddWithValue("@familia", Trim(txtFamiliaMnueva.Text))
+            If CboClasificacion.SelectedValue = 1 Then
+                cmarticulo.Parameters.AddWithValue("@division", Trim(txtDivisionMnueva.Text))
+                cmarticulo.Parameters.AddWithValue("@depto", Trim(txtDeptoMnueva.Text))
+                cmarticulo.Parameters.AddWithValue("@familia", Trim(txtFamiliaMnueva.Text))
+            Else
+                cmarticulo.Parameters.AddWithValue("@division", Trim(txtDivisionMusada.Text))
+                cmarticulo.Parameters.AddWithValue("@depto", Trim(txtDeptoMusada.Text))
+                cmarticulo.Parameters.AddWithValue("@familia", Trim(txtFamiliaMusada.Text))
+            End If
             cmarticulo.Parameters.AddWithValue("@nombre", Trim(CboTipoMaquinaria.Text & " " & CboMarca.Text.Trim() & " " & CboModelo.Text.Trim() & " " & TxtSerie.Text))
             cmarticulo.Parameters.AddWithValue("@Articulo", Trim("M" & TxtSerie.Text.ToUpper))
             If IsNothing(bImagen) Then
@@ -211,9 +217,9 @@ Partial Public Class FrmMaquinaria
                 comando.Parameters.AddWithValue("@unidadvta", "PZA")
                 comando.Parameters.AddWithValue("@tipo", "AC FIJO")
                 comando.Parameters.AddWithValue("@origen", "NACIONAL")
-                comando.Parameters.AddWithValue("@fecha", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+                comando.Parameters.AddWithValue("@fecha", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
                 comando.Parameters.AddWithValue("@NombreIngles", "")
-                comando.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+                comando.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
                 comando.Parameters.AddWithValue("@id_usuario", Trim(Glb_Usuario))
                 comando.Parameters.AddWithValue("@unidad_empaque", "PZA")
                 comando.Parameters.AddWithValue("@capacidad_empaque", 1)

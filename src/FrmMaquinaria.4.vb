@@ -183,7 +183,7 @@ Partial Public Class FrmMaquinaria
 
         ' FechaAlta takes only the date chosen in DpFecha, while Fum takes the current moment.
         strSQL = strSQL & "'" & Format(DpFecha.Value, "yyyy/MM/dd ") & "',"
-        strSQL = strSQL & "'" & Format(Date.Now, "yyyy/MM/dd hh:mm:ss") & "', "
+        strSQL = strSQL & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "', "
         strSQL = strSQL & "@id_usuario) "
         Dim cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(strSQL, Glb_cnnServer)
         cmd.Parameters.AddWithValue("@id_cliente", Trim(TxtId_Cliente.Text))
@@ -256,9 +256,9 @@ Partial Public Class FrmMaquinaria
                 strSQL = strSQL & "'PZA',"
                 strSQL = strSQL & "'AC FIJO',"
                 strSQL = strSQL & "'NACIONAL',"
-                strSQL = strSQL & "'" & Format(Date.Now, "yyyy/MM/dd hh:mm:ss") & "', "
+                strSQL = strSQL & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "', "
                 strSQL = strSQL & "'',"
-                strSQL = strSQL & "'" & Format(Date.Now, "yyyy/MM/dd hh:mm:ss") & "', "
+                strSQL = strSQL & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "', "
                 strSQL = strSQL & "@id_usuario,"
                 strSQL = strSQL & "'PZA',"
                 strSQL = strSQL & "1,"
@@ -361,9 +361,9 @@ L0:
             SSTab.SelectedTab = TabDatos
             ActivaOpciones()
             DesActivaAcciones()
-            Text = My.Application.Info.ProductName & "( Modificar Maquinaria : " & Id_Maquinaria & " )"
+            Text = My.Application.Info.ProductName & "( Modificar Maquinaria : " & iId_Maquinaria & " )"
         Else
-            MsgBox("La Maquinaria : " & Id_Maquinaria & " No Ha Sido Localizada, Refresca Los Datos", vbCritical, "Registro no Localizado")
+            MsgBox("La Maquinaria : " & iId_Maquinaria & " No Ha Sido Localizada, Refresca Los Datos", vbCritical, "Registro no Localizado")
         End If
 
     End Sub
