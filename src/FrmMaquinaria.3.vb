@@ -22,7 +22,7 @@ Partial Public Class FrmMaquinaria
         Dim bImagen() As Byte
 
         If Not IsNothing(PictureBox1.Image) Then
-            bImagen = ImageToByteArray(PictureBox1.Image)
+            bImagen = Conexiones.ImageToByteArray(PictureBox1.Image)
         Else
             bImagen = Nothing
         End If
