@@ -40,6 +40,9 @@ ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Acondicionamiento numeric;
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Oc citext;
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS RecPed citext;
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Hrs_MO numeric;
+-- the list formats FechaAlta and Fum without a null check: rows written by other forms get today
+ALTER TABLE Maquinaria ALTER COLUMN FechaAlta SET DEFAULT CURRENT_DATE;
+ALTER TABLE Maquinaria ALTER COLUMN Fum SET DEFAULT now();
 
 CREATE TABLE IF NOT EXISTS MaquinariaEnVenta (Id_MaquinariaEnVta integer PRIMARY KEY);
 ALTER TABLE MaquinariaEnVenta ADD COLUMN IF NOT EXISTS ImgFrontal bytea;

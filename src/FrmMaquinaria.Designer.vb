@@ -1006,8 +1006,6 @@ Partial Class FrmMaquinaria
         '
         'FrmMaquinaria
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1010, 620)
         Me.Controls.Add(Me.SSTab)
         Me.Controls.Add(Me.FrameOpciones)
