@@ -1,6 +1,7 @@
 Public Class FrmRel_OC_Requisicion
 
-    Dim iRowSelOC, iRowRenOC As Integer
+    Dim iRowSelOC As Integer = -1
+    Dim iRowRenOC As Integer
     Dim sRowArtOC, sRowPedidoOC As String
     Dim RowTemDetalle As DataRow
     Dim dtDetalleTemp As New DataTable("dtDetalleTemp")
@@ -292,12 +293,13 @@ L0:
                 GridArtOC.Rows.Add(viObj, Trim(ckReader("Pedido")), Trim(ckReader("articulo")), Trim(ckReader("Renglon")), Trim(ckReader("Descripcion")), Trim(ckReader("ArtTotales")), Trim(ckReader("ArtRecepcionados")), Val(ckReader("ArtSinRecepcionar")), Val(ckReader("ArtRelacionados")), Val(ckReader("PendRelacionar")))
 
                 iCont = iCont + 1
+                If iCont > Barra.Maximum Then Barra.Maximum = iCont
                 Barra.Value = iCont
             End While
 
         End If
 
-        Barra.Value = 100
+        Barra.Value = Barra.Maximum
         Cursor = Cursors.Default
 
         ckReader.Close()
@@ -336,9 +338,9 @@ L0:
 
         If GridArtOC.Rows.Count > 0 AndAlso e.ColumnIndex >= 0 Then
 
-            ' The click is acted on only when iRowSelOC is zero or less, or when it is the row
-            ' already held; -1 marks that no line is held.
-            If iRowSelOC <= 0 OrElse e.RowIndex = iRowSelOC Then 'No Selecciono ningun renglon o esta seleccionando el mismo renglon nuevamente(DesSeleccion)
+            ' The click is acted on only when no line is held (-1), or when it is the row already
+            ' held.
+            If iRowSelOC < 0 OrElse e.RowIndex = iRowSelOC Then 'No Selecciono ningun renglon o esta seleccionando el mismo renglon nuevamente(DesSeleccion)
                 If GridArtOC.Columns.Item(e.ColumnIndex).Name.ToUpper.Trim = "COLSELPEDIDO" Then
                     If GridArtOC.CurrentCell.Value.ToString.Trim = "" Then
                         '>>> EL USUARIO ESTA SELECCIONANDO   

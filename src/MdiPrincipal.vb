@@ -12,6 +12,8 @@ Public Class MdiPrincipal
         WindowState = FormWindowState.Maximized
         CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
         Menu = New MenuStrip With {.Name = "Menu"}
+        Menu.Items.Add("Relacion OC - Requisiciones", Nothing, Sub() Abrir(New FrmRel_OC_Requisicion))
+        Menu.Items.Add("Comisiones de Mecanicos", Nothing, Sub() Abrir(New frmComisionesMecanicosTaller))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)

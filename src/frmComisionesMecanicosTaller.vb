@@ -183,7 +183,7 @@ Public Class frmComisionesMecanicosTaller
                           "",
                           FormatNumber(dtDetalleComisiones.Compute("SUM(ImporteMOServicio)", ""), 2),
                           FormatNumber(dtDetalleComisiones.Compute("SUM(TotalMOServicio)", ""), 2),
-                          "", "", "", "", "", "",
+                          "", "", "", "", "",
                           FormatNumber(dtDetalleComisiones.Compute("SUM(HorasFacturadas)", ""), 2),
                           "",
                           FormatNumber(dtDetalleComisiones.Compute("SUM(ImporteMOFactura)", ""), 2),
@@ -233,7 +233,7 @@ L0:
         On Error Resume Next
         frmSelEmpleado.ShowDialog()
         ' The selection is read from shared variables that are set by the modal dialog.
-        txtId_EmpleadoFiltro.Text = sClave_EmpleadoSel
+        txtId_EmpleadoFiltro.Text = iId_EmpleadoSel
         txtEmpleadoFiltro.Text = sNombreEmpleadoSel
         Me.cmdRefrescar.Focus()
     End Sub
@@ -242,7 +242,7 @@ L0:
         On Error Resume Next
         ' A blank id leaves the name box as it is.
         If txtId_EmpleadoFiltro.Text.Trim.Length > 0 Then
-            txtEmpleadoFiltro.Text = TraerEmpleado(Trim(txtId_EmpleadoFiltro.Text), 0)
+            txtEmpleadoFiltro.Text = TraeEmpleado(Trim(txtId_EmpleadoFiltro.Text))
         End If
     End Sub
 
