@@ -71,7 +71,8 @@ Public Module Modales
     ''' </summary>
     Public Function AbrirPrincipal() As MdiPrincipal
         If Principal Is Nothing OrElse Principal.IsDisposed Then
-            Principal = New MdiPrincipal
+            ' the default instance, which the forms reach as MdiPrincipal
+            Principal = dalneZa.My.MyProject.Forms.MdiPrincipal
             Principal.Show()
             Application.DoEvents()
         End If
