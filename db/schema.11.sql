@@ -62,16 +62,16 @@ CREATE TABLE ComisionesMO (
     Porcentaje numeric(5,2) NOT NULL
 );
 -- what the commissions read of the workshop's services, labour lines and invoices
-CREATE TABLE IF NOT EXISTS RecepcionMaquinaria (Movimiento citext PRIMARY KEY);
+CREATE TABLE IF NOT EXISTS RecepcionMaquinaria (Folio serial PRIMARY KEY, Movimiento citext NOT NULL UNIQUE);
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Caso integer NOT NULL DEFAULT 0;
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS TipoServicio citext NOT NULL DEFAULT '';
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'SERVICIO';
-ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Empresa integer;
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Empresa integer NOT NULL DEFAULT 0;
 CREATE TABLE IF NOT EXISTS PedidosTaller (Pedido citext PRIMARY KEY);
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Movimiento citext;
+ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Movimiento citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Moneda citext NOT NULL DEFAULT 'Pesos';
-CREATE TABLE IF NOT EXISTS PedidosTallerMO (Pedido citext NOT NULL, Renglon integer NOT NULL);
-ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Fecha date;
+CREATE TABLE IF NOT EXISTS PedidosTallerMO (Pedido citext NOT NULL, Renglon integer NOT NULL, PRIMARY KEY (Pedido, Renglon));
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Fecha date NOT NULL DEFAULT CURRENT_DATE;
 ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Clasificacion citext;
 ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Tipo citext;
 ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
@@ -80,7 +80,7 @@ ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS HorasFacturables numeric(12
 ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS PrecioVenta numeric(12,2) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS ImportePrecioVenta numeric(12,2) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS SubtotalPrecioVenta numeric(12,2) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Id_Empleado integer;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'Activo';
 CREATE TABLE IF NOT EXISTS Facturas (Movimiento citext PRIMARY KEY);
 ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS MovimientoTaller citext;

@@ -16,4 +16,4 @@ INSERT INTO RequisicionesDet (Movimiento, Renglon, Articulo, Concepto, Pedida) V
  ('REQ-1', 1, 'FIL-100', 'Filtro de aceite', 4),
  ('REQ-1', 2, 'FIL-200', 'Filtro de aire', 2),
  ('REQ-2', 1, 'FIL-100', 'Filtro de aceite', 3);
-INSERT INTO ComisionesMO (Tipo, Porcentaje) VALUES ('MECANICA', 10), ('ELECTRICA', 12), ('HOJALATERIA', 8);
+INSERT INTO ComisionesMO (Tipo, Porcentaje) VALUES ('MECANICA', 10), ('ELECTRICA', 12), ('HOJALATERIA', 8) ON CONFLICT DO NOTHING;

@@ -36,13 +36,15 @@ Partial Module Conexiones
                     " P.Pedida - (SELECT Coalesce(Sum(Cantidad), 0) FROM RelOC_Requisicion WHERE Pedido = P.Pedido AND RenglonOC = P.Renglon))" & _
                     " FROM RequisicionesDet D, PedidosDet P" & _
                     " WHERE D.Movimiento = @Requisicion AND D.Articulo = @Articulo AND D.Renglon = @Renglon" & _
-                    " AND P.Pedido = @Pedido AND P.Articulo = @ArticuloOC AND P.Renglon = @RenglonOC", Cnn, Trans)
+                    " AND P.Pedido = @Pedido AND P.Articulo = @ArticuloOC AND P.Renglon = @RenglonOC", Cnn)
+                Cmd.Transaction = Trans
                 For Each Columna As DataColumn In dtDetalle.Columns
                     Cmd.Parameters.AddWithValue("@" & Columna.ColumnName, Renglon(Columna))
                 Next
                 If Cmd.ExecuteNonQuery <> 1 Then Throw New ApplicationException("Renglon sin vincular")
             Next
-            Dim Revisa As New SqlCommand("SELECT count(*) FROM RelOC_Requisicion WHERE Cantidad <= 0", Cnn, Trans)
+            Dim Revisa As New SqlCommand("SELECT count(*) FROM RelOC_Requisicion WHERE Cantidad <= 0", Cnn)
+            Revisa.Transaction = Trans
             If Revisa.ExecuteScalar > 0 Then Throw New ApplicationException("Renglon sin cantidad pendiente")
             Trans.Commit()
             Return True

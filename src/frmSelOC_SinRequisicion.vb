@@ -8,17 +8,12 @@ Public Class frmSelOC_SinRequisicion
     Private Sub frmSelOC_SinRequisicion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         sOC_Sel = ""
         sConcepto_OC_Sel = ""
-        Dim sSql As String = "SELECT Pedido, Fecha, Concepto, Id_Sucursal FROM Pedidos WHERE Formato = 'ORDEN' AND Proveedor = @Proveedor" & _
+        Dim sSql As String = "SELECT Pedido, Fecha, Concepto, Id_Sucursal FROM Pedidos WHERE Formato = 'ORDEN' AND Proveedor = @p0" & _
                              " AND Requisicion = '' AND Estatus <> 'CANCELADO'"
         If UCase(Trim(Txt_Id_Sucursal.Text)) <> "TODAS" And Trim(Txt_Id_Sucursal.Text) <> "" Then
-            sSql = sSql & " AND Id_Sucursal = @Id_Sucursal"
+            sSql = sSql & " AND Id_Sucursal = @p1"
         End If
-        Dim Da As New SqlClient.SqlDataAdapter(sSql & " ORDER BY Fecha, Pedido", Glb_cnnServer)
-        Da.SelectCommand.Parameters.AddWithValue("@Proveedor", Val(TxtProovedor.Text))
-        Da.SelectCommand.Parameters.AddWithValue("@Id_Sucursal", Trim(Txt_Id_Sucursal.Text))
-        Dim Dt As New DataTable
-        Da.Fill(Dt)
-        Grid.DataSource = Dt
+        Grid.DataSource = LeeTablaParam(sSql & " ORDER BY Fecha, Pedido", Val(TxtProovedor.Text), Trim(Txt_Id_Sucursal.Text))
     End Sub
 
     Private Sub CmdAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAceptar.Click, Grid.CellDoubleClick

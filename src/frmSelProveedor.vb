@@ -9,11 +9,7 @@ Public Class frmSelProveedor
     End Sub
 
     Private Sub RellenaGrid()
-        Dim Da As New SqlClient.SqlDataAdapter("SELECT Proveedor, Nombre, Estatus FROM Proveedores WHERE Nombre LIKE @Filtro ORDER BY Nombre", Glb_cnnServer)
-        Da.SelectCommand.Parameters.AddWithValue("@Filtro", "%" & Trim(TxtFiltro.Text) & "%")
-        Dim Dt As New DataTable
-        Da.Fill(Dt)
-        Grid.DataSource = Dt
+        Grid.DataSource = LeeTablaParam("SELECT Proveedor, Nombre, Estatus FROM Proveedores WHERE Nombre LIKE @p0 ORDER BY Nombre", "%" & Trim(TxtFiltro.Text) & "%")
     End Sub
 
     Private Sub TxtFiltro_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtFiltro.TextChanged

@@ -4,7 +4,7 @@ Public Class RequisicionesComisionesTests
         Escalar("DELETE FROM RelOC_Requisicion WHERE Requisicion IN ('REQ-1', 'REQ-2')")
         Dim Forma = AbrirDesdeMenu(Of FrmRel_OC_Requisicion)("Relacion OC - Requisiciones")
         Forma.CboSucursalConsulta.Text = "TODAS"
-        Forma.cmdRefrescar.PerformClick()
+        Clic(Forma, "cmdRefrescar")
         Return Forma
     End Function
 
@@ -30,7 +30,7 @@ Public Class RequisicionesComisionesTests
                                           Sel.Grid.CurrentCell = Sel.Grid.Rows(0).Cells(0)
                                           Sel.CmdAceptar.PerformClick()
                                       End Sub))
-        Forma.btnBuscaOC.PerformClick()
+        Clic(Forma, "btnBuscaOC")
         Assert.Equal("OC-1001", Forma.txtOC.Text)
         Assert.Equal(2, Forma.GridArtOC.Rows.Count)
 
@@ -38,11 +38,11 @@ Public Class RequisicionesComisionesTests
         Marcar(Forma, Forma.GridArtiReq, "ColSelReq", FilaReq(Forma, "REQ-2", 1), "GridArtiReq_CellClick")
         Marcar(Forma, Forma.GridArtOC, "ColSelPedido", 0, "GridArtOC_CellClick")
         Responder("OK")
-        Forma.btnRelacionar.PerformClick()
+        Clic(Forma, "btnRelacionar")
 
         Assert.Contains("Los Movimientos han sido Relacionados Satisfactoriamente ", Mensajes)
-        Assert.Equal(4D, Escalar("SELECT Cantidad FROM RelOC_Requisicion WHERE Requisicion = 'REQ-1' AND Pedido = 'OC-1001' AND RenglonOC = 1"))
-        Assert.Equal(3D, Escalar("SELECT Cantidad FROM RelOC_Requisicion WHERE Requisicion = 'REQ-2' AND Pedido = 'OC-1001' AND RenglonOC = 1"))
+        Assert.Equal(4D, CDec(Escalar("SELECT Cantidad FROM RelOC_Requisicion WHERE Requisicion = 'REQ-1' AND Pedido = 'OC-1001' AND RenglonOC = 1")))
+        Assert.Equal(3D, CDec(Escalar("SELECT Cantidad FROM RelOC_Requisicion WHERE Requisicion = 'REQ-2' AND Pedido = 'OC-1001' AND RenglonOC = 1")))
         ' the fully linked lines are no longer offered, and the order line shows what is left
         Assert.Equal(1, Forma.GridArtiReq.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells("Requisicion").Value).StartsWith("REQ-")))
         Assert.Equal(3, CInt(Forma.GridArtOC.Rows(0).Cells("ArtSinRel").Value))
@@ -54,7 +54,7 @@ Public Class RequisicionesComisionesTests
         Dim Forma = AbrirRelacion()
         Marcar(Forma, Forma.GridArtiReq, "ColSelReq", FilaReq(Forma, "REQ-1", 1), "GridArtiReq_CellClick")
         Responder("OK")
-        Forma.btnRelacionar.PerformClick()
+        Clic(Forma, "btnRelacionar")
         Assert.Equal({"No ahi Pedido de Compra para Relacionar"}, Mensajes)
         Assert.Equal(0L, Escalar("SELECT count(*) FROM RelOC_Requisicion WHERE Requisicion = 'REQ-1'"))
 
@@ -77,6 +77,50 @@ Public Class RequisicionesComisionesTests
             Assert.Equal(120, Forma.GridArtOC.Rows.Count)
         Finally
             Escalar("DELETE FROM PedidosDet WHERE Pedido = 'OC-T120'")
+        End Try
+    End Sub
+End Class
+
+Public Class ComisionesTests
+
+    <Fact>
+    Public Sub CalculaLasComisionesDelMecanicoConSusTotales()
+        Escalar("INSERT INTO RecepcionMaquinaria (Movimiento, Estatus, TipoServicio, Id_Empresa) VALUES ('T-COM-1', 'TERMINADO', 'FACTURABLE', (SELECT Id FROM Gob_Empresas WHERE Id_Empresa = 'DZA'))")
+        Escalar("INSERT INTO PedidosTaller (Pedido, Movimiento, Moneda) VALUES ('PT-COM-1', 'T-COM-1', 'Pesos')")
+        Escalar("INSERT INTO PedidosTallerMO (Pedido, Renglon, Fecha, Tipo, Clasificacion, Descripcion, Horas, HorasFacturables, PrecioVenta, ImportePrecioVenta, SubtotalPrecioVenta, Id_Empleado) VALUES" &
+                " ('PT-COM-1', 1, '2026-03-10', 'MECANICA', 'CORRECTIVO', 'Ajuste', 2, 2, 500, 1000, 1160, 1)," &
+                " ('PT-COM-1', 2, '2026-03-11', 'ELECTRICA', 'CORRECTIVO', 'Arnes', 3, 2, 500, 1000, 1160, 1)," &
+                " ('PT-COM-1', 3, '2026-03-11', 'MECANICA', 'CORRECTIVO', 'Otro mecanico', 1, 1, 500, 500, 580, 2)")
+        Escalar("INSERT INTO Facturas (Movimiento, MovimientoTaller, Estatus, TipoDocto) VALUES ('F-COM-1', 'T-COM-1', 'NORMAL', 'FACTURA')")
+        Try
+            Dim Forma = AbrirDesdeMenu(Of frmComisionesMecanicosTaller)("Comisiones de Mecanicos")
+            Responder(New Action(Of Form)(Sub(f)
+                                              Dim Sel = CType(f, frmSelEmpleado)
+                                              Sel.Grid.CurrentCell = Sel.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColNombre").Value) = "Juan Perez").Cells("ColNombre")
+                                              Clic(Sel, "CmdAceptar")
+                                          End Sub))
+            Clic(Forma, "cmdBuscaEmpleadoFiltro")
+            Assert.Equal("1", Forma.txtId_EmpleadoFiltro.Text)
+            Forma.DpFechaIni.Value = #3/1/2026#
+            Forma.DpFechaFin.Value = #3/31/2026#
+            Forma.CboMoneda.Text = "Pesos"
+            Responder()
+            Clic(Forma, "cmdRefrescar")
+            Assert.Empty(Mensajes)
+            Assert.Equal(3, Forma.Grid.Rows.Count)
+            Dim Totales = Forma.Grid.Rows(2)
+            Assert.Equal("5.00", Totales.Cells("ColHorasReales").Value)
+            Assert.Equal("2,000.00", Totales.Cells("ColImporteMOServicio").Value)
+            Assert.Equal("4.00", Totales.Cells("ColHorasFacturadas").Value)
+            Assert.Equal("2,320.00", Totales.Cells("ColTotalMOFactura").Value)
+            Assert.Equal("220.00", Totales.Cells("ColComision").Value)
+            Assert.Equal("F-COM-1", Forma.Grid.Rows(0).Cells("ColFacturaActual").Value)
+            Assert.Equal(FormatCurrency(220, 2), Forma.txtComision.Text)
+        Finally
+            Escalar("DELETE FROM Facturas WHERE Movimiento = 'F-COM-1'")
+            Escalar("DELETE FROM PedidosTallerMO WHERE Pedido = 'PT-COM-1'")
+            Escalar("DELETE FROM PedidosTaller WHERE Pedido = 'PT-COM-1'")
+            Escalar("DELETE FROM RecepcionMaquinaria WHERE Movimiento = 'T-COM-1'")
         End Try
     End Sub
 End Class
