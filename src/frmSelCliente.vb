@@ -22,6 +22,7 @@ Public Class frmSelCliente
         For Each Renglon As DataRow In LeeTablaParam(Sql & " ORDER BY Nombre", "%" & Trim(TxtFiltro.Text) & "%").Rows
             Grid.Rows.Add(Trim(Renglon("Id_Cliente")), Trim(Renglon("Nombre")), Trim(Renglon("RFC")), Trim(Renglon("Ciudad")), Trim(Renglon("Estatus")))
         Next
+        If Grid.Rows.Count > 0 Then Grid.CurrentCell = Grid.Rows(0).Cells(0)
     End Sub
 
     Private Sub TxtFiltro_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtFiltro.TextChanged
@@ -39,7 +40,9 @@ Public Class frmSelCliente
     End Sub
 
     Private Sub Grid_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
-        If e.RowIndex >= 0 Then CmdAceptar.PerformClick()
+        If e.RowIndex < 0 Then Exit Sub
+        Grid.CurrentCell = Grid.Rows(e.RowIndex).Cells(0)
+        CmdAceptar.PerformClick()
     End Sub
 
     Private Sub CmdCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancelar.Click

@@ -30,6 +30,7 @@ Public Class frmSelMaquinaria
         For Each Renglon As DataRow In LeeTablaParam(Sql & " ORDER BY M.Id_Maquinaria", Trim(TxtId_cliente.Text), "%" & Trim(TxtFiltro.Text) & "%").Rows
             Grid.Rows.Add(Renglon("Id_Maquinaria"), Trim(Renglon("Serie")), Trim(Renglon("Marca")), Trim(Renglon("Modelo")), Trim(Renglon("TipoMaquinaria")))
         Next
+        If Grid.Rows.Count > 0 Then Grid.CurrentCell = Grid.Rows(0).Cells(0)
     End Sub
 
     Private Sub TxtFiltro_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtFiltro.TextChanged
@@ -49,7 +50,9 @@ Public Class frmSelMaquinaria
     End Sub
 
     Private Sub Grid_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
-        If e.RowIndex >= 0 Then CmdAceptar.PerformClick()
+        If e.RowIndex < 0 Then Exit Sub
+        Grid.CurrentCell = Grid.Rows(e.RowIndex).Cells(0)
+        CmdAceptar.PerformClick()
     End Sub
 
     Private Sub CmdCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancelar.Click
