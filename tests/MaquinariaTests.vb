@@ -30,10 +30,6 @@ Public Class MaquinariaTests
         End Using
     End Function
 
-    Private Shared Function Boton(ByVal Forma As Form, ByVal Nombre As String) As Button
-        Return CType(Forma.Controls.Find(Nombre, True)(0), Button)
-    End Function
-
     Private Shared Function Autoriza(ByVal Usuario As String, ByVal Password As String) As Action(Of Form)
         Return Sub(f As Form)
                    Dim s = CType(f, frmSupervisor)
@@ -47,7 +43,7 @@ Public Class MaquinariaTests
     Private Function Catalogo() As FrmMaquinaria
         Dim F = AbrirDesdeMenu(Of FrmMaquinaria)("Maquinaria")
         F.TxtSerieFiltro.Text = Serie
-        Boton(F, "CmdRefrescar").PerformClick()
+        Clic(F, "CmdRefrescar")
         If F.Grid.Rows.Count > 1 Then F.Grid.CurrentCell = F.Grid.Rows(0).Cells(0)
         Return F
     End Function
@@ -71,7 +67,7 @@ Public Class MaquinariaTests
         Assert.Equal(Color.Yellow, F.Grid.Rows(1).DefaultCellStyle.BackColor)
         Assert.Contains("(1) Registros Encontrados", F.Text)
         F.CboMarcaFiltro.Text = "CATERPILLAR"
-        Boton(F, "CmdRefrescar").PerformClick()
+        Clic(F, "CmdRefrescar")
         Assert.Equal(1, F.Grid.Rows.Count)
     End Sub
 
@@ -84,25 +80,25 @@ Public Class MaquinariaTests
                             s.Grid.CurrentCell = s.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ColId_Cliente").Value = "000002").Cells(0)
                             s.CmdAceptar.PerformClick()
                         End Sub, Action(Of Form)))
-        Boton(F, "cmdBuscaClienteFiltro").PerformClick()
+        Clic(F, "cmdBuscaClienteFiltro")
         Assert.Equal("000002", F.txtId_ClienteFiltro.Text)
         Assert.Equal("Agricola Beta", Trim(F.txtClienteFiltro.Text))
-        Boton(F, "CmdRefrescar").PerformClick()
+        Clic(F, "CmdRefrescar")
         Assert.Equal(1, F.Grid.Rows.Count)
         F.txtId_ClienteFiltro.Text = "000001"
-        Boton(F, "CmdRefrescar").PerformClick()
+        Clic(F, "CmdRefrescar")
         Assert.Equal(2, F.Grid.Rows.Count)
     End Sub
 
     <Fact>
     Public Sub AltaDeUnidadPropiaCreaSuArticulo()
         Dim F = Catalogo()
-        Boton(F, "CmdNuevo").PerformClick()
+        Clic(F, "CmdNuevo")
         F.chk_EsPropia.Checked = True
         Escoge(F, "TRACTOR", "JOHN DEERE", "6110J")
         F.TxtSerie.Text = Serie
         Responder("OK")
-        Boton(F, "CmdAceptar").PerformClick()
+        Clic(F, "CmdAceptar")
         Assert.Equal({"La Maquinaria  Ha Sido Dado De Alta Satisfactoriamente"}, Mensajes)
         Assert.Equal(1L, Escalar("SELECT count(*) FROM Maquinaria WHERE Serie = @p0 AND Id_Cliente = '000000' AND Es_Propia = 1 AND Articulo = @p1 AND Id_Modelo = 1", Serie, "M" & Serie))
         Assert.Equal("MAQ NUE TRACN 16 ACTIVO", Escalar("SELECT Division || ' ' || Depto || ' ' || Familia || ' ' || IVA || ' ' || Estatus FROM alm.Articulos WHERE Articulo = @p0", "M" & Serie))
@@ -112,17 +108,17 @@ Public Class MaquinariaTests
     <Fact>
     Public Sub AltaRechazaLosDatosQueFaltan()
         Dim F = Catalogo()
-        Boton(F, "CmdNuevo").PerformClick()
+        Clic(F, "CmdNuevo")
         F.TxtId_Cliente.Text = "000001"
         Escoge(F, "TRACTOR", "JOHN DEERE", "6110J")
         Responder("OK")
-        Boton(F, "CmdAceptar").PerformClick()
+        Clic(F, "CmdAceptar")
         Assert.Equal({"El numero de Serie de la Maquina es obligatorio , Verifica la informacion"}, Mensajes)
         F.chk_EsPropia.Checked = True
         Escoge(F, "TRACTOR", "NEW HOLLAND", "TS6000")
         F.TxtSerie.Text = Serie
         Responder("OK")
-        Boton(F, "CmdAceptar").PerformClick()
+        Clic(F, "CmdAceptar")
         Assert.Equal({"Debes seleccionar la familia de la estructura de almacen a la que corresponde el articulo que se generara"}, Mensajes)
         Assert.Equal(0L, Escalar("SELECT count(*) FROM Maquinaria WHERE Serie = @p0", Serie))
     End Sub
@@ -133,13 +129,13 @@ Public Class MaquinariaTests
         Escalar("INSERT INTO alm.Articulos (Articulo, Codigo, Division, Depto, Familia) VALUES (@p0, 1, 'MAQ', 'NUE', 'TRACN')", "M" & Serie)
         Dim F = Catalogo()
         Responder(Autoriza("SUPER", "super"))
-        Boton(F, "CmdModificar").PerformClick()
+        Clic(F, "CmdModificar")
         Assert.Equal(Serie, F.TxtSerie.Text)
         Assert.Contains("Modificar Maquinaria : " & Id & " ", F.Text)
         F.CboClasificacion.SelectedValue = 2
         F.TxtComentarios.Text = "Cambio de prueba"
         Responder("Yes", "OK")
-        Boton(F, "CmdAceptar").PerformClick()
+        Clic(F, "CmdAceptar")
         Assert.Equal({"Deseas Modificar La Maquinaria con ID: " & Id & " ?", "Los Datos se Actualizaron Satisfactoriamente "}, Mensajes)
         Assert.Equal("Cambio de prueba 2", Escalar("SELECT Comentarios || ' ' || Clasificacion FROM Maquinaria WHERE Id_Maquinaria = @p0", Id))
         Assert.Equal("MAQ USA TRACU", Escalar("SELECT Division || ' ' || Depto || ' ' || Familia FROM alm.Articulos WHERE Articulo = @p0", "M" & Serie))
@@ -149,13 +145,13 @@ Public Class MaquinariaTests
     Public Sub ConsultaLaUnidadSinEditarla()
         Dim Id = Alta("000001")
         Dim F = Catalogo()
-        Boton(F, "CmdConsultar").PerformClick()
+        Clic(F, "CmdConsultar")
         Assert.Same(F.TabDatos, F.SSTab.SelectedTab)
         Assert.Equal(CStr(Id), F.TxtId_Maquinaria.Text)
         Assert.Equal("Constructora Alfa", F.TxtNomCliente.Text)
         Assert.Equal("6110J", F.CboModelo.Text)
         Assert.False(F.TxtSerie.Enabled)
-        Boton(F, "CmdAceptar").PerformClick()
+        Clic(F, "CmdAceptar")
         Assert.Same(F.TabCatalogo, F.SSTab.SelectedTab)
     End Sub
 
@@ -164,7 +160,7 @@ Public Class MaquinariaTests
         Dim Id = Alta("000001")
         Dim F = Catalogo()
         Responder("Yes", Autoriza("SUPER", "super"), "OK")
-        Boton(F, "CmdEliminar").PerformClick()
+        Clic(F, "CmdEliminar")
         Assert.Equal(0, Escalar("SELECT Estatus FROM Maquinaria WHERE Id_Maquinaria = @p0", Id))
         Assert.Equal(1, F.Grid.Rows.Count)
     End Sub
@@ -174,7 +170,7 @@ Public Class MaquinariaTests
         Dim Id = Alta("000001")
         Dim F = Catalogo()
         Responder("Yes", Autoriza("ADMIN", "admin"), "OK")
-        Boton(F, "CmdEliminar").PerformClick()
+        Clic(F, "CmdEliminar")
         Assert.Contains("No Tienes Permiso de Realizar Esta Operacion ( Eliminar Registro ) ", Mensajes)
         Assert.Equal(1, Escalar("SELECT Estatus FROM Maquinaria WHERE Id_Maquinaria = @p0", Id))
     End Sub
@@ -188,7 +184,7 @@ Public Class MaquinariaTests
                             Visto = CType(v, FrmAntMaquinariaVenta).TxtId_maquinaria.Text
                             CType(v, FrmAntMaquinariaVenta).CmdCancelar.PerformClick()
                         End Sub, Action(Of Form)))
-        Boton(F, "CmdVenta").PerformClick()
+        Clic(F, "CmdVenta")
         Assert.Equal(CStr(Id), Visto)
     End Sub
 
@@ -209,7 +205,7 @@ Public Class MaquinariaTests
     <Fact>
     Public Sub UnidadPropiaYClasificacionCambianLosDatos()
         Dim F = Catalogo()
-        Boton(F, "CmdNuevo").PerformClick()
+        Clic(F, "CmdNuevo")
         F.chk_EsPropia.Checked = True
         Assert.Equal("000000", F.TxtId_Cliente.Text)
         Assert.Equal("Maquinaria del Norte (propia)", F.TxtNomCliente.Text)
@@ -226,21 +222,23 @@ Public Class MaquinariaTests
     <Fact>
     Public Sub CancelarYSalir()
         Dim F = Catalogo()
-        Boton(F, "CmdNuevo").PerformClick()
+        Clic(F, "CmdNuevo")
         Responder("OK")
-        Boton(F, "CmdCancela").PerformClick()
+        Clic(F, "CmdCancela")
         Assert.Equal({"Accion Cancelada"}, Mensajes)
         Assert.Same(F.TabCatalogo, F.SSTab.SelectedTab)
-        Assert.False(Boton(F, "CmdAceptar").Enabled)
-        Boton(F, "CmdSalir").PerformClick()
+        Assert.False(F.Controls.Find("CmdAceptar", True)(0).Enabled)
+        Clic(F, "CmdSalir")
         Assert.True(F.IsDisposed)
     End Sub
 
     ' The sale listing as the catalogue's Venta button opens it; Llenar runs on it while it is shown.
     Private Sub Venta(ByVal Llenar As Action(Of FrmAntMaquinariaVenta), ParamArray Mas() As Object)
         Dim F = Catalogo()
-        Responder({CType(Sub(v As Form) Llenar(CType(v, FrmAntMaquinariaVenta)), Action(Of Form))}.Concat(Mas).ToArray)
-        Boton(F, "CmdVenta").PerformClick()
+        Dim Orden As New List(Of Object) From {CType(Sub(v As Form) Llenar(CType(v, FrmAntMaquinariaVenta)), Action(Of Form))}
+        Orden.AddRange(Mas)
+        Responder(Orden.ToArray)
+        Clic(F, "CmdVenta")
     End Sub
 
     Private Shared Function Cuadro(ByVal V As FrmAntMaquinariaVenta, ByVal Nombre As String) As PictureBox
@@ -261,7 +259,7 @@ Public Class MaquinariaTests
                   v.CmdCancelar.PerformClick()
               End Sub, "OK")
         Assert.Equal({"La maquinaria se inserto exitosamente."}, Mensajes)
-        Assert.Equal("150000 PESOS 2020 1200 MONTERREY t f", Escalar("SELECT Precio || ' ' || Moneda || ' ' || Anio || ' ' || Horas || ' ' || Ubicacion || ' ' || (ImgFrontal IS NOT NULL) || ' ' || (ImgTrasera IS NOT NULL) FROM MaquinariaEnVenta WHERE Id_MaquinariaEnVta = @p0", Id))
+        Assert.Equal("150000 PESOS 2020 1200 MONTERREY true false", Escalar("SELECT Precio || ' ' || Moneda || ' ' || Anio || ' ' || Horas || ' ' || Ubicacion || ' ' || (ImgFrontal IS NOT NULL) || ' ' || (ImgTrasera IS NOT NULL) FROM MaquinariaEnVenta WHERE Id_MaquinariaEnVta = @p0", Id))
         Venta(Sub(v)
                   v.TxtPrecio.Text = "175000"
                   v.CmdInsertar.PerformClick()
@@ -291,11 +289,11 @@ Public Class MaquinariaTests
         Alta("000001")
         Dim Cargada As Boolean
         Venta(Sub(v)
-                  Boton(v, "btnbuscar4").PerformClick()
+                  Clic(v, "btnbuscar4")
                   Cargada = Cuadro(v, "PictureBox4").Image IsNot Nothing
                   v.CmdCancelar.PerformClick()
               End Sub, CType(Sub(d As Form)
-                                 d.Controls.Find("fileNameComboBox", True)(0).Text = Archivo
+                                 d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Archivo
                                  d.AcceptButton.PerformClick()
                              End Sub, Action(Of Form)))
         File.Delete(Archivo)
