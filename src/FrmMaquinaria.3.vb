@@ -92,7 +92,7 @@ Partial Public Class FrmMaquinaria
         End If
 
         If chk_EsPropia.Checked Then
-            If IIf(CboClasificacion.SelectedValue = 1, txtDivisionMnueva.Text & txtDeptoMnueva.Text & txtFamiliaMnueva.Text, txtDivisionMusada.Text & txtDeptoMusada.Text & txtFamiliaMusada.Text).Contains("X") Then
+            If InStr(IIf(CboClasificacion.SelectedValue = 1, txtDivisionMnueva.Text & txtDeptoMnueva.Text & txtFamiliaMnueva.Text, txtDivisionMusada.Text & txtDeptoMusada.Text & txtFamiliaMusada.Text), "X") > 0 Then
                 MsgBox("Reviza la Clasificacion de la Maquinaria para generar el articulo de Almacen [Division,Depto,Familia] , en el catalogo del modelo especificado", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Clasificacion del Modelo de la Maquina no Valido")
                 GoTo L1
             End If
