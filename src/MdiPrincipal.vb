@@ -14,6 +14,9 @@ Public Class MdiPrincipal
         Menu = New MenuStrip With {.Name = "Menu"}
         Menu.Items.Add("Movimientos de Maquinaria", Nothing, Sub() Abrir(New FrmMovimientosMaquinaria))
         Menu.Items.Add("Inspeccion Diaria", Nothing, Sub() Abrir(New FrmInspeccionDiaria))
+        Menu.Items.Add("Maquinaria", Nothing, Sub() Abrir(New FrmMaquinaria))
+        Menu.Items.Add("Relacion OC - Requisiciones", Nothing, Sub() Abrir(New FrmRel_OC_Requisicion))
+        Menu.Items.Add("Comisiones de Mecanicos", Nothing, Sub() Abrir(New frmComisionesMecanicosTaller))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)
