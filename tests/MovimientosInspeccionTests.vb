@@ -101,6 +101,7 @@ Public Class MovimientosInspeccionTests
         Assert.Equal(2, F.Grid.Rows.Count)
         Dim Fila = F.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ColMovimiento").Value = Captura)
         Assert.Equal("ACTUALIZAR", Fila.Cells("ColActualizar").Value)
+        F.CboMarcaFiltro.SelectedValue = Escalar("SELECT Id_Marca FROM Maquinaria WHERE Id_Maquinaria = @p0", IdMaq)
         F.CboEstatusConsulta.Text = "ACTUALIZADO"
         Clic(F, "cmdRefrescar")
         Assert.Equal(Actualizado, F.Grid.Rows.Cast(Of DataGridViewRow).Single.Cells("ColMovimiento").Value)
