@@ -112,7 +112,7 @@ Public Class FrmAsigHerramienta
             Cmd.Parameters.AddWithValue("@cantidad", CDbl(txtCantidad.Text))
             Cmd.Parameters.AddWithValue("@comentarios", Trim(txtComentarios.Text))
             Cmd.Parameters.AddWithValue("@usuario", Trim(Glb_Usuario))
-            Cmd.Parameters.AddWithValue("@id", Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells(0).Value.ToString)
+            Cmd.Parameters.AddWithValue("@id", Id_Registro)
             Cmd.ExecuteNonQuery()
 
             Actualizar = True
@@ -289,7 +289,7 @@ L0:
                     Existencias = traeExistenciaHerramienta(TxtArticulo.Text, txt_Id_Sucursal.Text)
                     txtExistencia.Text = Existencias(0)
                     txtDisponible.Text = Existencias(1)
-                    DpFecha.Text = Format(rs("fum"), "dd/MM/yyyy hh:mm:ss")
+                    DpFecha.Value = Format(rs("fum"), "dd/MM/yyyy hh:mm:ss")
 
                 End While
                 TraerDatos = True
@@ -451,7 +451,7 @@ L0:
             txtEmpleadoFiltro.Text = ""
             Exit Sub
         End If
-        If Len(TxtNomEmpleado.Text.Trim) > 0 Then
+        If Len(txtEmpleadoFiltro.Text.Trim) > 0 Then
             Exit Sub
         End If
         txtEmpleadoFiltro.Text = TraeEmpleado(Trim(txtId_EmpleadoFiltro.Text))

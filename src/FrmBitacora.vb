@@ -127,7 +127,7 @@ Public Class FrmBitacora
                 Sql = Sql & " , Subclasificacion = @Subclasificacion"
             End If
 
-            Sql = Sql & " , Fum= '" & Format(Date.Now, "yyyy/MM/dd hh:mm:ss") & "'   "
+            Sql = Sql & " , Fum= '" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "'   "
             Sql = Sql & "WHERE Id_registro=" & Id_Registro
 
             Dim Cmd As New SqlCommand(Sql, Glb_cnnServer)
@@ -378,7 +378,7 @@ L0:
             Sql = Sql & "@Servicio,"
             Sql = Sql & "@Codigo,"
             Sql = Sql & Glb_Id_Usuario & ","
-            Sql = Sql & "'" & Format(Date.Now, "yyyy/MM/dd hh:mm:ss") & "',"
+            Sql = Sql & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "',"
 
             If CmbPermisos.Visible = True Then
                 Sql = Sql & "@Subclasificacion,"
@@ -525,7 +525,7 @@ L0:
             Exit Sub
         End If
 
-        If Len(TxtNomEmpleado.Text.Trim) <= 0 Then
+        If Len(txtEmpleadoFiltro.Text.Trim) <= 0 Then
             txtEmpleadoFiltro.Text = TraeEmpleado(Trim(txtId_EmpleadoFiltro.Text))
         End If
     End Sub

@@ -12,6 +12,8 @@ Public Class MdiPrincipal
         WindowState = FormWindowState.Maximized
         CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
         Menu = New MenuStrip With {.Name = "Menu"}
+        Menu.Items.Add("Bitacora de Mecanicos", Nothing, Sub() Abrir(New FrmBitacora))
+        Menu.Items.Add("Asignacion de Herramienta", Nothing, Sub() Abrir(New FrmAsigHerramienta))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)
