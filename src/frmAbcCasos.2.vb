@@ -65,8 +65,7 @@ Partial Public Class frmAbcCasos
         FormateaGrid()
 
         Conexiones.CargaUsuarios(CboGenero, True, "id")
-        ' CBool turns a nonzero Glb_Id_Empresa into True and zero into False.
-        Conexiones.pubRellenarCboSucursales(CboSucursal, CBool(Glb_Id_Empresa), {Glb_GrupoUsuario, False, "sucursal"})
+        Conexiones.pubRellenarCboSucursales(CboSucursal, Glb_Id_Empresa, {Glb_GrupoUsuario, False, "sucursal"})
         Conexiones.CargaEmpleados(CboMecanicoResponsable, True, "", "Mecanico")
         ' The start date defaults to 30 days before today.
         DpFechaIni.Value = Format(DateAdd(DateInterval.Day, -30, Date.Today), "dd/MM/yyyy")

@@ -377,6 +377,7 @@ SalirTabla:
                 End If
             Loop
         End If
+        SqlLector.Close()
 
         Me.Cursor = Cursors.Default
 
@@ -417,7 +418,7 @@ SalirTabla:
         If SqlLector.HasRows Then
             Do While SqlLector.Read
                 Select Case Trim(SqlLector("Tipo"))
-                    Case "LLAMDA ENTRANTE"
+                    Case "LLAMADA ENTRANTE"
                         Imagen = ListaImagenes.Images(1)
                     Case "LLAMADA SALIENTE"
                         Imagen = ListaImagenes.Images(0)

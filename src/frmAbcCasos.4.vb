@@ -306,7 +306,7 @@ L8:
             Loop
 
         End If
-
+        dr.Close()
 
     End Sub
 
@@ -422,7 +422,7 @@ L8:
         Columna = Grid.CurrentCell.ColumnIndex
     End Sub
 
-    Private Sub TxtFolioCasoOrigen_LostFocus(sender As System.Object, e As System.EventArgs) Handles TxtFolioCaso.LostFocus
+    Private Sub TxtFolioCasoOrigen_LostFocus(sender As System.Object, e As System.EventArgs) Handles TxtFiltro.LostFocus
         If IsNumeric(TxtFiltro.Text) = False Then
             TxtFiltro.Text = ""
             Exit Sub

@@ -204,7 +204,7 @@ Err_Update:
 
     ''' <summary>
     ''' The case fields are copied into the comment form before it is shown. ShowDialog blocks, so
-    ''' the calls grid reloads only after that form closes.
+    ''' the comments grid reloads only after that form closes.
     ''' </summary>
     Private Sub BtnRegistraComentario_Click(sender As Object, e As EventArgs) Handles BtnRegistraComentario.Click
         frmRegistrarComentarioCaso.txtFolioCaso.Text = TxtFolioCaso.Text
@@ -217,7 +217,7 @@ Err_Update:
         frmRegistrarComentarioCaso.txtMaquinaria.Text = TxtId_Maquinaria2.Text
         frmRegistrarComentarioCaso.txtConceptoServicio.Text = TxtDescripcion.Text
         frmRegistrarComentarioCaso.ShowDialog()
-        RellenaGridLlamadas(TxtFolioCaso.Text)
+        RellenaGridComentarios(TxtFolioCaso.Text)
     End Sub
     Private Sub btnRptServicio_Click(sender As Object, e As EventArgs) Handles btnRptServicio.Click
         Dim frmVisorX As FrmReporte
@@ -399,7 +399,7 @@ MyErr:
         ' must still be on the opened case's row, and there is no error handler in this method.
         frmCerrarCasoCRM.txtId_Genera.Text = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("colId_Genero").Value
         frmCerrarCasoCRM.txtFolioCaso.Text = Trim(FolioCaso)
-        frmCerrarCasoCRM.txtIdCliente.Text = Trim(id_ClienteCaso)
+        frmCerrarCasoCRM.txtIdCliente.Text = Trim(TxtIdCliente.Text)
         frmCerrarCasoCRM.txtGeneraCaso.Text = txtGeneroCaso.Text
         ' Closing always proposes FINALIZADO as the new status.
         frmCerrarCasoCRM.txtNuevoEstatus.Text = "FINALIZADO"

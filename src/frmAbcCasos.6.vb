@@ -175,6 +175,7 @@ Partial Public Class frmAbcCasos
             Reporte_XYZ.WindowState = FormWindowState.Maximized
             Reporte_XYZ.Show()
         End If
+        lector2.Close()
         Cursor = Cursors.Default
     End Sub
 

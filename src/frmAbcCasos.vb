@@ -113,7 +113,7 @@ Partial Public Class frmAbcCasos
     ''' keeps its rows between calls unless they are cleared, and a report built from it twice
     ''' without clearing would show the first run's rows as well.
     ''' </summary>
-    Private dtTempRptServicio As dsAlmacen.dtMovtosTallerDataTable
+    Private dtTempRptServicio As New dsAlmacen.dtMovtosTallerDataTable
     ''' <summary>
     ''' This is declared as a plain DataRow, not the typed row of the report table. Code that uses
     ''' it reaches columns by name or index, so a misspelt column name fails only at run time. A row
@@ -125,5 +125,9 @@ Partial Public Class frmAbcCasos
     ''' Like the service table above, this stays Nothing until created and keeps any rows across
     ''' calls for as long as the form lives.
     ''' </summary>
-    Private dtTempRptCasosResumido As dsControlTaldedex.dtCasosServicioResumidoDataTable
+    Private dtTempRptCasosResumido As New dsControlTaldedex.dtCasosServicioResumidoDataTable
+
+    ' 2 = detail of an editable case, 3 = read-only case, 4 = Eliminar
+    Private AccionCasos As Integer
+    Private EstatusCaso As String
 End Class

@@ -207,7 +207,7 @@ ys:
         DpFechaCreacion.Value = Format(Date.Today, "dd/MM/yyyy")
         TxtIdCliente.Text = ""
         TxtNomCliente.Text = ""
-        CmbTipoCaso.Text = "CONSULTA"
+        CmbTipoCaso.Text = "INFORMACION"
         CmbEstatus.Text = "ACTIVO"
         CmbOrigen.Text = "TELEFONO"
         CmbPrioridad.Text = "NORMAL"
@@ -252,11 +252,15 @@ ys:
 
     End Sub
 
+    Private Sub ChkVence_CheckedChanged(sender As Object, e As EventArgs) Handles ChkVence.CheckedChanged
+        DpFechaVence.Enabled = ChkVence.Checked
+    End Sub
+
     Private Sub frmAltaCasos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Defaults are set before the branch and user combos are filled.
         Reset()
-        pubRellenarCboSucursales(CboSucursal, CBool(Glb_Id_Empresa), New String() {Glb_GrupoUsuario, False, 2})
+        pubRellenarCboSucursales(CboSucursal, Glb_Id_Empresa, New String() {Glb_GrupoUsuario, False, 2})
         pubRellenarCboUsuarios(CmbUsuarioAsignado, True)
 
     End Sub
