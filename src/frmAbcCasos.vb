@@ -109,7 +109,7 @@ Partial Public Class frmAbcCasos
     Private Id_GeneroCaso As Integer
 
     ''' <summary>
-    ''' This typed table is a form field, so it is Nothing until code creates it. Once created, it
+    ''' This typed table is a form field, created with the form. It
     ''' keeps its rows between calls unless they are cleared, and a report built from it twice
     ''' without clearing would show the first run's rows as well.
     ''' </summary>
@@ -122,7 +122,7 @@ Partial Public Class frmAbcCasos
     Private rowTemp As DataRow
 
     ''' <summary>
-    ''' Like the service table above, this stays Nothing until created and keeps any rows across
+    ''' Like the service table above, this is created with the form and keeps any rows across
     ''' calls for as long as the form lives.
     ''' </summary>
     Private dtTempRptCasosResumido As New dsControlTaldedex.dtCasosServicioResumidoDataTable
