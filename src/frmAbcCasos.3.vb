@@ -429,8 +429,7 @@ SalirTabla:
                                          Format(SqlLector("Fecha"), "dd/MM/yyyy"),
                                          Trim(SqlLector("Contacto")),
                                          Trim(SqlLector("Observaciones")),
-                                         Trim(SqlLector("Id_Usuario")),
-                                         Format(SqlLector("fum"), "dd/MM/yyyy hh:mm:ss"))
+                                         Trim(SqlLector("Id_Usuario")))
                 GridActividades.Rows(GridActividades.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightPink
                 iReg = iReg + 1
             Loop
@@ -483,8 +482,7 @@ SalirTabla:
                                          Imagen,
                                          Format(SqlLector("Fecha"), "dd/MM/yyyy"),
                                          Trim(SqlLector("Observacion")),
-                                         Trim(SqlLector("Id_Usuario")),
-                                         Format(SqlLector("fum"), "dd/MM/yyyy hh:mm:ss"))
+                                         Trim(SqlLector("Id_Usuario")))
                 GridComentarios.Rows(GridComentarios.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightPink
                 iReg = iReg + 1
             Loop

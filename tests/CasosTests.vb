@@ -58,6 +58,7 @@ Public Class CasosTests
 
     Private Function DetalleCaso(ByVal Caso As String) As frmAbcCasos
         Dim F = AbreCaso(Caso)
+        Responder()
         Manejar(F, "Grid_CellContentClick", New DataGridViewCellEventArgs(0, 0))
         Return F
     End Function
@@ -98,6 +99,7 @@ Public Class CasosTests
         Dim Caso = NuevoCaso("ACTIVO")
         Escalar("INSERT INTO Casos_Llamadas (Caso, Tipo, Id_Contacto, Observaciones, id_Usuario) VALUES (@p0, 'LLAMADA ENTRANTE', 1, 'reporta fuga', 'ADMIN')", CInt(Caso))
         Dim F = DetalleCaso(Caso)
+        Assert.Empty(Mensajes)
         Assert.Same(F.SSTab, F.TabDetalles.Parent)
         Assert.Equal(Caso, F.TxtFolioCaso.Text)
         Assert.Equal("Constructora Alfa", F.TxtNombreCliente.Text)
@@ -119,7 +121,7 @@ Public Class CasosTests
                                                Manejar(A, "cmdAceptar_Click")
                                            End Sub), "OK")
         F.CmdNuevo.PerformClick()
-        Assert.Contains("El Caso se Registro Correctamente", Mensajes)
+        Assert.Equal({"El Caso se Registro Correctamente"}, Mensajes)
         Assert.Equal("INFORMACION", Escalar("SELECT TipoCaso::text FROM Casos WHERE Descripcion = @p0", Marca & " alta"))
         Assert.Equal(Escalar("SELECT Id FROM Gob_Usuarios WHERE Usuario = 'ADMIN'"), Escalar("SELECT Genera FROM Casos WHERE Descripcion = @p0", Marca & " alta"))
     End Sub
@@ -213,19 +215,20 @@ Public Class CasosTests
     <Fact>
     Public Sub ComentarioFinalizaElServicio()
         Dim Caso = NuevoServicio()
-        frmRegistrarComentarioCaso.txtFolioCaso.Text = Caso
-        frmRegistrarComentarioCaso.lblMovimiento.Text = Movimiento
-        For Each Opcion In {frmRegistrarComentarioCaso.OptServicio, frmRegistrarComentarioCaso.OptDetenido, frmRegistrarComentarioCaso.OptCancelado, frmRegistrarComentarioCaso.OptPintura}
+        Dim D As New frmRegistrarComentarioCaso
+        D.txtFolioCaso.Text = Caso
+        D.lblMovimiento.Text = Movimiento
+        For Each Opcion In {D.OptServicio, D.OptDetenido, D.OptCancelado, D.OptPintura}
             Opcion.Visible = False
         Next
-        frmRegistrarComentarioCaso.OptFinalizado.Visible = True
-        frmRegistrarComentarioCaso.OptFinalizado.Checked = True
-        frmRegistrarComentarioCaso.CmbAsignar.Enabled = False
+        D.OptFinalizado.Visible = True
+        D.OptFinalizado.Checked = True
+        D.CmbAsignar.Enabled = False
         Responder(Dialogo(Of frmRegistrarComentarioCaso)(Sub(C)
                                                              C.TxtComentario.Text = "servicio terminado"
                                                              Manejar(C, "cmdAceptar_Click")
                                                          End Sub), "OK")
-        frmRegistrarComentarioCaso.ShowDialog()
+        D.ShowDialog()
         Assert.Equal("TERMINADO", Escalar("SELECT Estatus::text FROM RecepcionMaquinaria WHERE Movimiento = @p0", Movimiento))
         Assert.Equal(1L, Escalar("SELECT count(*) FROM Casos_Observaciones WHERE Caso = @p0", CInt(Caso)))
     End Sub
