@@ -41,8 +41,14 @@ Public Module Modales
         Dim Ventana = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not EnCurso.Contains(f))
         If Ventana Is Nothing Then Exit Sub
         EnCurso.Add(Ventana)
+        Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue, Nothing)
+        ' The answer runs from the window's message queue, not inside this tick: Mono fires no
+        ' tick while one runs, and an answer may open the next message box.
+        Ventana.BeginInvoke(New Action(Sub() Contesta(Ventana, Respuesta)))
+    End Sub
+
+    Private Sub Contesta(Ventana As Form, Respuesta As Object)
         Try
-            Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue, Nothing)
             Dim Botones = Ventana.Controls.OfType(Of Button).ToList
             If Ventana.GetType.FullName.EndsWith("MessageBoxForm") Then
                 Mensajes.Add(CStr(Ventana.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Ventana)))
@@ -65,7 +71,8 @@ Public Module Modales
     ''' </summary>
     Public Function AbrirPrincipal() As MdiPrincipal
         If Principal Is Nothing OrElse Principal.IsDisposed Then
-            Principal = New MdiPrincipal
+            ' the default instance, which the forms reach as MdiPrincipal
+            Principal = dalneZa.My.MyProject.Forms.MdiPrincipal
             Principal.Show()
             Application.DoEvents()
         End If
@@ -84,6 +91,13 @@ Public Module Modales
         Application.DoEvents()
         Return Mdi.MdiChildren.OfType(Of T).Last
     End Function
+
+    ''' <summary>
+    ''' Clicks the form's button of that name (also one the form keeps Private).
+    ''' </summary>
+    Public Sub Clic(forma As Form, boton As String)
+        CType(forma.Controls.Find(boton, True).First, Button).PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Runs the form's handler of that name, as a click, a key or a lost focus the test can't
