@@ -1,3 +1,5 @@
+Imports System.IO
+
 ''' <summary>
 ''' Issue 7: cases (frmAbcCasos, frmAltaCasos) with their call, comment and status dialogs. Every test
 ''' works on its own cases (Descripcion starting with Marca) and service rows, removed in Dispose.
@@ -23,8 +25,8 @@ Public Class CasosTests
                                        " VALUES (@p0, 'SERVICIO', 'FACTURABLE', 1, 'cambio de bomba', 1, 1, 1, 1, 1) RETURNING Folio", Movimiento)
         Escalar("INSERT INTO alm.Articulos (Articulo) VALUES (@p0)", Movimiento)
         Escalar("INSERT INTO PedidosTaller (Pedido, Movimiento, Tipo, Estatus) VALUES (@p0, @p0, 'REFACCIONES', 'ACTUALIZAD')", Movimiento)
-        Escalar("INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Estatus, Costo, PrecioVenta, ImporteCosto, ImportePrecioVenta, Pedida, Recibida)" &
-                " VALUES (@p0, 1, @p0, 'bomba hidraulica', 'ACTUALIZADO', 100, 150, 200, 300, 2, 2)", Movimiento)
+        Escalar("INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Factura, Cotizacion, Estatus, Costo, PrecioVenta, ImporteCosto, ImportePrecioVenta, Pedida, Recibida)" &
+                " VALUES (@p0, 1, @p0, 'bomba hidraulica', '', '', 'ACTUALIZADO', 100, 150, 200, 300, 2, 2)", Movimiento)
         Return NuevoCaso("ACTIVO", "SERVICIO TALLER", Movimiento, Folio)
     End Function
 
@@ -236,6 +238,7 @@ Public Class CasosTests
     <Fact>
     Public Sub ImprimeMovimientosDelServicio()
         Dim F = DetalleCaso(NuevoServicio())
+        Assert.Empty(Mensajes)
         Assert.Equal(Movimiento, F.txtServicio.Text)
         Assert.Equal("bomba hidraulica", F.GridArti.Rows(0).Cells("Descripcion").Value)
         Manejar(F, "btnRptServicio_Click")
@@ -269,5 +272,56 @@ Public Class CasosTests
         Dim F = AbrirDesdeMenu(Of frmAbcCasos)("Casos CRM")
         F.CmdSalir.PerformClick()
         Assert.True(F.IsDisposed)
+    End Sub
+    <Fact>
+    Public Sub ExportaLaListaAExcel()
+        Dim Caso = NuevoCaso("ACTIVO")
+        Dim F = AbreCaso(Caso)
+        Dim Antes = Now.AddSeconds(-1)
+        Responder("Yes")
+        Manejar(F, "btnExportarExcel_Click")
+        Dim Archivo = New DirectoryInfo(Excel.Application.Carpeta).GetFiles("*.xls").Where(Function(a) a.LastWriteTime >= Antes).OrderBy(Function(a) a.LastWriteTime).Last
+        Assert.StartsWith(Caso & vbTab, File.ReadAllLines(Archivo.FullName)(1))
+    End Sub
+
+    ''' <summary>
+    ''' The SMTP stand-in (stubs/Mail, built when missing) storing in Carpeta; waits while another run holds its port.
+    ''' </summary>
+    Private Function IniciaServidorCorreo(ByVal Carpeta As String) As Process
+        Dim Proyecto = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "Mail"))
+        Dim Exe = Path.Combine(Proyecto, "bin", "Debug", "net48", "ServidorCorreo.exe")
+        If Not File.Exists(Exe) Then Process.Start("dotnet", "build """ & Path.Combine(Proyecto, "Mail.vbproj") & """").WaitForExit()
+        For Intento = 1 To 30
+            Dim P = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ """ & Carpeta & """ 2525") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Dim Linea = P.StandardOutput.ReadLineAsync
+            If Linea.Wait(10000) AndAlso Linea.Result IsNot Nothing Then Return P
+            If Not P.HasExited Then P.Kill()
+            Threading.Thread.Sleep(1000)
+        Next
+        Throw New InvalidOperationException("El servidor de correo no pudo escuchar en 127.0.0.1:2525")
+    End Function
+
+    <Fact>
+    Public Sub AltaAvisaPorCorreoAlResponsable()
+        Dim Carpeta = Path.Combine(Path.GetTempPath, "correo-" & Marca.Substring(Marca.Length - 8))
+        Dim Servidor = IniciaServidorCorreo(Carpeta)
+        Try
+            Dim F = AbrirDesdeMenu(Of frmAbcCasos)("Casos CRM")
+            Responder(Dialogo(Of frmAltaCasos)(Sub(A)
+                                                   A.TxtIdCliente.Text = "000001"
+                                                   A.CmbUsuarioAsignado.SelectedValue = Escalar("SELECT Id FROM Gob_Usuarios WHERE Usuario = 'SUPER'")
+                                                   A.TxtDescripcion.Text = Marca & " correo"
+                                                   A.ChkEnviarCorreo.Checked = True
+                                                   Manejar(A, "cmdAceptar_Click")
+                                               End Sub), "OK", "OK")
+            F.CmdNuevo.PerformClick()
+            Assert.Equal({"El Caso se Registro Correctamente", "El Mail Con la Informacion del Nuevo Caso Asignado Se Envio Correctamente a : Supervisor del Taller"}, Mensajes)
+            Dim Correo = File.ReadAllText(Directory.GetFiles(Carpeta, "*.eml").Single)
+            Assert.Contains("super@taller.local", Correo)
+            Assert.Contains("admin@taller.local", Correo)
+        Finally
+            Servidor.Kill()
+            Directory.Delete(Carpeta, True)
+        End Try
     End Sub
 End Class
