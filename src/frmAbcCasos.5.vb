@@ -93,16 +93,20 @@ Err_Update:
     ''' <summary>
     ''' Setting a page's Parent to Nothing removes it from SSTab, so only one of the index and
     ''' detail pages is visible. 0 shows the index and calls Reset, 1 shows the details, and any
-    ''' other value changes nothing.
+    ''' other value changes nothing. The page put back is selected anew, as Mono leaves it hidden.
     ''' </summary>
     Public Sub ResetTABS(ByVal iOpc As Integer)
         If iOpc = 0 Then
             Me.TabIndice.Parent = Me.SSTab
             Me.TabDetalles.Parent = Nothing
+            Me.SSTab.SelectedIndex = -1
+            Me.SSTab.SelectedTab = Me.TabIndice
             Reset()
         ElseIf iOpc = 1 Then
             Me.TabDetalles.Parent = Me.SSTab
             Me.TabIndice.Parent = Nothing
+            Me.SSTab.SelectedIndex = -1
+            Me.SSTab.SelectedTab = Me.TabDetalles
         End If
     End Sub
     Private Sub chkTipoTodos_Click(sender As Object, e As EventArgs) Handles chkTipoTodos.Click

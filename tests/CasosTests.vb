@@ -102,14 +102,14 @@ Public Class CasosTests
         Escalar("INSERT INTO Casos_Llamadas (Caso, Tipo, Id_Contacto, Observaciones, id_Usuario) VALUES (@p0, 'LLAMADA ENTRANTE', 1, 'reporta fuga', 'ADMIN')", CInt(Caso))
         Dim F = DetalleCaso(Caso)
         Assert.Empty(Mensajes)
-        Assert.Same(F.SSTab, F.TabDetalles.Parent)
+        Assert.True(F.TabDetalles.Visible)
         Assert.Equal(Caso, F.TxtFolioCaso.Text)
         Assert.Equal("Constructora Alfa", F.TxtNombreCliente.Text)
         Assert.Equal("ACTIVO", F.lblEstatus.Text)
         Assert.Equal("Ing. Roberto Salinas", F.GridActividades.Rows(0).Cells("ColPrioridadActividad").Value)
         Assert.NotNull(F.GridActividades.Rows(0).Cells("ColTipoImagen").Value)
         Manejar(F, "cmdRegresar_Click")
-        Assert.Same(F.SSTab, F.TabIndice.Parent)
+        Assert.True(F.TabIndice.Visible)
         Assert.Equal("", F.TxtFolioCaso.Text)
     End Sub
 
