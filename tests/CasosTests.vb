@@ -27,6 +27,7 @@ Public Class CasosTests
         Escalar("INSERT INTO PedidosTaller (Pedido, Movimiento, Tipo, Estatus) VALUES (@p0, @p0, 'REFACCIONES', 'ACTUALIZAD')", Movimiento)
         Escalar("INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Factura, Cotizacion, Estatus, Costo, PrecioVenta, ImporteCosto, ImportePrecioVenta, Pedida, Recibida)" &
                 " VALUES (@p0, 1, @p0, 'bomba hidraulica', '', '', 'ACTUALIZADO', 100, 150, 200, 300, 2, 2)", Movimiento)
+        Escalar("INSERT INTO Bitacora (Id_Empleado, HrInicio, HrFin, Descripcion, Servicio, id_Usuario) SELECT 1, '08:00', '09:45', 'desmontaje', @p0, Id FROM Gob_Usuarios WHERE Usuario = 'ADMIN'", Movimiento)
         Return NuevoCaso("ACTIVO", "SERVICIO TALLER", Movimiento, Folio)
     End Function
 
@@ -36,6 +37,7 @@ Public Class CasosTests
         Next
         Escalar("DELETE FROM Casos WHERE Descripcion LIKE @p0", Marca & "%")
         If Movimiento <> "" Then
+            Escalar("DELETE FROM Bitacora WHERE Servicio = @p0", Movimiento)
             Escalar("DELETE FROM PedidosTallerDet WHERE Pedido = @p0", Movimiento)
             Escalar("DELETE FROM PedidosTaller WHERE Pedido = @p0", Movimiento)
             Escalar("DELETE FROM alm.Articulos WHERE Articulo = @p0", Movimiento)
@@ -241,6 +243,8 @@ Public Class CasosTests
         Assert.Empty(Mensajes)
         Assert.Equal(Movimiento, F.txtServicio.Text)
         Assert.Equal("bomba hidraulica", F.GridArti.Rows(0).Cells("Descripcion").Value)
+        Assert.Equal("desmontaje", F.GridMO.Rows(0).Cells("ColDescripcion").Value)
+        Assert.Equal(FormatNumber(1.75, 2), F.txtTotalHrs.Text)
         Manejar(F, "btnRptServicio_Click")
         Dim Reporte = Application.OpenForms.OfType(Of FrmReporte).Last
         Dim Renglones = CType(Reporte.Controls.Find("Grid", True)(0), DataGridView).Rows
