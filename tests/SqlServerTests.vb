@@ -105,6 +105,7 @@ Public Class SqlServerTests
         Assert.Equal(1L, Comando("SELECT count(*) FROM pruebas_sqlserver WHERE Nombre = @Nombre", "@Nombre", "pedro").ExecuteScalar)
         Assert.Equal(2L, Cuenta("RTrim(Ciudad) LIKE 'MONTE%'"))
         Assert.Equal(1L, Cuenta("RTrim(Nombre) NOT LIKE '%A%'"))
+        Assert.Equal(1L, Cuenta("Id LIKE '%3'"))
     End Sub
 
     <Fact>

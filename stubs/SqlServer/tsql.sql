@@ -74,3 +74,8 @@ CREATE OR REPLACE FUNCTION coalesce_vacio(x timestamp) RETURNS timestamp LANGUAG
 CREATE OR REPLACE FUNCTION coalesce_vacio(x date) RETURNS date LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '1900-01-01') $$;
 CREATE OR REPLACE FUNCTION coalesce_vacio(x time) RETURNS time LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '00:00') $$;
 CREATE OR REPLACE FUNCTION coalesce_vacio(x bytea) RETURNS bytea LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce(x, '') $$;
+
+-- LIKE (written ILIKE by TSql.vb) on a number: T-SQL compares the number's text.
+CREATE OR REPLACE FUNCTION numero_ilike(x integer, patron text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT x::text ILIKE patron';
+DROP OPERATOR IF EXISTS ~~* (integer, text);
+CREATE OPERATOR ~~* (LEFTARG = integer, RIGHTARG = text, FUNCTION = numero_ilike);
