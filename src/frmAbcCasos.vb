@@ -126,4 +126,8 @@ Partial Public Class frmAbcCasos
     ''' calls for as long as the form lives.
     ''' </summary>
     Private dtTempRptCasosResumido As New dsControlTaldedex.dtCasosServicioResumidoDataTable
+
+    ' 2 = detail of an editable case, 3 = read-only case, 4 = Eliminar
+    Private AccionCasos As Integer
+    Private EstatusCaso As String
 End Class
