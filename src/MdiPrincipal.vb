@@ -9,6 +9,7 @@ Public Class MdiPrincipal
     Public Sub New()
         IsMdiContainer = True
         Text = My.Application.Info.ProductName
+        Size = New Size(1024, 740)
         WindowState = FormWindowState.Maximized
         CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
         Menu = New MenuStrip With {.Name = "Menu"}
