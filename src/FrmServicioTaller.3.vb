@@ -220,13 +220,12 @@ Err_Renamed:
                   FormatNumber(iReader.Item("Iva"), 2), FormatNumber(iReader.Item("ImpIvacosto"), 2), FormatNumber(iReader.Item("ImpIvaPrecioVenta"), 2), _
                   FormatNumber(iReader.Item("SubtotalCosto"), 2), FormatNumber(iReader.Item("SubtotalPrecioVenta"), 2), _
                  FormatNumber(iReader.Item("Recibida"), 4), FormatNumber(iReader.Item("Pendiente"), 4), FormatNumber(iReader.Item("devuelta"), 4))
-                ' Cancelled or deleted items are drawn with white text.
+                ' Cancelled or deleted items are drawn in white on dark red.
                 If iReader.Item("Estatus").trim.ToString.ToUpper = "CANCELADO" Or iReader.Item("Estatus").trim.ToString.ToUpper = "ELIMINADO" Then
                     GridArti.Rows.Item((GridArti.Rows.Count - 1)).DefaultCellStyle.BackColor = Color.DarkRed
                     GridArti.Rows.Item((GridArti.Rows.Count - 1)).DefaultCellStyle.ForeColor = Color.White
-                End If
-                ' A zero ordered quantity marks the row in silver.
-                If CDec(iReader.Item("Pedida")) = 0 Then
+                    ' A zero ordered quantity marks the row in silver.
+                ElseIf CDec(iReader.Item("Pedida")) = 0 Then
                     GridArti.Rows.Item((GridArti.Rows.Count - 1)).DefaultCellStyle.BackColor = Color.Silver
                 Else
                     GridArti.Rows.Item((GridArti.Rows.Count - 1)).DefaultCellStyle.BackColor = Color.White
@@ -275,7 +274,7 @@ Err_Renamed:
                                 Trim(iReader.Item("Empleado")), iReader.Item("HrInicio"), iReader.Item("HrFin"), _
                                 iReader.Item("Horas"), iReader.Item("HorasFacturables"), Trim(iReader.Item("Descripcion")), _
                                 iReader.Item("PrecioVenta"), iReader.Item("ImportePrecioVenta"), iReader.Item("Iva"), iReader.Item("ImpIvaPrecioVenta"), _
-                                iReader.Item("SubtotalPrecioVenta"), Format(iReader.Item("fum"), "dd/MM/yyyy hh:mm:ss"), Trim(iReader.Item("Id_Usuario")), iReader.Item("Pedido"))
+                                iReader.Item("SubtotalPrecioVenta"), Format(iReader.Item("fum"), "dd/MM/yyyy HH:mm:ss"), Trim(iReader.Item("Id_Usuario")), iReader.Item("Pedido"))
 
             Loop
         End If

@@ -165,9 +165,8 @@ Partial Public Class FrmServicioTaller
         TabSelecionada = SSTab.SelectedTab.Name.Trim.ToUpper
 
         If TabSelecionada = "TABSERVICIOS" Then
-            ' MovimientoTaller must not be Nothing here, since Trim is called on it. A blank value
-            ' stops with a message.
-            If MovimientoTaller.Trim.Length <= 0 Then
+            ' A blank value, or none when no row was clicked yet, stops with a message.
+            If Trim(MovimientoTaller).Length <= 0 Then
                 MsgBox("No ahi ningun registro seleccionado, verifica la informacion", vbExclamation, "Reporte de Servicios")
                 Exit Sub
             End If

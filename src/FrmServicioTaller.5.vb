@@ -243,13 +243,10 @@ Partial Public Class FrmServicioTaller
                                           Rs!NumPedidos, Rs!CantidadArticulos, Rs!TotalHorasReales, Rs!TotalHorasFacturables, _
                                           FormatNumber(Rs!CostoNeto, 2), _
                                           FormatNumber(Rs!PrecioVentaNeto, 2), _
-                                          Rs!Estatus, Format(Rs!fum, "dd/MM/yyyy hh:mm:ss"), _
+                                          Rs!Estatus, Format(Rs!fum, "dd/MM/yyyy HH:mm:ss"), _
                                           Rs!Es_propia, _
                                           Rs!TipoCaso, _
                                           Rs!EstatusCaso)
-                If Trim(Rs!caso) = "0" Then
-                    GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(1).Style.BackColor = Color.DarkOrchid
-                End If
                 ' Billing colour comes from the article counts. None → LightGray; all invoiced →
                 ' LimeGreen; some pending and some invoiced → Orange; otherwise LightYellow.
                 ' Example: 5 total, 2 in quote, 3 invoiced, 0 pending gives LightYellow, not
@@ -303,11 +300,14 @@ Partial Public Class FrmServicioTaller
                 End Select
 
                 ' This runs after every other colouring in the loop, so the first four cells end
-                ' up white whatever the row colour is.
+                ' up white whatever the row colour is, except the mark of a service with no case.
                 GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(0).Style.BackColor = Color.White
                 GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(1).Style.BackColor = Color.White
                 GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(2).Style.BackColor = Color.White
                 GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(3).Style.BackColor = Color.White
+                If Trim(Rs!caso) = "0" Then
+                    GridServicios.Rows(GridServicios.Rows.Count - 1).Cells(1).Style.BackColor = Color.DarkOrchid
+                End If
                 Renglon += 1
 
 

@@ -145,7 +145,7 @@ Partial Public Class FrmServicioTaller
                         frmRegistrarComentarioCaso.txtIdCliente.Text = (GridServicios.Rows(iSelRow).Cells("ColIdCliente2").Value)
                         frmRegistrarComentarioCaso.TxtNombreCliente.Text = (GridServicios.Rows(iSelRow).Cells("ColNomCliente2").Value)
                         frmRegistrarComentarioCaso.txtNMecanicoR.Text = (GridServicios.Rows(iSelRow).Cells("ColMecanico").Value)
-                        frmRegistrarComentarioCaso.lblEstatusCaso.Text = (GridServicios.Rows(iSelRow).Cells("ColTipoCaso").Value)
+                        frmRegistrarComentarioCaso.lblEstatusCaso.Text = (GridServicios.Rows(iSelRow).Cells("ColEstatusCaso").Value)
                         frmRegistrarComentarioCaso.lblEstatusServicio.Text = EstatusServicio
                         frmRegistrarComentarioCaso.lblMovimiento.Text = (GridServicios.Rows(iSelRow).Cells("ColMovimiento").Value)
                         frmRegistrarComentarioCaso.txtMaquinaria.Text = sMaquinaria
@@ -203,7 +203,7 @@ Partial Public Class FrmServicioTaller
                 frmRegistrarLlamadaCaso.txtIdCliente.Text = (GridServicios.Rows(iSelRow).Cells("ColIdCliente2").Value)
                 frmRegistrarLlamadaCaso.TxtNombreCliente.Text = (GridServicios.Rows(iSelRow).Cells("ColNomCliente2").Value)
                 frmRegistrarLlamadaCaso.txtNMecanicoR.Text = (GridServicios.Rows(iSelRow).Cells("ColMecanico").Value)
-                frmRegistrarLlamadaCaso.lblEstatusCaso.Text = (GridServicios.Rows(iSelRow).Cells("ColTipoCaso").Value)
+                frmRegistrarLlamadaCaso.lblEstatusCaso.Text = (GridServicios.Rows(iSelRow).Cells("ColEstatusCaso").Value)
                 frmRegistrarLlamadaCaso.lblEstatusServicio.Text = EstatusServicio
                 frmRegistrarLlamadaCaso.lblMovimiento.Text = (GridServicios.Rows(iSelRow).Cells("ColMovimiento").Value)
                 frmRegistrarLlamadaCaso.txtMaquinaria.Text = sMaquinaria
@@ -224,7 +224,7 @@ Partial Public Class FrmServicioTaller
                 frmRegistrarComentarioCaso.txtIdCliente.Text = (GridServicios.Rows(iSelRow).Cells("ColIdCliente2").Value)
                 frmRegistrarComentarioCaso.TxtNombreCliente.Text = (GridServicios.Rows(iSelRow).Cells("ColNomCliente2").Value)
                 frmRegistrarComentarioCaso.txtNMecanicoR.Text = (GridServicios.Rows(iSelRow).Cells("ColMecanico").Value)
-                frmRegistrarComentarioCaso.lblEstatusCaso.Text = (GridServicios.Rows(iSelRow).Cells("ColTipoCaso").Value)
+                frmRegistrarComentarioCaso.lblEstatusCaso.Text = (GridServicios.Rows(iSelRow).Cells("ColEstatusCaso").Value)
                 frmRegistrarComentarioCaso.lblEstatusServicio.Text = EstatusServicio
                 frmRegistrarComentarioCaso.lblMovimiento.Text = (GridServicios.Rows(iSelRow).Cells("ColMovimiento").Value)
                 frmRegistrarComentarioCaso.txtMaquinaria.Text = sMaquinaria

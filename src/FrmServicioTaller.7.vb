@@ -29,7 +29,7 @@ Partial Public Class FrmServicioTaller
                 Case "TABPEDIDOS"
                     SSTab.SelectedTab = TabArticulos
                     DesActivaAcciones()
-                    ActivaOpciones()
+                    ActivaOpciones_1()
                     CmdSalir.Visible = False
                     CmdRegresar.Visible = True
                     Exit Sub
@@ -208,7 +208,7 @@ L1:
                 chk_EsPropia2.Checked = chk_EsPropia1.Checked
                 AccionPedidos = 1
                 DesActivaAcciones()
-                ActivaOpciones()
+                ActivaOpciones_1()
                 ActivaControles("NUEVO")
                 ' The controls and the tab are switched before the checks below run. Any Exit Sub
                 ' after this point leaves the form on the next tab in new-order mode.
@@ -331,7 +331,7 @@ L1:
                 chk_EsPropia2.Checked = chk_EsPropia1.Checked
                 AccionPedidos = 1
                 DesActivaAcciones()
-                ActivaOpciones()
+                ActivaOpciones_1()
                 ActivaControles("NUEVO")
                 Reset()
                 ResetTABS(1)
@@ -493,7 +493,7 @@ L1:
         End If
 
         EstatusServicio = DameEstatusServicioTaller(MovimientoTaller).ToUpper.Trim
-        EstatusCaso = DameEstatusCaso(MovimientoTaller).ToUpper.Trim
+        EstatusCaso = DameEstatusCaso(GridServicios.Rows(GridServicios.CurrentCell.RowIndex).Cells("ColidFolioCaso").Value).ToUpper.Trim
 
         ' Editing requires all three conditions: service status SERVICIO, case status ACTIVO, and
         ' not yet sent to invoicing. They are checked in that order and the first failure stops

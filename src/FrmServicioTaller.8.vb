@@ -430,6 +430,7 @@ ErrFunc:
         If TxtId_Cliente.Text.Trim.Length <= 0 Then
             MsgBox("Seleccione un Cliente ", vbOKOnly + vbInformation, "Atencion")
             TxtId_Cliente.Focus()
+            Exit Sub
         End If
         frmSelMaquinaria.TxtId_cliente.Text = TxtId_Cliente.Text
         frmSelMaquinaria.ShowDialog()
@@ -452,7 +453,7 @@ ErrFunc:
     ''' A lowercase key is written as its uppercase form over the current selection. Marking it
     ''' handled stops the original character from also being inserted.
     ''' </summary>
-    Private Sub TxtConcepto_R_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtConcepto_R_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtConcepto_R.KeyPress
         If Char.IsLower(e.KeyChar) Then
             'Convertir
             TxtConcepto_R.SelectedText = Char.ToUpper(e.KeyChar)
@@ -483,7 +484,7 @@ ErrFunc:
     Private Sub ActivaControlesMO()
         DpFecha.Enabled = True
         dtpHrInicio.Enabled = True
-        dtpHrInicio.Enabled = True
+        dtpHrFin.Enabled = True
         txtPrecioTotalHrs.Enabled = True
         txtHrsFacturables.Enabled = True
         TxtId_Empleado.Enabled = True
@@ -498,7 +499,7 @@ ErrFunc:
     Private Sub DesActivaControlesMO()
         DpFecha.Enabled = False
         dtpHrInicio.Enabled = False
-        dtpHrInicio.Enabled = False
+        dtpHrFin.Enabled = False
         txtPrecioTotalHrs.Enabled = False
         txtHrsFacturables.Enabled = False
         TxtId_Empleado.Enabled = False

@@ -327,7 +327,7 @@ ERR_VerificarMOenServicio:
     End Sub
 
     Private Sub dtpHrInicio_ValueChanged(sender As Object, e As EventArgs) Handles dtpHrInicio.ValueChanged
-        Dim hh As String = dtpHrInicio.Value.ToString("hh", System.Globalization.CultureInfo.CurrentCulture)
+        Dim hh As String = dtpHrInicio.Value.ToString("HH", System.Globalization.CultureInfo.CurrentCulture)
         Dim mm As String = dtpHrInicio.Value.ToString("mm", System.Globalization.CultureInfo.CurrentCulture)
         Me.Text = hh & ":" & mm
 
@@ -353,7 +353,7 @@ ERR_VerificarMOenServicio:
     End Sub
 
     Private Sub dtpHrFin_ValueChanged(sender As Object, e As EventArgs) Handles dtpHrFin.ValueChanged
-        Dim hh As String = dtpHrFin.Value.ToString("hh", System.Globalization.CultureInfo.CurrentCulture)
+        Dim hh As String = dtpHrFin.Value.ToString("HH", System.Globalization.CultureInfo.CurrentCulture)
         Dim mm As String = dtpHrFin.Value.ToString("mm", System.Globalization.CultureInfo.CurrentCulture)
         Me.Text = hh & ":" & mm
 

@@ -19,9 +19,14 @@ Partial Public Class FrmServicioTaller
 #End Region
 
 #Region "  Variables  "
-
-
-
+    ' The reception's movement, read by TraerDatos and saved by Actualizar.
+    Private sMovimiento As String
+    ' The mode FrmPedidoArticulosTaller is opened in (1 add, 2 modify, 3 view, 4 remove); the
+    ' dialog reads it as FrmServicioTaller.AccionArticulosPedidoSDet.
+    Friend Shared AccionArticulosPedidoSDet As Integer
+    ' Set by ActualizaPedido so BtnActualiza refreshes only the updated row.
+    Private EstatusPedidoNew As String
+    Private RefrescaEstatusPedidoNew As Boolean
 #End Region
 
     ''' <summary>
