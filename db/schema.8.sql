@@ -95,13 +95,29 @@ ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Recibida numeric(12,4) NOT
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Pendiente numeric(12,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Devuelta numeric(12,4) NOT NULL DEFAULT 0;
 
--- labour lines of a service's MO order (issue 10's table; the service list only counts them)
+-- labour lines of a service's MO order (issue 10's table, with its types; the services count them)
 CREATE TABLE IF NOT EXISTS PedidosTallerMO (
     Pedido citext NOT NULL,
     Renglon integer NOT NULL,
     PRIMARY KEY (Pedido, Renglon)
 );
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Fecha date NOT NULL DEFAULT CURRENT_DATE;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Clasificacion citext;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Tipo citext;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS HrInicio citext NOT NULL DEFAULT '00:00';
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS HrFin citext NOT NULL DEFAULT '00:00';
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Horas numeric(10,2) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS HorasFacturables numeric(10,2) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS PrecioVenta numeric(14,2) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS ImportePrecioVenta numeric(14,2) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Iva numeric(6,2) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS ImpIvaPrecioVenta numeric(14,2) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS SubtotalPrecioVenta numeric(14,2) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'Activo';
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
+ALTER TABLE PedidosTallerMO ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 -- the machine inspection checklists (issue 6's tables) and the columns FrmInspeccionMaquinaria shows
 CREATE TABLE IF NOT EXISTS Folios_InspeccionMAQ (

@@ -5,9 +5,6 @@ Partial Public Class FrmServicioTaller
 
 #Region " Form Load "
     Private Sub FrmServicioTaller_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        dtTempPedidosAlmacen = New dsAlmacen.dtPedidosAlmacenDataTable
-        dtTempRptServicio = New dsTaller.dtMovtosTallerDataTable
-
         ' The filter lists get True (first item with value 0, no filter) and the capture lists
         ' False, as in the sibling forms.
         CargaEmpresas(CboEmpresa, False)
