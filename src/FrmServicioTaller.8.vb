@@ -62,14 +62,15 @@ Partial Public Class FrmServicioTaller
                 sMovimiento = Trim(RsTmp!Movimiento)
                 CboTaller.Text = Trim(RsTmp!sucursal_taller)
                 ' SelectedValue is set after Text, so a bound item with that value replaces the
-                ' text just written.
-                CboTaller.SelectedValue = Trim(RsTmp!id_Taller)
+                ' text just written. The id is given as the number it is: the combos' values are
+                ' numbers, and Mono's ComboBox does not match the text "5" with the value 5.
+                CboTaller.SelectedValue = RsTmp!id_Taller
                 CboSucursalProveedor.Text = Trim(RsTmp!sucursal_proveedor)
-                CboSucursalProveedor.SelectedValue = Trim(RsTmp!id_Proveedor)
+                CboSucursalProveedor.SelectedValue = RsTmp!id_Proveedor
                 dpEntrega.Value = Format(RsTmp!FechaCompromiso, "dd/MM/yyyy")
-                CboMecanico_R.SelectedValue = Trim(RsTmp!id_Empleado)
+                CboMecanico_R.SelectedValue = RsTmp!id_Empleado
 
-                CboRecibio.SelectedValue = Trim(RsTmp!Id_usuario_Recibio)
+                CboRecibio.SelectedValue = RsTmp!Id_usuario_Recibio
                 CboRecibio.Text = Trim(RsTmp!NombreUsuario)
 
 
