@@ -102,8 +102,8 @@ Partial Public Class FrmServicioTaller
         txtHorasServicio.Text = ""
         If CboTaller.Items.Count > 0 Then CboTaller.SelectedIndex = 0
         If CboSucursalProveedor.Items.Count > 0 Then CboSucursalProveedor.SelectedIndex = 0
-        CboTipoServicio.SelectedIndex = -1
-        CboClasificacionServ.SelectedIndex = -1
+        CboTipoServicio.Text = ""
+        CboClasificacionServ.Text = ""
         CboRecibio.SelectedIndex = -1
         CboMecanico_R.SelectedIndex = -1
         DpFechaRec.Value = Date.Now
