@@ -9,10 +9,19 @@ Public Class MdiPrincipal
     Public Sub New()
         IsMdiContainer = True
         Text = My.Application.Info.ProductName
+        Size = New Size(1024, 740)
         WindowState = FormWindowState.Maximized
         CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
         Menu = New MenuStrip With {.Name = "Menu"}
         Menu.Items.Add("Servicios de Taller", Nothing, Sub() Abrir(New FrmServicioTaller))
+        Menu.Items.Add("Movimientos de Maquinaria", Nothing, Sub() Abrir(New FrmMovimientosMaquinaria))
+        Menu.Items.Add("Inspeccion Diaria", Nothing, Sub() Abrir(New FrmInspeccionDiaria))
+        Menu.Items.Add("Bitacora de Mecanicos", Nothing, Sub() Abrir(New FrmBitacora))
+        Menu.Items.Add("Asignacion de Herramienta", Nothing, Sub() Abrir(New FrmAsigHerramienta))
+        Menu.Items.Add("Casos CRM", Nothing, Sub() Abrir(New frmAbcCasos))
+        Menu.Items.Add("Maquinaria", Nothing, Sub() Abrir(New FrmMaquinaria))
+        Menu.Items.Add("Relacion OC - Requisiciones", Nothing, Sub() Abrir(New FrmRel_OC_Requisicion))
+        Menu.Items.Add("Comisiones de Mecanicos", Nothing, Sub() Abrir(New frmComisionesMecanicosTaller))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)

@@ -377,6 +377,7 @@ SalirTabla:
                 End If
             Loop
         End If
+        SqlLector.Close()
 
         Me.Cursor = Cursors.Default
 
@@ -417,7 +418,7 @@ SalirTabla:
         If SqlLector.HasRows Then
             Do While SqlLector.Read
                 Select Case Trim(SqlLector("Tipo"))
-                    Case "LLAMDA ENTRANTE"
+                    Case "LLAMADA ENTRANTE"
                         Imagen = ListaImagenes.Images(1)
                     Case "LLAMADA SALIENTE"
                         Imagen = ListaImagenes.Images(0)
@@ -428,8 +429,7 @@ SalirTabla:
                                          Format(SqlLector("Fecha"), "dd/MM/yyyy"),
                                          Trim(SqlLector("Contacto")),
                                          Trim(SqlLector("Observaciones")),
-                                         Trim(SqlLector("Id_Usuario")),
-                                         Format(SqlLector("fum"), "dd/MM/yyyy hh:mm:ss"))
+                                         Trim(SqlLector("Id_Usuario")))
                 GridActividades.Rows(GridActividades.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightPink
                 iReg = iReg + 1
             Loop
@@ -482,8 +482,7 @@ SalirTabla:
                                          Imagen,
                                          Format(SqlLector("Fecha"), "dd/MM/yyyy"),
                                          Trim(SqlLector("Observacion")),
-                                         Trim(SqlLector("Id_Usuario")),
-                                         Format(SqlLector("fum"), "dd/MM/yyyy hh:mm:ss"))
+                                         Trim(SqlLector("Id_Usuario")))
                 GridComentarios.Rows(GridComentarios.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightPink
                 iReg = iReg + 1
             Loop
