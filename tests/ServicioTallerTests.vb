@@ -92,6 +92,24 @@ Public Class ServicioTallerTests
         Assert.Contains(Forma.GridServicios.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColMovimiento").Value) = SinCheckList)
         Assert.All(Forma.GridServicios.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal("GARANTIA", r.Cells("ColTipoServicio").Value))
         Assert.Contains("(" & Forma.GridServicios.Rows.Count & ") Registros Encontrados", Forma.Text)
+        Forma.chk_SeGarantia.Checked = False
+        Forma.chk_SeFacturable.Checked = True
+        Forma.TxtSerieFiltro.Text = "416-0081"
+        Forma.txtMovFiltro.Text = "0081"
+        Clic(Forma, "CmdRefrescar")
+        Assert.Equal({Servicio}, Forma.GridServicios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ColMovimiento").Value)))
+        Forma.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ListaSoloLaMaquinariaPropiaDelMecanico()
+        Dim Forma = Abrir()
+        Forma.chk_EsPropiaFiltro.Checked = True
+        Forma.CboMecanico.SelectedValue = 2
+        Responder()
+        Clic(Forma, "CmdRefrescar")
+        Assert.Empty(Mensajes)
+        Assert.Equal({SinCheckList}, Forma.GridServicios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ColMovimiento").Value)))
         Forma.Close()
     End Sub
 
@@ -263,6 +281,29 @@ Public Class ServicioTallerTests
         ClicCelda(Forma, Servicio, "ColCheckList")
         Assert.Equal("Servicio Taller " & Servicio & " Caso 81|LUIS SOTO|LUCES,MOTOR,SISTEMA HIDRAULICO|False", Datos)
         Forma.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GuardaElCheckListCuandoNoEsSoloConsulta()
+        Dim Forma As New FrmInspeccionMaquinaria
+        Forma.txtSerie.Text = "IM"
+        Forma.txtFolio.Text = "83"
+        Forma.TxtId_Maquinaria.Text = "83"
+        Forma.txtAccion.Text = "2"
+        Try
+            Responder(CType(Sub(f As Form)
+                                Dim d = CType(f, FrmInspeccionMaquinaria)
+                                d.lstPuntos.SetItemChecked(d.lstPuntos.Items.IndexOf("FRENOS"), True)
+                                d.txtObservaciones.Text = "BALATAS GASTADAS"
+                                Clic(d, "CmdAceptar")
+                            End Sub, Action(Of Form)), "OK")
+            Forma.ShowDialog()
+            Assert.Equal({"El Check List de Inspeccion IM-83 se Guardo Correctamente"}, Mensajes)
+            Assert.Equal("LLANTAS / ORUGAS|LUCES|FRENOS|BALATAS GASTADAS", Escalar("SELECT Puntos || '|' || Observaciones FROM InspeccionMaq WHERE Serie = 'IM' AND Folio = 83"))
+        Finally
+            Escalar("UPDATE InspeccionMaq SET Puntos = 'LUCES|LLANTAS / ORUGAS', Observaciones = '', Movimiento = NULL, Tipo = NULL WHERE Serie = 'IM' AND Folio = 83")
+            Forma.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
