@@ -10,20 +10,11 @@ Public Class ServicioTallerTests
     Private Const SinCheckList As String = "ST0100000082"
 
     ''' <summary>
-    ''' The form as the program opens it: from the menu of the main window, the default instance
-    ''' the program starts (the form reads the company from MdiPrincipal.CboEmpresas).
+    ''' The form as the program opens it, from the main window's menu.
     ''' </summary>
     Private Function Abrir() As FrmServicioTaller
-        Dim Mdi = dalneZa.My.MyProject.Forms.MdiPrincipal
-        If Not Mdi.Visible Then Mdi.Show()
-        Application.DoEvents()
-        For Each Hija In Mdi.MdiChildren.OfType(Of FrmServicioTaller).ToList
-            Hija.Close()
-        Next
         Supervisor = "NO"
-        Mdi.Menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Servicios de Taller").PerformClick()
-        Application.DoEvents()
-        Return Mdi.MdiChildren.OfType(Of FrmServicioTaller).Last
+        Return AbrirDesdeMenu(Of FrmServicioTaller)("Servicios de Taller")
     End Function
 
     ''' <summary>
@@ -36,11 +27,6 @@ Public Class ServicioTallerTests
         Assert.Empty(Mensajes)
         Return Forma
     End Function
-
-    Private Sub Clic(forma As Form, boton As String)
-        CType(forma.Controls.Find(boton, True).First, Button).PerformClick()
-        Application.DoEvents()
-    End Sub
 
     ''' <summary>
     ''' A mouse click on a cell of the service's row: CellClick, then CellContentClick.
