@@ -62,14 +62,15 @@ Partial Public Class FrmServicioTaller
                 sMovimiento = Trim(RsTmp!Movimiento)
                 CboTaller.Text = Trim(RsTmp!sucursal_taller)
                 ' SelectedValue is set after Text, so a bound item with that value replaces the
-                ' text just written.
-                CboTaller.SelectedValue = Trim(RsTmp!id_Taller)
+                ' text just written. The id is given as the number it is: the combos' values are
+                ' numbers, and Mono's ComboBox does not match the text "5" with the value 5.
+                CboTaller.SelectedValue = RsTmp!id_Taller
                 CboSucursalProveedor.Text = Trim(RsTmp!sucursal_proveedor)
-                CboSucursalProveedor.SelectedValue = Trim(RsTmp!id_Proveedor)
+                CboSucursalProveedor.SelectedValue = RsTmp!id_Proveedor
                 dpEntrega.Value = Format(RsTmp!FechaCompromiso, "dd/MM/yyyy")
-                CboMecanico_R.SelectedValue = Trim(RsTmp!id_Empleado)
+                CboMecanico_R.SelectedValue = RsTmp!id_Empleado
 
-                CboRecibio.SelectedValue = Trim(RsTmp!Id_usuario_Recibio)
+                CboRecibio.SelectedValue = RsTmp!Id_usuario_Recibio
                 CboRecibio.Text = Trim(RsTmp!NombreUsuario)
 
 
@@ -430,6 +431,7 @@ ErrFunc:
         If TxtId_Cliente.Text.Trim.Length <= 0 Then
             MsgBox("Seleccione un Cliente ", vbOKOnly + vbInformation, "Atencion")
             TxtId_Cliente.Focus()
+            Exit Sub
         End If
         frmSelMaquinaria.TxtId_cliente.Text = TxtId_Cliente.Text
         frmSelMaquinaria.ShowDialog()
@@ -452,7 +454,7 @@ ErrFunc:
     ''' A lowercase key is written as its uppercase form over the current selection. Marking it
     ''' handled stops the original character from also being inserted.
     ''' </summary>
-    Private Sub TxtConcepto_R_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtConcepto_R_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtConcepto_R.KeyPress
         If Char.IsLower(e.KeyChar) Then
             'Convertir
             TxtConcepto_R.SelectedText = Char.ToUpper(e.KeyChar)
@@ -483,7 +485,7 @@ ErrFunc:
     Private Sub ActivaControlesMO()
         DpFecha.Enabled = True
         dtpHrInicio.Enabled = True
-        dtpHrInicio.Enabled = True
+        dtpHrFin.Enabled = True
         txtPrecioTotalHrs.Enabled = True
         txtHrsFacturables.Enabled = True
         TxtId_Empleado.Enabled = True
@@ -498,7 +500,7 @@ ErrFunc:
     Private Sub DesActivaControlesMO()
         DpFecha.Enabled = False
         dtpHrInicio.Enabled = False
-        dtpHrInicio.Enabled = False
+        dtpHrFin.Enabled = False
         txtPrecioTotalHrs.Enabled = False
         txtHrsFacturables.Enabled = False
         TxtId_Empleado.Enabled = False

@@ -13,6 +13,7 @@ Public Class MdiPrincipal
         WindowState = FormWindowState.Maximized
         CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
         Menu = New MenuStrip With {.Name = "Menu"}
+        Menu.Items.Add("Servicios de Taller", Nothing, Sub() Abrir(New FrmServicioTaller))
         Menu.Items.Add("Movimientos de Maquinaria", Nothing, Sub() Abrir(New FrmMovimientosMaquinaria))
         Menu.Items.Add("Inspeccion Diaria", Nothing, Sub() Abrir(New FrmInspeccionDiaria))
         Menu.Items.Add("Bitacora de Mecanicos", Nothing, Sub() Abrir(New FrmBitacora))
