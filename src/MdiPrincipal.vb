@@ -12,6 +12,7 @@ Public Class MdiPrincipal
         WindowState = FormWindowState.Maximized
         CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
         Menu = New MenuStrip With {.Name = "Menu"}
+        Menu.Items.Add("Ordenes de Servicio", Nothing, Sub() Abrir(New frmOrdenServicio))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)

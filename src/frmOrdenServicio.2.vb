@@ -38,9 +38,9 @@ Partial Public Class frmOrdenServicio
             dtDetallePedidoMO.Columns.Add("HorasFacturables", Type.GetType("System.Decimal"))
             dtDetallePedidoMO.Columns.Add("Descripcion", Type.GetType("System.String"))
             dtDetallePedidoMO.Columns.Add("PrecioVenta", Type.GetType("System.String"))
-            dtDetallePedidoMO.Columns.Add("ImportePrecioVenta", Type.GetType("System.Int32"))
+            dtDetallePedidoMO.Columns.Add("ImportePrecioVenta", Type.GetType("System.Decimal"))
             dtDetallePedidoMO.Columns.Add("Iva", Type.GetType("System.String"))
-            dtDetallePedidoMO.Columns.Add("ImpIvaPrecioVenta", Type.GetType("System.Int32"))
+            dtDetallePedidoMO.Columns.Add("ImpIvaPrecioVenta", Type.GetType("System.Decimal"))
             dtDetallePedidoMO.Columns.Add("SubtotalPrecioVenta", Type.GetType("System.String"))
             dtDetallePedidoMO.Columns.Add("Pedido", Type.GetType("System.String"))
             dtDetallePedidoMO.Columns.Add("fum", Type.GetType("System.DateTime"))
@@ -61,6 +61,17 @@ Partial Public Class frmOrdenServicio
         lblAsuntoCaso.Text = ""
         lblServicioTaller.Text = ""
         lblTipoDocto.Text = ""
+        TxtId_Empleado.Text = ""
+        TxtNomEmpleado.Text = ""
+        lblCliente.Text = ""
+        lblPedidoMO.Text = ""
+        TxtId_Maquinaria.Text = ""
+        TxtMarca.Text = ""
+        TxtModelo.Text = ""
+        TxtTipoMaquinaria.Text = ""
+        txtSucursal.Text = ""
+        txtTaller.Text = ""
+        GridMO.Rows.Clear()
         ' Rows.Clear removes the lines but keeps the columns created by CrearDtDetalleArticulos.
         dtDetallePedidoMO.Rows.Clear()
         TxtTotRenglones.Text = 0
@@ -283,9 +294,14 @@ Partial Public Class frmOrdenServicio
                 Cadena &= " And s.Tipo= '" & Replace(CboClasificacionFiltro.Text, "'", "''") & "'"
             End If
 
-            ' Both ends of the range are inclusive.
-            Cadena &= " AND s.fECHA >='" & Conexiones.Pub_FechayHora_Str(Me.DpFechaIni.Value, 1) & "' " _
-                    & " AND s.fECHA <='" & Conexiones.Pub_FechayHora_Str(Me.DpFechaFin.Value, 2) & "'"
+            ' FrmServicioTaller opens this form for one service (CboFiltrar/TxtFiltro): its orders
+            ' are listed whatever their date. Otherwise both ends of the range are inclusive.
+            If UCase(Trim(CboFiltrar.Text)) = "SERVICIO TALLER" And Len(Trim(TxtFiltro.Text)) > 0 Then
+                Cadena &= " And S.MovimientoTaller = @Filtro"
+            Else
+                Cadena &= " AND s.fECHA >='" & Conexiones.Pub_FechayHora_Str(Me.DpFechaIni.Value, 1) & "' " _
+                        & " AND s.fECHA <='" & Conexiones.Pub_FechayHora_Str(Me.DpFechaFin.Value, 2) & "'"
+            End If
 
             Cadena &= " Order By S.Fecha Asc"
 

@@ -9,6 +9,7 @@ Partial Public Class frmOrdenServicio
         sSql2 = EstableceSql(1)
 
         Dim cmd2 As New SqlCommand(sSql2, Glb_cnnServer)
+        cmd2.Parameters.AddWithValue("@Filtro", Trim(TxtFiltro.Text))
         Dim dr2 As SqlDataReader
         dr2 = cmd2.ExecuteReader
 

@@ -87,6 +87,7 @@ Partial Public Class frmOrdenServicio
                 ' also counts as success.
                 If Val(sValores(1)) = 0 Then
                     txtMovimiento.Text = sValores(0)
+                    lblPedidoMO.Text = DameValorOrdenServicio(txtMovimiento.Text, "PedidoTaller")
                     MsgBox("La Orden de Servicio " & Trim(txtMovimiento.Text) & "   Ha Sido Generada Correctamente", MsgBoxStyle.Information, "Ordenes de Servcio")
                     Me.Cursor = Cursors.Default
 
@@ -212,10 +213,11 @@ Err:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error " & Err.Number.ToString)
     End Sub
     ''' <summary>
-    ''' Both totals are formatted with no decimal places.
+    ''' The line count with no decimal places, the real and billable hours with two.
     ''' </summary>
     Sub TotalesOrdenes()
-        Txt_E_TotHorasR.Text = FormatNumber(dtDetallePedidoMO.Compute("count(codigoArticulo)", ""), 0)
+        Txt_E_TotHorasR.Text = FormatNumber(IIf(dtDetallePedidoMO.Rows.Count > 0, dtDetallePedidoMO.Compute("sum(Horas)", ""), 0), 2)
+        Txt_E_TotHorasFact.Text = FormatNumber(IIf(dtDetallePedidoMO.Rows.Count > 0, dtDetallePedidoMO.Compute("sum(HorasFacturables)", ""), 0), 2)
         TxtTotRenglones.Text = FormatNumber(dtDetallePedidoMO.Rows.Count, 0)
 
     End Sub
@@ -493,7 +495,7 @@ Err:
             lblCaso.Text = ""
             lblAsuntoCaso.Text = ""
             Me.lblServicioTaller.Text = ""
-            sPedidoTallerMO = ""
+            Me.lblPedidoMO.Text = ""
         Else
             lblCaso.Text = nCasoServicio
             lblAsuntoCaso.Text = sAsuntoCasoServicio
@@ -623,13 +625,13 @@ Err:
     End Sub
 
     ''' <summary>
-    ''' The case panel is shown when no type is chosen or the type is LIMPIEZA or CAPACITACION, and
-    ''' hidden for every other type.
+    ''' The case panel is shown when no type is chosen or the type is LIMPIEZA, CAPACITACION or
+    ''' TRASLADOS (the types saved without a case), and hidden for every other type.
     ''' </summary>
     Private Sub cboTipoOS_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTipoOS.SelectedIndexChanged
 
         If Len(Trim(cboTipoOS.Text)) > 0 Then
-            If UCase(Trim(cboTipoOS.Text)) = "LIMPIEZA" Or UCase(Trim(cboTipoOS.Text)) = "CAPACITACION" Then
+            If UCase(Trim(cboTipoOS.Text)) = "LIMPIEZA" Or UCase(Trim(cboTipoOS.Text)) = "CAPACITACION" Or UCase(Trim(cboTipoOS.Text)) = "TRASLADOS" Then
                 PnlCaso.Visible = True
             Else
                 PnlCaso.Visible = False

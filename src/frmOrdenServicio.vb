@@ -48,11 +48,11 @@ Partial Public Class frmOrdenServicio
     ''' This is a plain DataTable, so its columns are read by name or index without type checks,
     ''' unlike the typed table below.
     ''' </summary>
-    Dim dtDetallePedidoMO As DataTable
+    Dim dtDetallePedidoMO As New DataTable
     ''' <summary>
     ''' The typed table from dsTaller exposes its columns as typed properties of its rows.
     ''' </summary>
-    Dim dtOrdenServicio As dsTaller.dtOrdenServicioDataTable
+    Dim dtOrdenServicio As New dsTaller.dtOrdenServicioDataTable
     ''' <summary>
     ''' A DataRow belongs to the table that created it and cannot be added to a different table.
     ''' </summary>
