@@ -19,7 +19,7 @@ Partial Public Class frmOrdenServicio
         GridMO.Columns.Item("ColIva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridMO.Columns.Item("ColImpuesto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridMO.Columns.Item("ColSubtotal").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        Grid.Columns.Item("Colestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Grid.Columns.Item("ColEstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25F, FontStyle.Regular)
     End Sub
