@@ -48,7 +48,7 @@ Partial Public Class frmOrdenServicio
     ''' This is a plain DataTable, so its columns are read by name or index without type checks,
     ''' unlike the typed table below.
     ''' </summary>
-    Dim dtDetallePedidoMO As DataTable
+    Dim dtDetallePedidoMO As New DataTable
     ''' <summary>
     ''' The typed table from dsTaller exposes its columns as typed properties of its rows.
     ''' </summary>
