@@ -59,7 +59,7 @@ Partial Public Class FrmServicioTaller
         Glb_cnnServer.Dispose()
         Dim iTrans As SqlTransaction = Glb_cnnServer.BeginTransaction
         Dim sCmd As String
-        ' The column list and the Values list must stay in the same order: 25 columns, 25 values.
+        ' The column list and the Values list must stay in the same order: 26 columns, 26 values.
         sCmd = "Insert Into PedidosTaller ( "
         sCmd = sCmd + " id_empresa,    "
         sCmd = sCmd + " id_sucursal,   "
@@ -85,7 +85,7 @@ Partial Public Class FrmServicioTaller
         sCmd = sCmd + " fum,           "
         sCmd = sCmd + " id_usuario,    "
         sCmd = sCmd + " id_cliente ,"
-        sCmd = sCmd + " Version) "
+        sCmd = sCmd + " Version, Concepto) "
         sCmd = sCmd + " Values (       "
         sCmd = sCmd & "@Empresa,"
         sCmd = sCmd & "@Sucursal,"
@@ -126,7 +126,7 @@ Partial Public Class FrmServicioTaller
         sCmd = sCmd & "'" & Format(DateTime.Now, "yyyy/MM/dd HH:mm:ss") & "',"
         sCmd = sCmd & "@Usuario,"
         sCmd = sCmd & "@Cliente ,"
-        sCmd = sCmd & "'NetVoficina' )"
+        sCmd = sCmd & "'NetVoficina', @Concepto )"
         Dim iCommand As New SqlCommand(sCmd, Glb_cnnServer)
         iCommand.Parameters.AddWithValue("@Empresa", Trim(TxtEmpresa.Text))
         iCommand.Parameters.AddWithValue("@Sucursal", Trim(TxtProveedor.Text))
@@ -136,6 +136,7 @@ Partial Public Class FrmServicioTaller
         iCommand.Parameters.AddWithValue("@Depto", sDepto.Trim)
         iCommand.Parameters.AddWithValue("@Usuario", Trim(Glb_Usuario))
         iCommand.Parameters.AddWithValue("@Cliente", TxtIdCliente.Text.Trim)
+        iCommand.Parameters.AddWithValue("@Concepto", Trim(sConcepto))
         iCommand.Transaction = iTrans
         iCommand.ExecuteNonQuery()
         iTrans.Commit()
@@ -143,7 +144,8 @@ Partial Public Class FrmServicioTaller
 ' Shows the error text and returns False.
 Err_Renamed:
         Cursor = Cursors.Default
-        iTrans.Rollback
+        ' The error may come before the transaction was begun.
+        If Not iTrans Is Nothing Then iTrans.Rollback()
         InsertaPedido = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( InsertaPedido )")
         Exit Function
@@ -352,9 +354,9 @@ Err_Renamed:
             ' TRASLADO and MO orders skip the capture check. MO orders are created as
             ' 'ACTUALIZAD', so they could never pass it.
             If TipoPedido.Trim.ToUpper <> "TRASLADO" And TipoPedido.Trim.ToUpper <> "MO" Then
-                ' Blocks only when ESTATUS is not CAPTURA and VALOR is also not CANCPOS. Either
+                ' Blocks only when ESTATUS is not CAPTURA and CONFIRMO is also not CANCPOS. Either
                 ' one is enough to continue.
-                If Trim(UCase(DameValorPedidoTaller(sPedido, "ESTATUS"))) <> "CAPTURA" And Trim(UCase(DameValorPedidoTaller(sPedido, "VALOR"))) <> "CANCPOS" Then
+                If Trim(UCase(DameValorPedidoTaller(sPedido, "ESTATUS"))) <> "CAPTURA" And Trim(UCase(DameValorPedidoTaller(sPedido, "CONFIRMO"))) <> "CANCPOS" Then
                     MsgBox("El Pedido De " & TipoPedido.Trim.ToUpper & " de Servicio " & "'" & Trim(sPedido) & "'" & " No Presenta un Estatus de 'Captura' O Ya ha sido Actualizado por Almacen, No Puede Ser Eliminado, Sin Embargo Puede Cancelarlo Con La Autorización Correspondiente.", MsgBoxStyle.Information, "Movimiento Debe Estar en Captura")
                     Exit Sub
                 End If

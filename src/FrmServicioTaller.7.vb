@@ -380,7 +380,8 @@ L1:
                         End If
                     End If
                 End If
-                If InsertaPedido(TipoPedido.Trim, TipoPedido, txtConcepto.Text) Then
+                ' The order goes to the department checked above.
+                If InsertaPedido(TipoPedido.Trim, "ALMACEN", txtConcepto.Text) Then
 
                     MsgBox("El Pedido " & Trim(sPedido) & "  De Tipo " & TipoPedido.Trim & " de Servicio Ha Sido Dado De Alta ", MsgBoxStyle.Information, "Pedido De Servicio")
                     Cursor = Cursors.Default

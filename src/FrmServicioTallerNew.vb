@@ -8,11 +8,12 @@ Partial Public Class FrmServicioTaller
 
     Private Sub GridPedidos_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridPedidos.CellContentClick
         If GridPedidos.Rows.Count < 1 Then Exit Sub
-        ' Only clicks in these columns reach ChecaPedido.
+        ' Only clicks in these columns reach ChecaPedido; the "Act" button updates the order.
         If GridPedidos.Columns(e.ColumnIndex).Name.Trim.ToUpper = "AUTORIZACION" Or _
-           GridPedidos.Columns(e.ColumnIndex).Name.Trim.ToUpper = "COLPEDIDO" Or _
-           GridPedidos.Columns(e.ColumnIndex).Name.Trim.ToUpper = "IMPR" Then
+           GridPedidos.Columns(e.ColumnIndex).Name.Trim.ToUpper = "COLPEDIDO" Then
             ChecaPedido(GridPedidos.CurrentCell.ColumnIndex)
+        ElseIf GridPedidos.Columns(e.ColumnIndex).Name.Trim.ToUpper = "COLACTUALIZAR" Then
+            Actualiza()
         End If
     End Sub
 
@@ -249,7 +250,8 @@ Salir:
         Return True
 Salir:
         ActualizaAutorizacion = False
-        BeginTran.Rollback()
+        ' The error may come before the transaction was begun.
+        If Not BeginTran Is Nothing Then BeginTran.Rollback()
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error al intentar actualizar el estatus de la Solicitud de Autorizacion del pedido Taller)")
         Exit Function
     End Function

@@ -13,6 +13,7 @@ Public Class MdiPrincipal
         CboEmpresas = New ComboBox With {.Name = "CboEmpresas", .DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}
         Menu = New MenuStrip With {.Name = "Menu"}
         Menu.Items.Add("Servicios de Taller", Nothing, Sub() Abrir(New FrmServicioTaller))
+        Menu.Items.Add("Solicitudes de Compra", Nothing, Sub() Abrir(New frmBuscarPedido))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)

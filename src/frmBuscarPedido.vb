@@ -79,10 +79,6 @@ ErrorFormato:
        
     End Sub
 
-    Private Sub cmdRefrescar_Click() Handles CmdRefrescar.Click
-        RellenaGrid()
-    End Sub
-
     Private Sub RellenaGrid()
         ' -------------------------------------------------------
         Dim strSQL As String = ""
@@ -278,8 +274,8 @@ ErrorFormato:
                                  Trim(CStr(Dr.Item("Articulos"))),
                                  FormatNumber(Dr.Item("Cantidad"), 2, , , ),
                                  FormatNumber(Dr.Item("Costo"), 2, , , ),
-                                 FormatNumber(Dr.Item("ImpIva"), 2, , , ),
                                  FormatNumber(Dr.Item("Neto"), 2, , , ),
+                                 FormatNumber(Dr.Item("ImpIva"), 2, , , ),
                                  Trim(Trim(CStr(Dr.Item("Observ1")))),
                                  Trim(Trim(CStr(Dr.Item("Observ2")))),
                                  Trim(Trim(CStr(Dr.Item("Confirmo")))),
