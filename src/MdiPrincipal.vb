@@ -14,6 +14,8 @@ Public Class MdiPrincipal
         Menu = New MenuStrip With {.Name = "Menu"}
         Menu.Items.Add("Servicios de Taller", Nothing, Sub() Abrir(New FrmServicioTaller))
         Menu.Items.Add("Solicitudes de Compra", Nothing, Sub() Abrir(New frmBuscarPedido))
+        Menu.Items.Add("Relacion OC - Requisiciones", Nothing, Sub() Abrir(New FrmRel_OC_Requisicion))
+        Menu.Items.Add("Comisiones de Mecanicos", Nothing, Sub() Abrir(New frmComisionesMecanicosTaller))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)

@@ -71,7 +71,8 @@ Public Module Modales
     ''' </summary>
     Public Function AbrirPrincipal() As MdiPrincipal
         If Principal Is Nothing OrElse Principal.IsDisposed Then
-            Principal = New MdiPrincipal
+            ' the default instance, which the forms reach as MdiPrincipal
+            Principal = dalneZa.My.MyProject.Forms.MdiPrincipal
             Principal.Show()
             Application.DoEvents()
         End If
@@ -90,6 +91,13 @@ Public Module Modales
         Application.DoEvents()
         Return Mdi.MdiChildren.OfType(Of T).Last
     End Function
+
+    ''' <summary>
+    ''' Clicks the form's button of that name (also one the form keeps Private).
+    ''' </summary>
+    Public Sub Clic(forma As Form, boton As String)
+        CType(forma.Controls.Find(boton, True).First, Button).PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Runs the form's handler of that name, as a click, a key or a lost focus the test can't
