@@ -161,9 +161,9 @@ Public Class PedidosTallerTests
             ClicPedido(Forma, Pedido, "ColPedido")
             Assert.Same(Forma.TabArticulos, Forma.SSTab.SelectedTab)
             Assert.Equal("TRABAJO DE TORNO EXTERNO", Forma.GridArti.Rows.Cast(Of DataGridViewRow).Single.Cells("Descripcion").Value)
-            Assert.True(Forma.CmdQuitaArticulos.Enabled)
+            Assert.True(Forma.Controls.Find("CmdQuitaArticulos", True).First.Enabled)
             Assert.Contains(Pedido, Forma.Text)
-            Forma.CmdRegresar.PerformClick()
+            Clic(Forma, "CmdRegresar")
             ClicPedido(Forma, "MO0100000081", "ColPedido")
             Assert.Same(Forma.TabMO, Forma.SSTab.SelectedTab)
             Assert.Equal("CAMBIO DE FILTROS Y ACEITE", Forma.GridMO.Rows(0).Cells("ColDescripcion").Value)
@@ -334,15 +334,30 @@ Public Class PedidosTallerTests
         Assert.Equal(FormatNumber(160, 2), Fila.Cells("ColImpIVA").Value)
         Assert.DoesNotContain(Forma.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColPedido").Value) = "900092")
         Forma.Grid.CurrentCell = Fila.Cells("ColPedido")
-        Forma.CmdAceptar.PerformClick()
+        Clic(Forma, "CmdAceptar")
         Assert.Equal("900091", NumPedido)
         Forma = AbrirDesdeMenu(Of frmBuscarPedido)("Solicitudes de Compra")
         Forma.cmbEstatusSolicitud.Text = "SI"
-        Forma.CmdRefrescar.PerformClick()
+        Clic(Forma, "CmdRefrescar")
         Forma.Grid.CurrentCell = Forma.Grid.Rows.Cast(Of DataGridViewRow).Single.Cells("ColPedido")
         Responder("OK")
-        Forma.CmdAceptar.PerformClick()
+        Clic(Forma, "CmdAceptar")
         Assert.Equal({"El pedido seleccionado : 900092, ya esta autorizado. no es necesario reenviarlo"}, Mensajes)
         Assert.Equal("", NumPedido)
+    End Sub
+
+    <Fact>
+    Public Sub FiltraLasSolicitudesPorSucursalYLimiteDeCompras()
+        Dim Forma = AbrirDesdeMenu(Of frmBuscarPedido)("Solicitudes de Compra")
+        Forma.cmbEmpresa.Text = "DZA"
+        Manejar(Forma, "cmbEmpresa_LostFocus")
+        Forma.cmbSucursal.Text = "MTY"
+        Manejar(Forma, "cmbSucursal_LostFocus")
+        Assert.Equal({"TODAS", "REFACCIONES", "SERVICIOS"}, Forma.cmbLimite.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Grupo"))))
+        Forma.cmbLimite.Text = "SERVICIOS"
+        Forma.cmbEstatusSolicitud.Text = "TODAS"
+        Clic(Forma, "CmdRefrescar")
+        Assert.Equal({"900092"}, Forma.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ColPedido").Value)))
+        Forma.Close()
     End Sub
 End Class
