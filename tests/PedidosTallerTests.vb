@@ -16,6 +16,13 @@ Public Class PedidosTallerTests
     End Sub
 
     ''' <summary>
+    ''' The key the next order of that prefix gets from the company's order counter.
+    ''' </summary>
+    Private Function SiguientePedido(prefijo As String) As String
+        Return prefijo & "01" & Format(CInt(Escalar("SELECT Folio FROM Operaciones WHERE Id_Empresa = 'DZA' AND Id_Sucursal = 'TODAS' AND Operacion = 'PEDIDO_TALLER'")) + 1, "00000000")
+    End Function
+
+    ''' <summary>
     ''' Removes the orders the test made and gives the operation series their folios back.
     ''' </summary>
     Private Sub Limpia()
@@ -100,15 +107,21 @@ Public Class PedidosTallerTests
     Public Sub CreaUnPedidoDeRefaccionesConSusArticulos()
         Try
             Dim Forma = AbrirServicio()
-            Responder("Yes", "OK", Articulo("REF-9-SELLOS", "2"))
+            Dim Esperado = SiguientePedido("PR")
+            ' the branch has no TALLER series yet: the form offers to create it
+            Escalar("DELETE FROM Operaciones WHERE Id_Sucursal = 'MTY' AND Operacion = 'TALLER'")
+            Responder("Yes", "OK", "Yes", "OK", Articulo("REF-9-SELLOS", "2"))
             Clic(Forma, "CmdNuevoPedido")
             Dim Nuevo = CStr(Escalar("SELECT Pedido FROM PedidosTaller WHERE Movimiento = @p0 AND Fum >= @p1", Servicio, Inicio))
-            Assert.Equal("PR0100000101", Nuevo)
-            Assert.Equal({"Deseas Agregar un Nuevo Pedido al Servicio " & Servicio, "El Pedido " & Nuevo & "  De Tipo TALLER de Servicio Ha Sido Dado De Alta "}, Mensajes)
+            Assert.Equal(Esperado, Nuevo)
+            Assert.Equal({"Deseas Agregar un Nuevo Pedido al Servicio " & Servicio,
+                          "La Operacion : 'TALLER', Para la Empresa : DZA y Sucursal : MTY No Existe en la Base De Datos",
+                          "Deseas Generar la Serie Automatica Para Esta Operacion : 'TALLER', de la Empresa : DZA y de la Sucursal : MTY",
+                          "El Pedido " & Nuevo & "  De Tipo TALLER de Servicio Ha Sido Dado De Alta "}, Mensajes)
             Assert.Equal("TALLER|ALMACEN|CAPTURA|NO|SERVICIO DE 1250 HORAS|1|2.0000|3364.00",
                          Escalar("SELECT Tipo || '|' || GrupoGastos || '|' || Estatus || '|' || Confirmo || '|' || Concepto || '|' || Articulos || '|' || Cantidad || '|' || TotalPrecioVenta FROM PedidosTaller WHERE Pedido = @p0", Nuevo))
             Assert.Equal("REF-9-SELLOS|2.0000|2900.00|464.00|1640.00", Escalar("SELECT Articulo || '|' || Pedida || '|' || ImportePrecioVenta || '|' || ImpIvaPrecioVenta || '|' || ImporteCosto FROM PedidosTallerDet WHERE Pedido = @p0", Nuevo))
-            Assert.Equal(101, Escalar("SELECT Folio FROM Operaciones WHERE Operacion = 'TALLER' AND Id_Sucursal = 'MTY'"))
+            Assert.Equal(CInt(Nuevo.Substring(4)), Escalar("SELECT Folio FROM Operaciones WHERE Operacion = 'TALLER' AND Id_Sucursal = 'MTY'"))
             Assert.Equal("REF-9-SELLOS", Forma.GridArti.Rows(0).Cells("Articulo").Value)
             Forma.Close()
         Finally
@@ -141,10 +154,11 @@ Public Class PedidosTallerTests
                                                   Controles.OfType(Of TextBox).First.Text = "LLEVAR SELLOS A LA OBRA"
                                                   f.DialogResult = DialogResult.OK
                                               End Sub
+            Dim Esperado = SiguientePedido("TR")
             Responder("Yes", Concepto, "OK")
             Clic(Forma, "CmdSalidaMecanico")
             Dim Nuevo = CStr(Escalar("SELECT Pedido FROM PedidosTaller WHERE Movimiento = @p0 AND Fum >= @p1", Servicio, Inicio))
-            Assert.Equal("TR0100000101", Nuevo)
+            Assert.Equal(Esperado, Nuevo)
             Assert.Equal("El Traslado " & Nuevo & " del Servicio Ha Sido Dado De Alta ", Mensajes.Last)
             Assert.Equal("TRASLADO|TRASLADOS|LLEVAR SELLOS A LA OBRA", Escalar("SELECT Tipo || '|' || GrupoGastos || '|' || Concepto FROM PedidosTaller WHERE Pedido = @p0", Nuevo))
             Forma.Close()
