@@ -21,6 +21,7 @@ Public Class MdiPrincipal
         Menu.Items.Add("Asignacion de Herramienta", Nothing, Sub() Abrir(New FrmAsigHerramienta))
         Menu.Items.Add("Casos CRM", Nothing, Sub() Abrir(New frmAbcCasos))
         Menu.Items.Add("Maquinaria", Nothing, Sub() Abrir(New FrmMaquinaria))
+        Menu.Items.Add("Solicitudes de Compra", Nothing, Sub() Abrir(New frmBuscarPedido))
         Menu.Items.Add("Relacion OC - Requisiciones", Nothing, Sub() Abrir(New FrmRel_OC_Requisicion))
         Menu.Items.Add("Comisiones de Mecanicos", Nothing, Sub() Abrir(New frmComisionesMecanicosTaller))
         Menu.Items.Add("Salir", Nothing, Sub() Close())
