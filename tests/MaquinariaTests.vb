@@ -41,7 +41,7 @@ Public Class MaquinariaTests
 
     ' The catalogue as the menu opens it, listing this test's serie.
     Private Function Catalogo() As FrmMaquinaria
-        Dim F = AbrirDesdeMenu(Of FrmMaquinaria)("Maquinaria")
+        Dim F = AbrirDesdeMenu(Of FrmMaquinaria)("Catalogo de Maquinaria")
         F.TxtSerieFiltro.Text = Serie
         Clic(F, "CmdRefrescar")
         If F.Grid.Rows.Count > 1 Then F.Grid.CurrentCell = F.Grid.Rows(0).Cells(0)

@@ -80,14 +80,14 @@ Public Module Modales
     End Function
 
     ''' <summary>
-    ''' Clicks the main window's menu entry with that caption and returns the child form it opened.
+    ''' Clicks the main window's menu entry (in one of its menus) with that caption and returns the child form it opened.
     ''' </summary>
     Public Function AbrirDesdeMenu(Of T As Form)(titulo As String) As T
         Dim Mdi = AbrirPrincipal()
         For Each Hija In Mdi.MdiChildren.OfType(Of T).ToList
             Hija.Close()
         Next
-        Mdi.Menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = titulo).PerformClick()
+        Mdi.Menu.Items.OfType(Of ToolStripMenuItem).SelectMany(Function(m) m.DropDownItems.Cast(Of ToolStripItem)).First(Function(i) i.Text = titulo).PerformClick()
         Application.DoEvents()
         Return Mdi.MdiChildren.OfType(Of T).Last
     End Function

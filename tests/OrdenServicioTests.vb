@@ -50,15 +50,7 @@ Public Class OrdenServicioTests
     ''' form reads the company from MdiPrincipal.CboEmpresas).
     ''' </summary>
     Private Function Abrir() As frmOrdenServicio
-        Dim Mdi = Global.dalneZa.My.MyProject.Forms.MdiPrincipal
-        If Not Mdi.Visible Then Mdi.Show()
-        Application.DoEvents()
-        For Each Hija In Mdi.MdiChildren.OfType(Of frmOrdenServicio).ToList
-            Hija.Close()
-        Next
-        Mdi.Menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Ordenes de Servicio").PerformClick()
-        Application.DoEvents()
-        Return Mdi.MdiChildren.OfType(Of frmOrdenServicio).Last
+        Return AbrirDesdeMenu(Of frmOrdenServicio)("Ordenes de Servicio")
     End Function
 
     Private Function Boton(forma As Form, nombre As String) As Button

@@ -51,15 +51,7 @@ Public Class PedidosTallerTests
     ''' The form as the program opens it, with the service opened from its list (TabPedidos).
     ''' </summary>
     Private Function AbrirServicio() As FrmServicioTaller
-        ' The main window the program starts (its default instance: the form reads its company).
-        Dim Mdi = dalneZa.My.MyProject.Forms.MdiPrincipal
-        If Not Mdi.Visible Then Mdi.Show()
-        For Each Hija In Mdi.MdiChildren.OfType(Of FrmServicioTaller).ToList
-            Hija.Close()
-        Next
-        Mdi.Menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Servicios de Taller").PerformClick()
-        Application.DoEvents()
-        Dim Forma = Mdi.MdiChildren.OfType(Of FrmServicioTaller).Last
+        Dim Forma = AbrirDesdeMenu(Of FrmServicioTaller)("Servicios de Taller")
         Responder()
         Clic(Forma, "CmdRefrescar")
         Dim Fila = Forma.GridServicios.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColMovimiento").Value) = Servicio)

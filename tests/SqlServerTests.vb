@@ -106,6 +106,7 @@ Public Class SqlServerTests
         Assert.Equal(2L, Cuenta("RTrim(Ciudad) LIKE 'MONTE%'"))
         Assert.Equal(1L, Cuenta("RTrim(Nombre) NOT LIKE '%A%'"))
         Assert.Equal(1L, Cuenta("Id LIKE '%3'"))
+        Assert.Equal(3L, Cuenta("Id <> ''"))
     End Sub
 
     <Fact>

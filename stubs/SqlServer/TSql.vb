@@ -28,6 +28,7 @@ Namespace Global.System.Data.SqlClient
             Texto = ParteDeFecha(Texto)
             Texto = ConvertACast(Texto)
             Texto = CoalesceVacio(Texto, Literales)
+            Texto = DistintoDeVacio(Texto, Literales)
             Texto = TopALimit(Texto)
             Texto = Parametros(Texto, Nombres)
             Return Regex.Replace(Texto, ChrW(1) & "(\d+)" & ChrW(2), Function(m) Literales(CInt(m.Groups(1).Value)))
@@ -105,6 +106,15 @@ Namespace Global.System.Data.SqlClient
                 Texto = Texto.Substring(0, Inicio) & Nuevo & Texto.Substring(Fin + 1)
             Next
             Return Texto
+        End Function
+
+        ''' <summary>
+        ''' x <> '' → CAST(x AS text) <> '': T-SQL compares a number with '' (as 0), where PostgreSQL
+        ''' rejects '' as a number.
+        ''' </summary>
+        Private Shared Function DistintoDeVacio(ByVal Texto As String, ByVal Literales As List(Of String)) As String
+            Return Regex.Replace(Texto, "(\b[\w.]+)\s*<>\s*(" & ChrW(1) & "(\d+)" & ChrW(2) & ")",
+                                 Function(m) If(Literales(CInt(m.Groups(3).Value)) = "''", "CAST(" & m.Groups(1).Value & " AS text) <> " & m.Groups(2).Value, m.Value))
         End Function
 
         ''' <summary>
