@@ -26,9 +26,9 @@ INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Tipo, Fecha,
   'LUCES|LLANTAS / ORUGAS', '');
 
 INSERT INTO Casos (Caso, FechaCreacion, Id_Empresa, Sucursal, id_Cliente, ServicioTaller, TipoCaso, EstatusCaso, id_FolioServicio,
-  Descripcion, Genera, Id_MecanicoResponsable, Fum, id_Usuario) VALUES
- (81, CURRENT_DATE - 2, 'DZA', 'MTY', '000001', 'ST0100000081', 'SERVICIO TALLER', 'ACTIVO', '81', 'SERVICIO DE 1250 HORAS', 1, 1, now(), 'ADMIN'),
- (82, CURRENT_DATE - 1, 'DZA', 'MTY', '000000', 'ST0100000082', 'SERVICIO TALLER', 'ACTIVO', '82', 'FALLA EN TOMA DE FUERZA', 1, 2, now(), 'ADMIN');
+  Descripcion, Genera, AsignadoA, Id_MecanicoResponsable, Fum, id_Usuario) VALUES
+ (81, CURRENT_DATE - 2, 'DZA', 'MTY', '000001', 'ST0100000081', 'SERVICIO TALLER', 'ACTIVO', '81', 'SERVICIO DE 1250 HORAS', 1, 1, 1, now(), 'ADMIN'),
+ (82, CURRENT_DATE - 1, 'DZA', 'MTY', '000000', 'ST0100000082', 'SERVICIO TALLER', 'ACTIVO', '82', 'FALLA EN TOMA DE FUERZA', 1, 1, 2, now(), 'ADMIN');
 SELECT setval(pg_get_serial_sequence('casos', 'caso'), GREATEST((SELECT max(Caso) FROM Casos), 1));
 
 INSERT INTO RecepcionMaquinaria (Folio, Movimiento, Caso, Estatus, TipoServicio, Clasificacion, FechaRecepcion, FechaCompromiso,
@@ -52,7 +52,7 @@ INSERT INTO PedidosTaller (Pedido, Id_Empresa, Id_Sucursal, Movimiento, Tipo, Gr
   0, 124.14, 0, 900, 'Pesos', 1, now(), 'ADMIN', '000001', 'NetVoficina', 0, 1);
 INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Factura, Cotizacion, Estatus, Costo, PrecioVenta, ImporteCosto,
   ImportePrecioVenta, Iva, ImpIvaCosto, ImpIvaPrecioVenta, SubtotalCosto, SubtotalPrecioVenta, Pedida, Recibida, Pendiente, Devuelta) VALUES
- ('PR0100000081', 1, 'FIL-ACE-416', 'FILTRO DE ACEITE 416F', NULL, NULL, 'CAPTURA', 155.17, 387.93, 155.17, 387.93, 16, 24.83, 62.07,
+ ('PR0100000081', 1, 'FIL-ACE-416', 'FILTRO DE ACEITE 416F', '', '', 'CAPTURA', 155.17, 387.93, 155.17, 387.93, 16, 24.83, 62.07,
   180, 450, 1, 0, 1, 0);
 INSERT INTO PedidosTallerMO (Pedido, Renglon, Fecha, Clasificacion, Tipo, Descripcion, HrInicio, HrFin, Horas, HorasFacturables,
   PrecioVenta, ImportePrecioVenta, Iva, ImpIvaPrecioVenta, SubtotalPrecioVenta, Id_Empleado, Estatus, Id_Usuario) VALUES

@@ -103,9 +103,9 @@ Partial Module Conexiones
 
             Dim Sql As String = ""
             Sql &= " Insert Into Casos (FechaCreacion, Id_Empresa, Sucursal, id_Cliente, ServicioTaller, TipoCaso, EstatusCaso,"
-            Sql &= " id_FolioServicio, Descripcion, Genera, Id_MecanicoResponsable, Fum, id_Usuario)"
+            Sql &= " id_FolioServicio, Descripcion, Genera, AsignadoA, Id_MecanicoResponsable, Fum, id_Usuario)"
             Sql &= " Values (@Fecha, @Empresa, @Sucursal, @Cliente, @Movimiento, 'SERVICIO TALLER', 'ACTIVO', @Folio, @Concepto,"
-            Sql &= " @Genera, @Mecanico, @Fum, @Usuario)"
+            Sql &= " @Genera, @Genera, @Mecanico, @Fum, @Usuario)"
             Cmd = ComandoRecepcion(Sql, Trans)
             Cmd.Parameters.AddWithValue("@Fecha", Pars(6))
             Cmd.Parameters.AddWithValue("@Empresa", Empresa)

@@ -334,6 +334,7 @@ Public Class ServicioTallerTests
             Assert.Equal({"La Recepcion de Maquinaria " & Movimiento & "   Ha Sido Generada Satisfactoriamente ", "La Maquinaria  Ha Sido Dado De Alta Satisfactoriamente"}, Mensajes)
             Assert.Equal("PROPIO|CORRECTIVO|REVISION DE FRENOS|2|3|FINALIZAR", Escalar("SELECT TipoServicio || '|' || Clasificacion || '|' || Concepto || '|' || id_Empleado || '|' || id_usuario_Recibio || '|' || Accion FROM RecepcionMaquinaria WHERE Movimiento = @p0", Movimiento))
             Assert.Equal("ACTIVO", Escalar("SELECT C.EstatusCaso FROM Casos C INNER JOIN RecepcionMaquinaria R ON R.Caso = C.Caso WHERE R.Movimiento = @p0 AND C.ServicioTaller = @p0", Movimiento))
+            Assert.Equal(Glb_Id_Usuario, CInt(Escalar("SELECT AsignadoA FROM Casos WHERE ServicioTaller = @p0", Movimiento)))
             Assert.Equal(Movimiento, Escalar("SELECT Movimiento FROM InspeccionMaq WHERE Serie = 'IM' AND Folio = 83 AND Tipo = 'SERVICIO'"))
             Assert.Same(Forma.TabServicios, Forma.SSTab.SelectedTab)
         Finally
