@@ -8,9 +8,7 @@ psql_su -c "DROP DATABASE IF EXISTS taller WITH (FORCE)"
 psql_su -c "DO \$\$BEGIN IF NOT EXISTS (SELECT 1 FROM pg_roles WHERE rolname='taller') THEN CREATE ROLE taller LOGIN PASSWORD 'taller'; END IF; END\$\$"
 psql_su -c "CREATE DATABASE taller OWNER taller"
 psql_su -d taller -c "CREATE EXTENSION IF NOT EXISTS citext"
-shopt -s nullglob
-files=(../stubs/SqlServer/tsql.sql schema.sql $(printf '%s\n' schema.*.sql | sort -V) seed.sql $(printf '%s\n' seed.*.sql | sort -V))
+files=(../stubs/SqlServer/tsql.sql schema.sql seed.sql)
 for f in "${files[@]}"; do
-  [ -f "$f" ] || continue
   PGPASSWORD=taller psql -h 127.0.0.1 -U taller -d taller -v ON_ERROR_STOP=1 -q -f "$f"
 done

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' FrmServicioTaller, part 2 (issue 9): the parts orders of a service, their articles
 ''' (FrmPedidoArticulosTaller), and the purchase-request picker frmBuscarPedido. The orders go on
-''' service ST0100000081 of db/seed.8.sql (client 000001, branch MTY); each test's orders are its
+''' service ST0100000081 of db/seed.sql (client 000001, branch MTY); each test's orders are its
 ''' own rows (Fum from the test's start) and are removed afterwards with the folios they used.
 ''' </summary>
 Public Class PedidosTallerTests
