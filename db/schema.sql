@@ -165,7 +165,7 @@ CREATE TABLE Bitacora (
     PRIMARY KEY (Id_Registro)
 );
 
--- workshop services (issue 8's table): the columns the logbook and the service picker read
+-- workshop services: the columns the logbook and the service picker read
 CREATE TABLE RecepcionMaquinaria (
     Folio serial,
     Movimiento citext NOT NULL,
@@ -410,7 +410,7 @@ CREATE TABLE ServiciosContratoInspeccion (
     PRIMARY KEY (Id)
 );
 
--- issue 7: cases (frmAbcCasos, frmAltaCasos and their dialogs).
+-- cases (frmAbcCasos, frmAltaCasos and their dialogs).
 -- Casos, Casos_Llamadas, Casos_Observaciones, Contactos and CRM_TiposActividades are this piece's own
 -- tables. Casos is also read by FrmServicioTaller/frmOrdenServicio, so it is created IF NOT EXISTS.
 CREATE TABLE Casos (
@@ -528,7 +528,7 @@ CREATE TABLE PedidosTallerDet (
     PRIMARY KEY (Pedido, Renglon)
 );
 
--- labour lines of a service's MO order (issue 10's table, with its types; the services count them)
+-- labour lines of a service's MO order (with its types; the services count them)
 CREATE TABLE PedidosTallerMO (
     Pedido citext NOT NULL,
     Renglon integer NOT NULL,
@@ -555,7 +555,7 @@ CREATE TABLE PedidosTallerMO (
     PRIMARY KEY (Pedido, Renglon)
 );
 
--- the service types (issue 10's table), read by the reception's TraerDatos
+-- the service types, read by the reception's TraerDatos
 CREATE TABLE Tipo_OrdenesServicio (
     Id_OS serial,
     Clasificacion citext NOT NULL DEFAULT '',
@@ -603,8 +603,7 @@ CREATE TABLE TareasAumentosLimites (
     PRIMARY KEY (idAumento)
 );
 
--- purchase requests (Formato 'SOLICITUD'): Pedidos is issue 11's table, PedidosControl the
--- pre-finance system's copy
+-- suppliers
 CREATE TABLE Proveedores (
     Proveedor integer NOT NULL,
     Nombre citext NOT NULL DEFAULT '',

@@ -14,9 +14,8 @@ INSERT INTO Clientes (Id_Cliente, Nombre, RFC, Direccion, Ciudad, Estatus) VALUE
  ('000001', 'Constructora Alfa', 'CAL030303CCC', 'Calle 1 #10', 'Monterrey', 'NORMAL'),
  ('000002', 'Agricola Beta', 'ABE040404DDD', 'Rancho 5', 'Saltillo', 'SUSPENDIDO');
 
--- Issue 3: permission keys (SUPER authorises the supervisor prompts; ADMIN, the program's user,
--- holds only the keys checked without a supervisor prompt) and the machines frmSelMaquinaria
--- lists (the same rows as issue 5's seed, so either may load first).
+-- Permission keys: SUPER authorises the supervisor prompts; ADMIN, the program's user, holds only
+-- the keys checked without a supervisor prompt.
 INSERT INTO Gob_PermisosUsuarios (Id_Usuario, Permiso)
 SELECT U.Id, P.Permiso FROM Gob_Usuarios U, (VALUES
  ('ELIMINA_ASIGHERAMIENTA'), ('ELIMINA_REG_BITACORA'), ('MODIFICA_MAQUINARIA'), ('ELIMINAR_MAQUINARIA'),
@@ -29,24 +28,9 @@ SELECT U.Id, 'FINALIZAR_SERVICIO_' || T.Tipo FROM Gob_Usuarios U, (VALUES
 WHERE U.Usuario IN ('SUPER', 'ADMIN')
 ON CONFLICT DO NOTHING;
 
-INSERT INTO Marcas (Id_Marca, Marca) VALUES (1, 'JOHN DEERE'), (2, 'CATERPILLAR') ON CONFLICT DO NOTHING;
-INSERT INTO TipoMaquinaria (Id_TipoMaquinaria, TipoMaquinaria) VALUES (1, 'TRACTOR'), (2, 'RETROEXCAVADORA') ON CONFLICT DO NOTHING;
-INSERT INTO ModeloMaquinaria (Id_Modelo, Modelo, Id_TipoMaquinaria, Id_Marca,
-  MNuevaDivision, MNuevaDepto, MNuevaFamilia, MUsadaDivision, MUsadaDepto, MUsadaFamilia) VALUES
- (1, '6110J', 1, 1, 'MAQ', 'NUE', 'TRACN', 'MAQ', 'USA', 'TRACU'),
- (2, '416F', 2, 2, 'MAQ', 'NUE', 'RETRN', 'MAQ', 'USA', 'RETRU')
- ON CONFLICT DO NOTHING;
-INSERT INTO Maquinaria (Id_Maquinaria, Id_Cliente, Serie, Articulo, Id_Marca, Id_Modelo, Comentarios, Id_Usuario,
-  Es_Propia, Clasificacion, FechaAlta, Fum, Estatus) VALUES
- (0, '000000', '', '', 1, 1, '', 1, 0, 1, '2020-01-01', '2020-01-01', 0),
- (1, '000001', 'CAT416-0001', '', 2, 2, 'Unidad del cliente', 1, 0, 2, '2024-01-15', '2024-01-15 10:00', 1),
- (2, '000000', 'JD6110-0001', 'MJD6110-0001', 1, 1, 'Unidad propia', 1, 1, 1, '2024-02-01', '2024-02-01 12:30', 1)
- ON CONFLICT DO NOTHING;
-SELECT setval(pg_get_serial_sequence('maquinaria', 'id_maquinaria'), GREATEST((SELECT max(Id_Maquinaria) FROM Maquinaria), 1));
-
--- Issue 4: logbook classifications, departments and positions, the tool catalogue and its stock,
+-- Logbook and tools: logbook classifications, departments and positions, the tool catalogue and its stock,
 -- a workshop service of employee 1 with its quote and invoice, two logbook entries and two tool
--- assignments. Rows of shared tables use ids/codes 41-49, deleted first.
+-- assignments. Rows of shared tables use ids/codes 41-49.
 INSERT INTO ClasificacionBitacora (Id_ClasificacionBitacora, Descripcion) VALUES
  (1, 'SERVICIO DE TALLER'), (2, 'PERMISOS'), (3, 'CAPACITACION'), (4, 'LIMPIEZA DE AREA');
 
@@ -69,9 +53,6 @@ INSERT INTO AsigHerramienta (id_empleado, nom_empleado, id_articulo, descripcion
  (2, 'Pedro Lopez', 'HER-TORQUI-42', 'TORQUIMETRO 1/2', 1, 'PARA EL SERVICIO DE MOTOR', now() - interval '2 days', 'ADMIN', 1),
  (1, 'Juan Perez', 'HER-LLAVES-41', 'JUEGO DE LLAVES COMBINADAS', 1, '', now() - interval '9 days', 'ADMIN', 0);
 
-DELETE FROM Bitacora WHERE Id_Registro IN (41, 42);
-DELETE FROM Facturas WHERE Movimiento IN ('CO0100000041', 'FA0100000041');
-DELETE FROM RecepcionMaquinaria WHERE Folio = 41 OR Movimiento = 'ST0100000041';
 INSERT INTO RecepcionMaquinaria (Folio, Movimiento, Estatus, TipoServicio, FechaRecepcion, Id_Maquinaria, Concepto, id_Empleado, Id_sucursal_Taller)
  VALUES (41, 'ST0100000041', 'SERVICIO', 'FACTURABLE', CURRENT_DATE - 3, 1, 'AFINACION DE MOTOR', 1,
   (SELECT Id FROM Gob_Sucursales WHERE Id_Sucursal = 'MTY'));
@@ -86,7 +67,7 @@ INSERT INTO Bitacora (Id_Registro, Id_Empleado, Id_Clasificacion, Fecha, HrInici
   (SELECT Id FROM Gob_Usuarios WHERE Usuario = 'ADMIN'), now() - interval '1 day', 'PERMISOS', 'VACACIONES');
 SELECT setval(pg_get_serial_sequence('bitacora', 'id_registro'), GREATEST((SELECT max(Id_Registro) FROM Bitacora), 1));
 
--- Issue 5: catalogue rows for the machinery forms (brands, types, models with their warehouse
+-- Machinery catalogue: catalogue rows for the machinery forms (brands, types, models with their warehouse
 -- structure, warehouse families) and two machines: one of a client and one owned by the company.
 INSERT INTO Marcas (Id_Marca, Marca) VALUES (1, 'JOHN DEERE'), (2, 'CATERPILLAR'), (3, 'NEW HOLLAND')
  ON CONFLICT DO NOTHING;
@@ -118,7 +99,7 @@ SELECT setval(pg_get_serial_sequence('marcas', 'id_marca'), GREATEST((SELECT max
        setval(pg_get_serial_sequence('tipomaquinaria', 'id_tipomaquinaria'), GREATEST((SELECT max(Id_TipoMaquinaria) FROM TipoMaquinaria), 1)),
        setval(pg_get_serial_sequence('modelomaquinaria', 'id_modelo'), GREATEST((SELECT max(Id_Modelo) FROM ModeloMaquinaria), 1));
 
--- issue 6: movement types, contracts and two inspection checklists to pick from.
+-- Machinery movements and daily inspection: movement types, contracts and two inspection checklists to pick from.
 INSERT INTO TiposMovimientoMaquinaria (Id_TipoMovimiento, TipoMovimiento) VALUES
  (1, 'ENTRADA'), (2, 'TRASLADO'), (3, 'PRESTAMO'), (4, 'DEMOSTRACION'), (5, 'RENTA'), (6, 'DEVOLUCION')
  ON CONFLICT DO NOTHING;
@@ -132,18 +113,15 @@ INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Tipo, Fecha, Horas, DeDi
  ON CONFLICT DO NOTHING;
 INSERT INTO Folios_InspeccionMAQ (Serie, Folio, Id_Empleado) VALUES ('CHK', 1, 1), ('CHK', 2, 2) ON CONFLICT DO NOTHING;
 
--- issue 7: CRM activity types, some contacts and cases.
-DELETE FROM CRM_TiposActividades WHERE Id_TipoActividad BETWEEN 1 AND 5;
+-- Cases: CRM activity types, some contacts and cases.
 INSERT INTO CRM_TiposActividades (Id_TipoActividad, Descripcion) VALUES
  (1, 'LLAMADA SALIENTE'), (2, 'LLAMADA ENTRANTE'), (3, 'CORREO'), (4, 'PERSONAL'), (5, 'WEB');
 SELECT setval(pg_get_serial_sequence('crm_tiposactividades', 'id_tipoactividad'), 5);
 
-DELETE FROM Contactos WHERE Id_Contacto BETWEEN 1 AND 3;
 INSERT INTO Contactos (Id_Contacto, Id_Cliente, Nombre) VALUES
  (1, '000001', 'Ing. Roberto Salinas'), (2, '000001', 'Lic. Ana Torres'), (3, '000002', 'Sr. Tomas Rios');
 SELECT setval(pg_get_serial_sequence('contactos', 'id_contacto'), 3);
 
-DELETE FROM Casos WHERE Caso BETWEEN 1 AND 2;
 INSERT INTO Casos (Caso, FechaCreacion, Id_Empresa, Sucursal, id_Cliente, ServicioTaller, TipoCaso, EstatusCaso,
                    id_FolioServicio, Origen, Prioridad, ChecaVence, FechaVence, Descripcion, Genera, AsignadoA,
                    Id_MecanicoResponsable, Fum, id_Usuario) VALUES
@@ -153,17 +131,9 @@ INSERT INTO Casos (Caso, FechaCreacion, Id_Empresa, Sucursal, id_Cliente, Servic
   'pide precios de refacciones', 1, 2, 0, now(), 'ADMIN');
 SELECT setval(pg_get_serial_sequence('casos', 'caso'), GREATEST(2, (SELECT max(Caso) FROM Casos)));
 
--- issue 8: three machines of the workshop, their inspection checklists and two services (one
+-- Workshop services: three machines of the workshop, their inspection checklists and two services (one
 -- FACTURABLE with its checklist, parts and labour orders; one GARANTIA without a checklist).
--- Machine 83's checklist IM-83 is free for a new reception. Rows use ids 81-83, deleted first.
-DELETE FROM PedidosTallerMO WHERE Pedido IN ('MO0100000081');
-DELETE FROM PedidosTallerDet WHERE Pedido IN ('PR0100000081', 'MO0100000081');
-DELETE FROM PedidosTaller WHERE Pedido IN ('PR0100000081', 'MO0100000081');
-DELETE FROM RecepcionMaquinaria WHERE Folio IN (81, 82) OR Movimiento IN ('ST0100000081', 'ST0100000082');
-DELETE FROM Casos WHERE Caso IN (81, 82);
-DELETE FROM InspeccionMaq WHERE Serie = 'IM' AND Folio IN (81, 83);
-DELETE FROM Folios_InspeccionMAQ WHERE Serie = 'IM' AND Folio IN (81, 83);
-DELETE FROM Maquinaria WHERE Id_Maquinaria IN (81, 82, 83);
+-- Machine 83's checklist IM-83 is free for a new reception. Rows use ids 81-83.
 
 INSERT INTO Maquinaria (Id_Maquinaria, Id_Cliente, Id_Marca, Id_Modelo, Serie, SerieMotor, SerieTransmision, Es_Propia) VALUES
  (81, '000001', 2, 2, 'CAT416-0081', 'MOT-C7-0081', 'TRA-0081', 0),
@@ -214,10 +184,10 @@ INSERT INTO PedidosTallerMO (Pedido, Renglon, Fecha, Clasificacion, Tipo, Descri
  ('MO0100000081', 1, CURRENT_DATE - 1, 'PREVENTIVO', 'MECANICA', 'CAMBIO DE FILTROS Y ACEITE', '09:00', '11:00', 2, 2,
   387.93, 775.86, 16, 124.14, 900, 1, 'Activo', 'ADMIN');
 
--- issue 9: the purchase departments, the operation series that number the parts orders, the
+-- Parts orders: the purchase departments, the operation series that number the parts orders, the
 -- articles an order may carry with their stock and prices in each branch, the purchase limit
--- groups and two purchase requests for frmBuscarPedido. Rows of shared tables use ids of this
--- piece (articles *-9-*, provider 91, requests 900091-900093), deleted first.
+-- groups and two purchase requests for frmBuscarPedido. Rows of shared tables use ids of their
+-- own (articles *-9-*, provider 91, requests 900091-900093).
 INSERT INTO DeptosCompra (Depto, Nombre) VALUES ('ALMACEN', 'ALMACEN DE REFACCIONES'), ('TRASLADOS', 'TRASLADOS DE MECANICOS');
 
 -- the company's order counter (PEDIDO_TALLER, branch TODAS) and the series of the DZA branches;
@@ -228,7 +198,6 @@ INSERT INTO Operaciones (Id_Empresa, Id_Sucursal, Operacion, Serie, Folio) VALUE
  ('DZA', 'SAL', 'GARANTIA', 'GARANTIA', 0), ('DZA', 'SAL', 'TRASLADO', 'TRASLADO', 0), ('DZA', 'SAL', 'AUTONUMERO', 'AUTONUMERO', 0);
 
 -- inventory articles are received by the warehouse; the outside work (torno) is not
-DELETE FROM alm.Articulos WHERE Articulo IN ('REF-9-SELLOS', 'REF-9-TORNO', 'REF-9-GRASA');
 INSERT INTO alm.Articulos (Articulo, Nombre, Estatus, IVA, Inventariable) VALUES
  ('FIL-ACE-416', 'FILTRO DE ACEITE 416F', 'ACTIVO', 16, 1),
  ('REF-9-SELLOS', 'JUEGO DE SELLOS DE CILINDRO', 'ACTIVO', 16, 1),
@@ -247,7 +216,6 @@ INSERT INTO GruposLimites (Id_Empresa, Id_Sucursal, Grupo, Limite) VALUES
 
 INSERT INTO TareasAumentosLimites (idAumento, Solicitante, idResponsable) VALUES (1, 'ADMIN', 2);
 
-DELETE FROM Pedidos WHERE Pedido IN ('900091', '900092');
 INSERT INTO Proveedores (Proveedor, Nombre) VALUES (91, 'REFACCIONARIA DEL NORTE') ON CONFLICT DO NOTHING;
 INSERT INTO Pedidos (Pedido, Fecha, Id_Empresa, Id_Sucursal, Formato, Proveedor, Estatus, LimiteCompras, Solicita, Articulos, Confirmo,
   Cantidad, Costo, ImpIva, Neto, Observ1, Observ2) VALUES
@@ -258,7 +226,7 @@ INSERT INTO PedidosControl (Pedido, Fecha, Id_Empresa, Id_Sucursal, Proveedor, L
   Cantidad, Costo, ImpIva, Neto) VALUES
  ('900093', CURRENT_DATE, 'DZA', 'SAL', 91, 'REFACCIONES', 'ADMIN', 1, 'PENDIENTE', 2, 300, 48, 348);
 
--- issue 10: the order types and the labour types.
+-- Service orders: the order types and the labour types.
 INSERT INTO Tipo_OrdenesServicio (Id_OS, Clasificacion) VALUES
  (1, 'FACTURABLE'), (2, 'GARANTIA'), (3, 'REPROCESO'), (4, 'CONCESION'), (5, 'PROPIO'), (6, 'PDI'),
  (7, 'LIMPIEZA'), (8, 'CAPACITACION'), (9, 'TRASLADOS')
@@ -270,6 +238,7 @@ INSERT INTO TiposMO (Id_TipoMO, TipoMO, Iva) VALUES
 ON CONFLICT DO NOTHING;
 SELECT setval(pg_get_serial_sequence('tiposmo', 'id_tipomo'), (SELECT max(Id_TipoMO) FROM TiposMO));
 
+-- Purchase orders against requisitions, and the commission rate of each labour type.
 INSERT INTO Proveedores (Proveedor, Nombre, Estatus) VALUES
  (101, 'Refacciones del Norte', 'NORMAL'), (102, 'Aceites y Filtros SA', 'SUSPENDIDO')
  ON CONFLICT DO NOTHING;

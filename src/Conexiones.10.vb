@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Service orders (frmOrdenServicio) and their labour lines (PedidosTallerMO): the combo loaders,
-''' the look-up and the work of the TAL_SP_/SP_ procedures (issue 10).
+''' the look-up and the work of the TAL_SP_/SP_ procedures.
 ''' </summary>
 Partial Module Conexiones
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Picture columns: an Image to the bytes stored in the database, and back (issue 3).
+''' Picture columns: an Image to the bytes stored in the database, and back.
 ''' </summary>
 Partial Module Conexiones
 

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Look-ups and combo loaders that many forms share (issue 3).
+''' Look-ups and combo loaders that many forms share.
 ''' </summary>
 Partial Module Conexiones
 

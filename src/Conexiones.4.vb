@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Look-ups of the mechanics' logbook and the tool assignment (issue 4).
+''' Look-ups of the mechanics' logbook and the tool assignment.
 ''' </summary>
 Partial Module Conexiones
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Catalogos de maquinaria (marcas, tipos, modelos) para los combos, y el IVA del tipo de maquinaria (issue 5).
+''' Catalogos de maquinaria (marcas, tipos, modelos) para los combos, y el IVA del tipo de maquinaria.
 ''' </summary>
 Partial Module Conexiones
 

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The cases' look-ups and writes (issue 7): case status, client check, new case, CRM activity types.
+''' The cases' look-ups and writes: case status, client check, new case, CRM activity types.
 ''' </summary>
 Partial Module Conexiones
 

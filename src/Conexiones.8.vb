@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Workshop services (issue 8): the look-ups FrmServicioTaller reads and the work of the stored
+''' Workshop services: the look-ups FrmServicioTaller reads and the work of the stored
 ''' procedures it calls.
 ''' </summary>
 Partial Module Conexiones

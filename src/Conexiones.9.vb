@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The parts orders of a workshop service (issue 9): the purchase departments, the operation
+''' The parts orders of a workshop service: the purchase departments, the operation
 ''' series whose folios number the orders, and the purchase limit groups of frmBuscarPedido.
 ''' </summary>
 Partial Module Conexiones

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The office system's folio counters (the stored procedures of VOficina), over the operation
-''' series of table Operaciones (issue 9).
+''' series of table Operaciones.
 ''' </summary>
 Public Module VOficina
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Issue 4: the mechanics' logbook (FrmBitacora, jobs B1-B8) and the tool assignment
+''' The mechanics' logbook (FrmBitacora, jobs B1-B8) and the tool assignment
 ''' (FrmAsigHerramienta, jobs A1-A9), opened from MdiPrincipal's menu. Logbook rows of the tests
 ''' are dated in 2001; tool rows are employee 3's (Maria Garza, branch MTY). Both are deleted after.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Issue 7: cases (frmAbcCasos, frmAltaCasos) with their call, comment and status dialogs. Every test
+''' Cases (frmAbcCasos, frmAltaCasos) with their call, comment and status dialogs. Every test
 ''' works on its own cases (Descripcion starting with Marca) and service rows, removed in Dispose.
 ''' </summary>
 Public Class CasosTests

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Issue 5: the machinery catalogue (FrmMaquinaria, opened from the main menu) and the sale listing
+''' The machinery catalogue (FrmMaquinaria, opened from the main menu) and the sale listing
 ''' of a machine (FrmAntMaquinariaVenta, opened from the catalogue's Venta button). Each test works
 ''' on machines of its own serie and deletes them (with their article and listing) at the end.
 ''' </summary>

@@ -30,6 +30,14 @@ Public Module Modales
         For Each r In orden
             Respuestas.Enqueue(r)
         Next
+        Arma()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the answering timer on this thread (tests may run on several threads, and a window
+    ''' opened on a thread with no timer would wait forever).
+    ''' </summary>
+    Private Sub Arma()
         If Reloj Is Nothing Then
             Reloj = New Timer With {.Interval = 50}
             AddHandler Reloj.Tick, AddressOf Contestar
@@ -70,6 +78,7 @@ Public Module Modales
     ''' The program's main window, shown as the program starts it.
     ''' </summary>
     Public Function AbrirPrincipal() As MdiPrincipal
+        Arma()
         If Principal Is Nothing OrElse Principal.IsDisposed Then
             ' the default instance, which the forms reach as MdiPrincipal
             Principal = dalneZa.My.MyProject.Forms.MdiPrincipal
@@ -96,6 +105,7 @@ Public Module Modales
     ''' Clicks the form's button of that name (also one the form keeps Private).
     ''' </summary>
     Public Sub Clic(forma As Form, boton As String)
+        Arma()
         CType(forma.Controls.Find(boton, True).First, Button).PerformClick()
     End Sub
 
@@ -104,6 +114,7 @@ Public Module Modales
     ''' give would run it (TargetInvocationException unwrapped).
     ''' </summary>
     Public Sub Manejar(forma As Form, manejador As String, Optional e As EventArgs = Nothing)
+        Arma()
         Try
             forma.GetType.GetMethod(manejador, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(forma, {forma, If(e, EventArgs.Empty)})
         Catch ex As TargetInvocationException

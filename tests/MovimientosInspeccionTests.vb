@@ -1,7 +1,7 @@
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' Issue 6: movimientos de maquinaria (FrmMovimientosMaquinaria) e inspeccion diaria
+''' Movimientos de maquinaria (FrmMovimientosMaquinaria) e inspeccion diaria
 ''' (FrmInspeccionDiaria), abiertas desde el menu. Cada prueba usa su propia maquina, check list y
 ''' contrato, y los borra al terminar.
 ''' </summary>

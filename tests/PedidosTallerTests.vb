@@ -1,5 +1,5 @@
 ''' <summary>
-''' FrmServicioTaller, part 2 (issue 9): the parts orders of a service, their articles
+''' FrmServicioTaller, part 2: the parts orders of a service, their articles
 ''' (FrmPedidoArticulosTaller), and the purchase-request picker frmBuscarPedido. The orders go on
 ''' service ST0100000081 of db/seed.sql (client 000001, branch MTY); each test's orders are its
 ''' own rows (Fum from the test's start) and are removed afterwards with the folios they used.

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' FrmServicioTaller, part 1 (issue 8): the service list, its actions and the machinery receptions.
+''' FrmServicioTaller, part 1: the service list, its actions and the machinery receptions.
 ''' The seed (db/seed.sql) has ST0100000081 (FACTURABLE, checklist IM-81, case 81, parts and labour
 ''' orders) and ST0100000082 (GARANTIA, no checklist, case 82); checklist IM-83 of machine 83 is free.
 ''' </summary>
