@@ -4,7 +4,7 @@
 Public Class MdiPrincipal
     Inherits System.Windows.Forms.Form
     Friend WithEvents CboEmpresas As ComboBox
-    Friend WithEvents Menu As MenuStrip
+    Friend Shadows WithEvents Menu As MenuStrip
 
     Public Sub New()
         IsMdiContainer = True
