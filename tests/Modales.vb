@@ -15,6 +15,9 @@ Public Module Modales
     Public ReadOnly Property Mensajes As New List(Of String)
     Private ReadOnly Respuestas As New Queue(Of Object)
     Private ReadOnly EnCurso As New HashSet(Of Form)
+    ' Windows just answered, with the ticks left before they may be answered again: one whose
+    ' answer closes it stays visible until its modal loop ends, and Mono may run a tick before that.
+    Private ReadOnly Recien As New Dictionary(Of Form, Integer)
     <ThreadStatic> Private Reloj As Timer
     <ThreadStatic> Private Principal As MdiPrincipal
 
@@ -46,7 +49,11 @@ Public Module Modales
     End Sub
 
     Private Sub Contestar(sender As Object, e As EventArgs)
-        Dim Ventana = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not EnCurso.Contains(f))
+        For Each f In Recien.Keys.ToList
+            Recien(f) -= 1
+            If Recien(f) = 0 Then Recien.Remove(f)
+        Next
+        Dim Ventana = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not EnCurso.Contains(f) AndAlso Not Recien.ContainsKey(f))
         If Ventana Is Nothing Then Exit Sub
         EnCurso.Add(Ventana)
         Dim Respuesta As Object = If(Respuestas.Count > 0, Respuestas.Dequeue, Nothing)
@@ -71,6 +78,7 @@ Public Module Modales
             End If
         Finally
             EnCurso.Remove(Ventana)
+            Recien(Ventana) = 3
         End Try
     End Sub
 
