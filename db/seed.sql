@@ -139,6 +139,7 @@ INSERT INTO Maquinaria (Id_Maquinaria, Id_Cliente, Id_Marca, Id_Modelo, Serie, S
  (81, '000001', 2, 2, 'CAT416-0081', 'MOT-C7-0081', 'TRA-0081', 0),
  (82, '000000', 1, 1, 'JD6110-0082', 'MOT-JD-0082', 'TRA-0082', 1),
  (83, '000001', 2, 2, 'CAT416-0083', 'MOT-C7-0083', 'TRA-0083', 0);
+SELECT setval(pg_get_serial_sequence('maquinaria', 'id_maquinaria'), GREATEST((SELECT max(Id_Maquinaria) FROM Maquinaria), 1));
 
 INSERT INTO Folios_InspeccionMAQ (Serie, Folio, Id_Empleado) VALUES ('IM', 81, 1), ('IM', 83, 1);
 INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Tipo, Fecha, Horas, TipoTransporte, Transporte, Placas, Chofer,
