@@ -89,7 +89,6 @@ INSERT INTO Maquinaria (Id_Maquinaria, Id_Cliente, Serie, Articulo, Id_Marca, Id
  (1, '000001', 'CAT416-0001', '', 2, 2, 'Unidad del cliente', 1, 0, 2, '2024-01-15', '2024-01-15 10:00', 1),
  (2, '000000', 'JD6110-0001', 'MJD6110-0001', 1, 1, 'Unidad propia', 1, 1, 1, '2024-02-01', '2024-02-01 12:30', 1)
  ON CONFLICT DO NOTHING;
-SELECT setval(pg_get_serial_sequence('maquinaria', 'id_maquinaria'), GREATEST((SELECT max(Id_Maquinaria) FROM Maquinaria), 1));
 INSERT INTO alm.Articulos (Articulo, Estatus, Codigo, CodigoProveedor, Division, Depto, Familia, Nombre, IVA, Marca,
   UnidadVta, Tipo, Origen, Fecha, Fum, Id_Usuario) VALUES
  ('MJD6110-0001', 'ACTIVO', 1, 'JD6110-0001', 'MAQ', 'NUE', 'TRACN', 'TRACTOR JOHN DEERE 6110J JD6110-0001', 16, '1',
