@@ -339,8 +339,6 @@ CREATE TABLE InspeccionMaq (
     Chofer citext,
     Transporte citext,
     Placas citext,
-    Puntos citext,
-    Observaciones citext,
     PRIMARY KEY (Serie, Folio)
 );
 
@@ -499,7 +497,6 @@ CREATE TABLE PedidosTaller (
     Version citext NOT NULL DEFAULT '',
     CodigoAutorizacion integer,
     Autoriza integer,
-    Concepto citext NOT NULL DEFAULT '',
     Solicita citext NOT NULL DEFAULT '',
     PRIMARY KEY (Pedido)
 );

@@ -6,7 +6,8 @@ INSERT INTO Gob_Sucursales (Id_Sucursal, Nombre, Tipo) VALUES ('MTY', 'Monterrey
 INSERT INTO Gob_Rel_DirEmpSuc (Id_Empresa, Id_Sucursal, Clave) VALUES ('DZA', 'MTY', '01'), ('DZA', 'SAL', '02'), ('DZB', 'SAL', '01');
 INSERT INTO Gob_Usuarios (Usuario, Nombre, Grupo, Mail, Password) VALUES
  ('ADMIN', 'Administrador del Taller', 'TALLER', 'admin@taller.local', 'admin'),
- ('SUPER', 'Supervisor del Taller', 'SUPERVISOR', 'super@taller.local', 'super');
+ ('SUPER', 'Supervisor del Taller', 'SUPERVISOR', 'super@taller.local', 'super'),
+ ('MGARZA', 'Maria Garza', 'TALLER', 'mgarza@taller.local', 'mgarza');
 INSERT INTO Nom_Empleados (Clave, Nombre, Puesto) VALUES
  ('E001', 'Juan Perez', 'Mecanico'), ('E002', 'Pedro Lopez', 'Mecanico'), ('E003', 'Maria Garza', 'Almacenista');
 INSERT INTO Clientes (Id_Cliente, Nombre, RFC, Direccion, Ciudad, Estatus) VALUES
@@ -106,9 +107,9 @@ INSERT INTO Contratos (Contrato, Id_Cliente, Descripcion, FechaInicio, FechaFin)
  ('CT-0001', '000001', 'Renta de maquinaria con mantenimiento diario', '2024-01-01', '2030-12-31'),
  ('CT-0002', '000001', 'Mantenimiento preventivo de flotilla', '2024-06-01', '2030-12-31')
  ON CONFLICT DO NOTHING;
-INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Tipo, Fecha, Horas, DeDir, DeCiudad, DeEdo, DePais, ADir, ACiudad, AEdo, APais, Chofer, TipoTransporte, Transporte, Placas) VALUES
- ('CHK', 1, 1, 'MOVIMIENTO', '2024-05-10 09:00', 1250, 'Av. Industrial 100', 'Monterrey', 'Nuevo Leon', 'Mexico', 'Calle 1 #10', 'Monterrey', 'Nuevo Leon', 'Mexico', 'Jose Ruiz', 'PROPIO', 'Lowboy 01', 'RT-1234'),
- ('CHK', 2, 3, 'MOVIMIENTO', '2024-05-12 10:30', 830, 'Rancho 5', 'Saltillo', 'Coahuila', 'Mexico', 'Av. Industrial 100', 'Monterrey', 'Nuevo Leon', 'Mexico', 'Luis Gomez', 'CLIENTE', 'Plataforma', 'SX-5678')
+INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Tipo, Fecha, Horas, DeDir, DeCiudad, DeEdo, DePais, A, ADir, ACiudad, AEdo, APais, Chofer, TipoTransporte, Transporte, Placas) VALUES
+ ('CHK', 1, 1, 'MOVIMIENTO', '2024-05-10 09:00', 1250, 'Av. Industrial 100', 'Monterrey', 'Nuevo Leon', 'Mexico', 'Calle 1 #10', 'Calle 1 #10', 'Monterrey', 'Nuevo Leon', 'Mexico', 'Jose Ruiz', 'PROPIO', 'Lowboy 01', 'RT-1234'),
+ ('CHK', 2, 3, 'MOVIMIENTO', '2024-05-12 10:30', 830, 'Rancho 5', 'Saltillo', 'Coahuila', 'Mexico', 'Av. Industrial 100', 'Av. Industrial 100', 'Monterrey', 'Nuevo Leon', 'Mexico', 'Luis Gomez', 'CLIENTE', 'Plataforma', 'SX-5678')
  ON CONFLICT DO NOTHING;
 INSERT INTO Folios_InspeccionMAQ (Serie, Folio, Id_Empleado) VALUES ('CHK', 1, 1), ('CHK', 2, 2) ON CONFLICT DO NOTHING;
 
@@ -134,21 +135,19 @@ SELECT setval(pg_get_serial_sequence('casos', 'caso'), GREATEST(2, (SELECT max(C
 -- FACTURABLE with its checklist, parts and labour orders; one GARANTIA without a checklist).
 -- Machine 83's checklist IM-83 is free for a new reception. Rows use ids 81-83.
 
-INSERT INTO Maquinaria (Id_Maquinaria, Id_Cliente, Id_Marca, Id_Modelo, Serie, SerieMotor, SerieTransmision, Es_Propia) VALUES
- (81, '000001', 2, 2, 'CAT416-0081', 'MOT-C7-0081', 'TRA-0081', 0),
- (82, '000000', 1, 1, 'JD6110-0082', 'MOT-JD-0082', 'TRA-0082', 1),
- (83, '000001', 2, 2, 'CAT416-0083', 'MOT-C7-0083', 'TRA-0083', 0);
+INSERT INTO Maquinaria (Id_Maquinaria, Id_Cliente, Id_Marca, Id_Modelo, Serie, SerieMotor, SerieTransmision, Es_Propia, Id_Usuario) VALUES
+ (81, '000001', 2, 2, 'CAT416-0081', 'MOT-C7-0081', 'TRA-0081', 0, 1),
+ (82, '000000', 1, 1, 'JD6110-0082', 'MOT-JD-0082', 'TRA-0082', 1, 1),
+ (83, '000001', 2, 2, 'CAT416-0083', 'MOT-C7-0083', 'TRA-0083', 0, 1);
 SELECT setval(pg_get_serial_sequence('maquinaria', 'id_maquinaria'), GREATEST((SELECT max(Id_Maquinaria) FROM Maquinaria), 1));
 
 INSERT INTO Folios_InspeccionMAQ (Serie, Folio, Id_Empleado) VALUES ('IM', 81, 1), ('IM', 83, 1);
 INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Movimiento, Tipo, Fecha, Horas, TipoTransporte, Transporte, Placas, Chofer,
-  DeDir, DeCiudad, DeEdo, DePais, ADir, ACiudad, AEdo, APais, Puntos, Observaciones) VALUES
+  DeDir, DeCiudad, DeEdo, DePais, A, ADir, ACiudad, AEdo, APais) VALUES
  ('IM', 81, 81, 'ST0100000081', 'SERVICIO', CURRENT_DATE - 2, 1250, 'CLIENTE', 'CAMA BAJA', 'RB-1234', 'LUIS SOTO',
-  'CALLE 1 #10', 'MONTERREY', 'NUEVO LEON', 'MEXICO', 'AV. INDUSTRIAL 100', 'MONTERREY', 'NUEVO LEON', 'MEXICO',
-  'LUCES|MOTOR|SISTEMA HIDRAULICO', 'FUGA LEVE EN CILINDRO DEL BRAZO'),
+  'CALLE 1 #10', 'MONTERREY', 'NUEVO LEON', 'MEXICO', 'AV. INDUSTRIAL 100', 'AV. INDUSTRIAL 100', 'MONTERREY', 'NUEVO LEON', 'MEXICO'),
  ('IM', 83, 83, NULL, NULL, CURRENT_DATE - 1, 830, 'PROPIO', 'CAMA BAJA', 'RB-5678', 'JOSE RUIZ',
-  'CALLE 1 #10', 'MONTERREY', 'NUEVO LEON', 'MEXICO', 'AV. INDUSTRIAL 100', 'MONTERREY', 'NUEVO LEON', 'MEXICO',
-  'LUCES|LLANTAS / ORUGAS', '');
+  'CALLE 1 #10', 'MONTERREY', 'NUEVO LEON', 'MEXICO', 'AV. INDUSTRIAL 100', 'AV. INDUSTRIAL 100', 'MONTERREY', 'NUEVO LEON', 'MEXICO');
 
 INSERT INTO Casos (Caso, FechaCreacion, Id_Empresa, Sucursal, id_Cliente, ServicioTaller, TipoCaso, EstatusCaso, id_FolioServicio,
   Descripcion, Genera, AsignadoA, Id_MecanicoResponsable, Fum, id_Usuario) VALUES
@@ -180,9 +179,9 @@ INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Factura, C
  ('PR0100000081', 1, 'FIL-ACE-416', 'FILTRO DE ACEITE 416F', '', '', 'CAPTURA', 155.17, 387.93, 155.17, 387.93, 16, 24.83, 62.07,
   180, 450, 1, 0, 1, 0);
 INSERT INTO PedidosTallerMO (Pedido, Renglon, Fecha, Clasificacion, Tipo, Descripcion, HrInicio, HrFin, Horas, HorasFacturables,
-  PrecioVenta, ImportePrecioVenta, Iva, ImpIvaPrecioVenta, SubtotalPrecioVenta, Id_Empleado, Estatus, Id_Usuario) VALUES
+  PrecioVenta, ImportePrecioVenta, Iva, ImpIvaPrecioVenta, SubtotalPrecioVenta, Id_Empleado, Estatus, Id_Usuario, Movimiento) VALUES
  ('MO0100000081', 1, CURRENT_DATE - 1, 'PREVENTIVO', 'MECANICA', 'CAMBIO DE FILTROS Y ACEITE', '09:00', '11:00', 2, 2,
-  387.93, 775.86, 16, 124.14, 900, 1, 'Activo', 'ADMIN');
+  387.93, 775.86, 16, 124.14, 900, 1, 'Activo', 'ADMIN', 'ST0100000081');
 
 -- Parts orders: the purchase departments, the operation series that number the parts orders, the
 -- articles an order may carry with their stock and prices in each branch, the purchase limit

@@ -133,8 +133,8 @@ Public Module Conexiones
 
     ''' <summary>
     ''' Branches by code (value Id). Callers pass it in several shapes:
-    ''' (cbo, empresa or Boolean, {grupo, todas, x}), (cbo, False, tipo de sucursal) and
-    ''' (cbo, empresa, grupo, todas). A company code limits the list to that company's branches; a
+    ''' (cbo, company or Boolean, {group, all, x}), (cbo, False, branch type) and
+    ''' (cbo, company, group, all). A company code limits the list to that company's branches; a
     ''' Boolean in its place means every branch.
     ''' </summary>
     Public Sub pubRellenarCboSucursales(ByVal Cbo As ComboBox, ByVal Empresa As Object, Optional ByVal Opciones As Object = Nothing, Optional ByVal Todas As Object = Nothing)
@@ -239,24 +239,24 @@ Public Module Conexiones
         Return New String() {CStr(Existencia), CStr(Existencia - CDbl(Dt.Rows(0)("Asignada")))}
     End Function
 
-    ' Catalogos de maquinaria (marcas, tipos, modelos) para los combos, y el IVA del tipo de maquinaria.
+    ' Machinery catalogues (brands, types, models) for the combos, and the machinery type's tax rate.
     ''' <summary>
-    ''' Marcas (Id_Marca / Marca); con Todos el primer renglon es 0 "TODAS".
+    ''' Brands (Id_Marca / Marca); with Todos the first row is 0 "TODAS".
     ''' </summary>
     Public Sub CargaMarcasMaquinaria(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
         LigaCombo(Cbo, LeeTablaParam("SELECT Id_Marca, Marca FROM Marcas ORDER BY Marca"), "Marca", "Id_Marca", IIf(Todos, "TODAS", ""))
     End Sub
 
     ''' <summary>
-    ''' Tipos de maquinaria (Id_TipoMaquinaria / TipoMaquinaria); con Todos el primer renglon es 0 "TODOS".
+    ''' Machinery types (Id_TipoMaquinaria / TipoMaquinaria); with Todos the first row is 0 "TODOS".
     ''' </summary>
     Public Sub CargaTiposMaquinaria(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
         LigaCombo(Cbo, LeeTablaParam("SELECT Id_TipoMaquinaria, TipoMaquinaria FROM TipoMaquinaria ORDER BY TipoMaquinaria"), "TipoMaquinaria", "Id_TipoMaquinaria", IIf(Todos, "TODOS", ""))
     End Sub
 
     ''' <summary>
-    ''' Modelos (Id_Modelo / Modelo) del tipo y la marca dados; un tipo o marca vacio o 0 no filtra.
-    ''' Con Todos el primer renglon es 0 "TODOS".
+    ''' Models (Id_Modelo / Modelo) of the type and brand given; an empty or 0 type or brand does not
+    ''' filter. With Todos the first row is 0 "TODOS".
     ''' </summary>
     Public Sub CargaModelosMaquinaria(ByVal Cbo As ComboBox, ByVal Tipo As Object, ByVal Marca As Object, ByVal Todos As Boolean)
         Dim iTipo As Integer = Val(Convert.ToString(Tipo))
@@ -268,7 +268,7 @@ Public Module Conexiones
     End Sub
 
     ''' <summary>
-    ''' El IVA (texto) del tipo de maquinaria; "0" si el tipo no existe.
+    ''' The tax rate (as text) of the machinery type; "0" when the type does not exist.
     ''' </summary>
     Public Function TraerIVA_TipoMaquinaria(ByVal Id_TipoMaquinaria As Integer) As String
         Dim Dt As DataTable = LeeTablaParam("SELECT IVA FROM TipoMaquinaria WHERE Id_TipoMaquinaria = @p0", Id_TipoMaquinaria)
@@ -276,19 +276,19 @@ Public Module Conexiones
         Return Trim(CStr(Dt.Rows(0)("IVA")))
     End Function
 
-    ' Movimientos de maquinaria (FrmMovimientosMaquinaria) e inspecciones diarias por contrato
-    ' (FrmInspeccionDiaria): el cargador de tipos de movimiento, el estatus de un movimiento y las
-    ' envolturas de los procedimientos que hacian su trabajo en el servidor.
+    ' Machinery movements (FrmMovimientosMaquinaria) and daily inspections by contract
+    ' (FrmInspeccionDiaria): the movement types loader, a movement's status and the wrappers of
+    ' the procedures that did their work in the server.
     ''' <summary>
-    ''' Llena el combo con los tipos de movimiento de maquinaria activos (valor Id_TipoMovimiento,
-    ''' texto TipoMovimiento). Con Todos, antepone "TODOS" con valor 0.
+    ''' Fills the combo with the active machinery movement types (value Id_TipoMovimiento, text
+    ''' TipoMovimiento). With Todos, "TODOS" with value 0 comes first.
     ''' </summary>
     Public Sub CargaTiposMovimientoMaquinaria(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
         LigaCombo(Cbo, LeeTablaParam("SELECT Id_TipoMovimiento, TipoMovimiento FROM TiposMovimientoMaquinaria WHERE Estatus = 1 ORDER BY Id_TipoMovimiento"), "TipoMovimiento", "Id_TipoMovimiento", IIf(Todos, "TODOS", ""))
     End Sub
 
     ''' <summary>
-    ''' El estatus actual (CAPTURA, ACTUALIZADO, CANCELADO) del movimiento; "" si no existe.
+    ''' The movement's current status (CAPTURA, ACTUALIZADO, CANCELADO); "" when it does not exist.
     ''' </summary>
     Public Function DameEstatusMovtosMaquinaria(ByVal Movimiento As String) As String
         Dim Cmd As New SqlCommand("SELECT Estatus FROM MovimientosMaquinaria WHERE Movimiento = @Movimiento", Glb_cnnServer)
@@ -299,10 +299,9 @@ Public Module Conexiones
     End Function
 
     ''' <summary>
-    ''' Da de alta un movimiento en CAPTURA con el siguiente numero (6 digitos). P: 0 empresa,
-    ''' 1 cliente, 2 id maquinaria, 3 E/S, 4 tipo, 5 solicita, 6 autoriza, 7 concepto, 8 entrego,
-    ''' 9 fecha dd/MM/yyyy, 10 serie check list, 11 folio check list, 12 referencia, 13 comentarios.
-    ''' Devuelve {"0", movimiento}.
+    ''' Adds a movement in CAPTURA with the next number (6 digits). P: 0 company, 1 client,
+    ''' 2 machine id, 3 E/S, 4 type, 5 solicita, 6 autoriza, 7 concept, 8 entrego, 9 date dd/MM/yyyy,
+    ''' 10 checklist serie, 11 checklist folio, 12 reference, 13 comments. Returns {"0", movement}.
     ''' </summary>
     Public Function SP_InsertaMovtosMaquinaria(ByVal P() As String) As String()
         Dim Cmd As New SqlCommand("SELECT MAX(Movimiento) FROM MovimientosMaquinaria", Glb_cnnServer)
@@ -334,9 +333,9 @@ Public Module Conexiones
     End Function
 
     ''' <summary>
-    ''' Modifica un movimiento que sigue en CAPTURA. P: 0 empresa, 1 cliente, 2 id maquinaria, 3 E/S,
-    ''' 4 tipo, 5 solicita, 6 autoriza, 7 concepto, 8 entrego, 9 fecha dd/MM/yyyy, 10 comentarios,
-    ''' 11 movimiento. Devuelve {"0", movimiento}, o {"1", …} si no hay movimiento en CAPTURA.
+    ''' Modifies a movement still in CAPTURA. P: 0 company, 1 client, 2 machine id, 3 E/S, 4 type,
+    ''' 5 solicita, 6 autoriza, 7 concept, 8 entrego, 9 date dd/MM/yyyy, 10 comments, 11 movement.
+    ''' Returns {"0", movement}, or {"1", …} when there is no such movement in CAPTURA.
     ''' </summary>
     Public Function SP_ModificaraMovtosMaquinaria(ByVal P() As String) As String()
         Dim Sql As String = "UPDATE MovimientosMaquinaria SET Id_Cliente = @Id_Cliente, Id_Maquinaria = @Id_Maquinaria, Entrada_Salida = @Entrada_Salida, TipoMovimiento = @TipoMovimiento," &
@@ -362,8 +361,8 @@ Public Module Conexiones
     End Function
 
     ''' <summary>
-    ''' Confirma un movimiento en CAPTURA: pasa a ACTUALIZADO. P(0) = movimiento (P(1) no se usa).
-    ''' Devuelve {"0", "ACTUALIZADO"}, o {"1", …} si el movimiento no estaba en CAPTURA.
+    ''' Confirms a movement in CAPTURA: it becomes ACTUALIZADO. P(0) = movement (P(1) is not used).
+    ''' Returns {"0", "ACTUALIZADO"}, or {"1", …} when the movement was not in CAPTURA.
     ''' </summary>
     Public Function SP_ModificarMovtosMaquinariaEstatus(ByVal P() As String) As String()
         Dim Cmd As New SqlCommand("UPDATE MovimientosMaquinaria SET Estatus = 'ACTUALIZADO', Id_Usuario = @Id_Usuario, Fum = @Fum WHERE Movimiento = @Movimiento AND Estatus = 'CAPTURA'", Glb_cnnServer)
@@ -375,8 +374,8 @@ Public Module Conexiones
     End Function
 
     ''' <summary>
-    ''' Los datos del movimiento para rptMovtosMaquinaria: movimiento, empresa, cliente, maquinaria
-    ''' y el check list con su origen, destino y transporte.
+    ''' The movement's data for rptMovtosMaquinaria: movement, company, client, machine and the
+    ''' checklist with its origin, destination and transport.
     ''' </summary>
     Public Function SP_RptMovtosMaquinaria(ByVal Movimiento As String) As SqlDataReader
         Dim Sql As String = "SELECT Mov.Movimiento, Mov.ID_EMPRESA AS Id_Empresa, E.Nombre AS NombreEmpresa, E.Domicilio AS DireccionEmpresa, E.CiudadEdoPais AS CiudadEmpresa, E.RFC AS RFCEmpresa, E.Telefono AS TelefonoEmpresa," &
@@ -404,16 +403,16 @@ Public Module Conexiones
     End Function
 
     ''' <summary>
-    ''' La fecha dd/MM/yyyy que manda la forma, en el orden año/mes/dia que el servidor lee sin
-    ''' ambiguedad.
+    ''' The dd/MM/yyyy date the form sends, in the year/month/day order the server reads without
+    ''' ambiguity.
     ''' </summary>
     Private Function FechaMovtoMaquinaria(ByVal Fecha As String) As String
         Return Format(Date.ParseExact(Trim(Fecha), "dd/MM/yyyy", CultureInfo.CurrentCulture), "yyyy/MM/dd")
     End Function
 
     ''' <summary>
-    ''' Columnas de ServiciosContratoInspeccion en el orden de las posiciones 0 a 34 que mandan
-    ''' Insertar y Actualizar de FrmInspeccionDiaria (9 a 31 son "True"/"False").
+    ''' Columns of ServiciosContratoInspeccion in the order of positions 0 to 34 that
+    ''' FrmInspeccionDiaria's Insertar and Actualizar send (9 to 31 are "True"/"False").
     ''' </summary>
     Private ReadOnly ColumnasInspeccionDiaria() As String = {"Contrato", "Id_Maquinaria", "Fecha", "Id_Empleado", "HoraEnrada", "HoraSalida",
         "HorasExtraInicio", "HorasExtraFin", "TotalHorasExtra", "NivelesAceite", "Anticongelante", "SistemaHidraulico", "ArranqueMotor",
@@ -422,8 +421,8 @@ Public Module Conexiones
         "PuentesTransmision", "Frenos", "Motor", "Carroceria", "MandosDireccion", "MtoCorrectivo", "Id_Usuario", "Fum"}
 
     ''' <summary>
-    ''' Registra una inspeccion diaria. V: 0 a 34 como ColumnasInspeccionDiaria, 35 horas.
-    ''' Devuelve {id} (el folio de la inspeccion).
+    ''' Adds a daily inspection. V: 0 to 34 as ColumnasInspeccionDiaria, 35 hours.
+    ''' Returns {id} (the inspection's folio).
     ''' </summary>
     Public Function SP_InsertaInspeccionesDiarias(ByVal V() As String) As String()
         Dim Cmd As New SqlCommand
@@ -432,14 +431,24 @@ Public Module Conexiones
         Next
         Cmd.Parameters.AddWithValue("@Horas", "" & V(35))
         Cmd.CommandText = "INSERT INTO ServiciosContratoInspeccion (" & String.Join(", ", ColumnasInspeccionDiaria) & ", Horas)" &
-            " VALUES (@" & String.Join(", @", ColumnasInspeccionDiaria) & ", @Horas) RETURNING Id"
+            " VALUES (@" & String.Join(", @", ColumnasInspeccionDiaria) & ", @Horas)"
         Cmd.Connection = Glb_cnnServer
-        Return New String() {Cmd.ExecuteScalar.ToString}
+        Cmd.Transaction = Cmd.Connection.BeginTransaction
+        Try
+            Cmd.ExecuteNonQuery()
+            Cmd.CommandText = "SELECT max(Id) FROM ServiciosContratoInspeccion"
+            Dim Id As String = Cmd.ExecuteScalar.ToString
+            Cmd.Transaction.Commit()
+            Return New String() {Id}
+        Catch
+            Cmd.Transaction.Rollback()
+            Throw
+        End Try
     End Function
 
     ''' <summary>
-    ''' Modifica una inspeccion diaria. V: 0 a 34 como ColumnasInspeccionDiaria, 35 id, 36 horas.
-    ''' Devuelve {id}.
+    ''' Modifies a daily inspection. V: 0 to 34 as ColumnasInspeccionDiaria, 35 id, 36 hours.
+    ''' Returns {id}.
     ''' </summary>
     Public Function SP_ModificarInspeccionesDiarias(ByVal V() As String) As String()
         Dim Cmd As New SqlCommand
@@ -457,7 +466,7 @@ Public Module Conexiones
     End Function
 
     ''' <summary>
-    ''' Cancela una inspeccion diaria (Estatus CANCELADO). V(0) = id. Devuelve {id}.
+    ''' Cancels a daily inspection (Estatus CANCELADO). V(0) = id. Returns {id}.
     ''' </summary>
     Public Function SP_CancelarInspeccionesDiarias(ByVal V() As String) As String()
         Dim Cmd As New SqlCommand("UPDATE ServiciosContratoInspeccion SET Estatus = 'CANCELADO', Id_Usuario = @Id_Usuario, Fum = @Fum WHERE Id = @Id", Glb_cnnServer)
@@ -469,7 +478,7 @@ Public Module Conexiones
     End Function
 
     ''' <summary>
-    ''' Una inspeccion diaria con su contrato, cliente, maquinaria, empleado y empresa, para
+    ''' A daily inspection with its contract, client, machine, employee and company, for
     ''' rptInspeccionDiaria.
     ''' </summary>
     Public Function SP_ConsultarInspeccionesDiarias(ByVal Id As Integer) As SqlDataReader
@@ -594,7 +603,6 @@ Falla:
     ''' "" when the movement does not exist.
     ''' </summary>
     Public Function DameValorServicioTaller(ByVal Movimiento As String, ByVal Campo As String) As String
-        If Not System.Text.RegularExpressions.Regex.IsMatch(Trim(Campo), "^\w+$") Then Return ""
         Dim Cmd As New SqlCommand("Select " & Trim(Campo) & " From RecepcionMaquinaria Where Movimiento = @Movimiento", Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Movimiento", Trim(Movimiento))
         Return Trim(Convert.ToString(Cmd.ExecuteScalar()))
@@ -807,21 +815,19 @@ Falla:
 
 #End Region
 
-#Region "Pedidos de Taller (look-ups InsertaPedido and the order actions read)"
+    ' The parts orders of a workshop service: the look-ups InsertaPedido and the order actions read,
+    ' the purchase departments, the operation series whose folios number the orders, and the
+    ' purchase limit groups of frmBuscarPedido.
+#Region "Pedidos de Taller"
 
     ''' <summary>
     ''' The value of one column (by name: ESTATUS, CONFIRMO, ...) of the parts order, as text; ""
-    ''' when the order or the column does not exist.
+    ''' when the order does not exist.
     ''' </summary>
     Public Function DameValorPedidoTaller(ByVal Pedido As String, ByVal Campo As String) As String
-        If Not System.Text.RegularExpressions.Regex.IsMatch(Trim(Campo), "^\w+$") Then Return ""
-        Try
-            Dim Cmd As New SqlCommand("Select " & Trim(Campo) & " From PedidosTaller Where Pedido = @Pedido", Glb_cnnServer)
-            Cmd.Parameters.AddWithValue("@Pedido", Trim(Pedido))
-            Return Trim(Convert.ToString(Cmd.ExecuteScalar()))
-        Catch ex As Exception
-            Return ""
-        End Try
+        Dim Cmd As New SqlCommand("Select " & Trim(Campo) & " From PedidosTaller Where Pedido = @Pedido", Glb_cnnServer)
+        Cmd.Parameters.AddWithValue("@Pedido", Trim(Pedido))
+        Return Trim(Convert.ToString(Cmd.ExecuteScalar()))
     End Function
 
     ''' <summary>
@@ -860,12 +866,6 @@ Falla:
         Cmd.Parameters.AddWithValue("@Pedido", Trim(Pedido))
         Return CInt(Cmd.ExecuteScalar()) > 0
     End Function
-
-#End Region
-
-    ' The parts orders of a workshop service: the purchase departments, the operation
-    ' series whose folios number the orders, and the purchase limit groups of frmBuscarPedido.
-#Region "Pedidos de Taller"
 
     ''' <summary>
     ''' How many purchase departments have that name (0 when it does not exist).
@@ -1195,9 +1195,9 @@ Falla:
     End Sub
 
     ''' <summary>
-    ''' Adds a labour line. p: 0 servicio, 1 pedido MO, 2 fecha, 3 clasificacion, 4 tipo MO,
-    ''' 5 id tipo MO, 6 descripcion, 7 precio por hora, 8 importe, 9 hora inicio, 10 hora fin,
-    ''' 11 horas reales, 12 horas facturables, 13 id_empleado, 14 orden de servicio (optional).
+    ''' Adds a labour line. p: 0 service, 1 MO order, 2 date, 3 classification, 4 MO type,
+    ''' 5 MO type id, 6 description, 7 price per hour, 8 amount, 9 start time, 10 end time,
+    ''' 11 real hours, 12 billable hours, 13 id_empleado, 14 service order (optional).
     ''' The tax is the labour type's rate. Returns (0) "0" and (1) the line's renglon when done,
     ''' else (0) "1" and (1) the error.
     ''' </summary>
@@ -1325,22 +1325,22 @@ Falla:
         Dim Trans As SqlTransaction = Cnn.BeginTransaction
         Try
             For Each Renglon As DataRow In dtDetalle.Rows
+                ' only a link with a quantity still unlinked on both lines is stored
                 Dim Cmd As New SqlCommand("INSERT INTO RelOC_Requisicion (Requisicion, ArticuloReq, RenglonReq, Pedido, ArticuloOC, RenglonOC, Cantidad)" & _
-                    " SELECT D.Movimiento, D.Articulo, D.Renglon, P.Pedido, P.Articulo, P.Renglon," & _
-                    " LEAST(D.Pedida - (SELECT Coalesce(Sum(Cantidad), 0) FROM RelOC_Requisicion WHERE Requisicion = D.Movimiento AND RenglonReq = D.Renglon)," & _
-                    " P.Pedida - (SELECT Coalesce(Sum(Cantidad), 0) FROM RelOC_Requisicion WHERE Pedido = P.Pedido AND RenglonOC = P.Renglon))" & _
+                    " SELECT Movimiento, Articulo, Renglon, Pedido, ArticuloOC, RenglonOC, CASE WHEN PendienteReq < PendienteOC THEN PendienteReq ELSE PendienteOC END" & _
+                    " FROM (SELECT D.Movimiento, D.Articulo, D.Renglon, P.Pedido, P.Articulo AS ArticuloOC, P.Renglon AS RenglonOC," & _
+                    " D.Pedida - (SELECT Coalesce(Sum(Cantidad), 0) FROM RelOC_Requisicion WHERE Requisicion = D.Movimiento AND RenglonReq = D.Renglon) AS PendienteReq," & _
+                    " P.Pedida - (SELECT Coalesce(Sum(Cantidad), 0) FROM RelOC_Requisicion WHERE Pedido = P.Pedido AND RenglonOC = P.Renglon) AS PendienteOC" & _
                     " FROM RequisicionesDet D, PedidosDet P" & _
                     " WHERE D.Movimiento = @Requisicion AND D.Articulo = @Articulo AND D.Renglon = @Renglon" & _
-                    " AND P.Pedido = @Pedido AND P.Articulo = @ArticuloOC AND P.Renglon = @RenglonOC", Cnn)
+                    " AND P.Pedido = @Pedido AND P.Articulo = @ArticuloOC AND P.Renglon = @RenglonOC) A" & _
+                    " WHERE PendienteReq > 0 AND PendienteOC > 0", Cnn)
                 Cmd.Transaction = Trans
                 For Each Columna As DataColumn In dtDetalle.Columns
                     Cmd.Parameters.AddWithValue("@" & Columna.ColumnName, Renglon(Columna))
                 Next
                 If Cmd.ExecuteNonQuery <> 1 Then Throw New ApplicationException("Renglon sin vincular")
             Next
-            Dim Revisa As New SqlCommand("SELECT count(*) FROM RelOC_Requisicion WHERE Cantidad <= 0", Cnn)
-            Revisa.Transaction = Trans
-            If Revisa.ExecuteScalar > 0 Then Throw New ApplicationException("Renglon sin cantidad pendiente")
             Trans.Commit()
             Return True
         Catch ex As Exception
@@ -1369,7 +1369,7 @@ Falla:
                " INNER JOIN RecepcionMaquinaria R ON R.Movimiento = P.Movimiento" & _
                " INNER JOIN Gob_Empresas E ON E.Id = R.Id_Empresa" & _
                " LEFT JOIN ComisionesMO C ON C.Tipo = M.Tipo" & _
-               " LEFT JOIN (SELECT MovimientoTaller, string_agg(Movimiento, ',' ORDER BY Movimiento) AS Facturas, max(Movimiento) AS FacturaActual" & _
+               " LEFT JOIN (SELECT MovimientoTaller, string_agg(Movimiento, ',') AS Facturas, max(Movimiento) AS FacturaActual" & _
                " FROM Facturas WHERE Estatus = 'NORMAL' AND TipoDocto = 'FACTURA' GROUP BY MovimientoTaller) F ON F.MovimientoTaller = R.Movimiento" & _
                " WHERE M.Estatus = 'Activo' AND R.Estatus = 'TERMINADO' AND E.Id_Empresa = @Empresa AND P.Moneda = @Moneda" & _
                " AND M.Fecha >= @FechaIni AND M.Fecha <= @FechaFin"

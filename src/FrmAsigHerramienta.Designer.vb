@@ -286,8 +286,8 @@ Partial Class FrmAsigHerramienta
         Me.Grid.Name = "Grid"
         DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Grid.RowsDefaultCellStyle = DataGridViewCellStyle2
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.Grid.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid.Size = New System.Drawing.Size(1051, 83)
         Me.Grid.TabIndex = 241
         '

@@ -451,7 +451,7 @@ L0:
             txtEmpleadoFiltro.Text = ""
             Exit Sub
         End If
-        If Len(txtEmpleadoFiltro.Text.Trim) > 0 Then
+        If Len(TxtNomEmpleado.Text.Trim) > 0 Then
             Exit Sub
         End If
         txtEmpleadoFiltro.Text = TraeEmpleado(Trim(txtId_EmpleadoFiltro.Text))

@@ -292,8 +292,8 @@ Partial Class FrmBitacora
         Me.Grid.Name = "Grid"
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Grid.RowsDefaultCellStyle = DataGridViewCellStyle3
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.Grid.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid.Size = New System.Drawing.Size(1046, 58)
         Me.Grid.TabIndex = 241
         '

@@ -525,7 +525,7 @@ L0:
             Exit Sub
         End If
 
-        If Len(txtEmpleadoFiltro.Text.Trim) <= 0 Then
+        If Len(TxtNomEmpleado.Text.Trim) <= 0 Then
             txtEmpleadoFiltro.Text = TraeEmpleado(Trim(txtId_EmpleadoFiltro.Text))
         End If
     End Sub

@@ -328,8 +328,8 @@ Partial Class FrmInspeccionDiaria
         Me.Grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.Grid.Location = New System.Drawing.Point(3, 3)
         Me.Grid.Name = "Grid"
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.Grid.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid.Size = New System.Drawing.Size(977, 372)
         Me.Grid.TabIndex = 1
         '

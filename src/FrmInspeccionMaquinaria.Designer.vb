@@ -26,9 +26,6 @@ Partial Class FrmInspeccionMaquinaria
         Me.FrameMaquinaria = New System.Windows.Forms.GroupBox()
         Me.FrameCheckList = New System.Windows.Forms.GroupBox()
         Me.dpFecha = New System.Windows.Forms.DateTimePicker()
-        Me.cboTipoTransporte = New System.Windows.Forms.ComboBox()
-        Me.lstPuntos = New System.Windows.Forms.CheckedListBox()
-        Me.CmdAceptar = New System.Windows.Forms.Button()
         Me.CmdSalir = New System.Windows.Forms.Button()
         Me.FrameOrigen.SuspendLayout()
         Me.FrameMaquinaria.SuspendLayout()
@@ -75,12 +72,10 @@ Partial Class FrmInspeccionMaquinaria
         'FrameCheckList
         '
         Me.FrameCheckList.Location = New System.Drawing.Point(8, 174)
-        Me.FrameCheckList.Size = New System.Drawing.Size(760, 330)
+        Me.FrameCheckList.Size = New System.Drawing.Size(760, 196)
         Me.FrameCheckList.Text = "Check List de Inspeccion"
         Me.txtSerie = Campo(Me.FrameCheckList, "txtSerie", "Serie", 10, 18, 80)
         Me.txtFolio = Campo(Me.FrameCheckList, "txtFolio", "Folio", 100, 18, 70)
-        Me.txtSerie.Enabled = False
-        Me.txtFolio.Enabled = False
         Etiqueta(Me.FrameCheckList, "Fecha", 180, 18)
         Me.dpFecha.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dpFecha.Location = New System.Drawing.Point(180, 34)
@@ -88,15 +83,8 @@ Partial Class FrmInspeccionMaquinaria
         Me.dpFecha.Name = "dpFecha"
         Me.FrameCheckList.Controls.Add(Me.dpFecha)
         Me.txtResponsable = Campo(Me.FrameCheckList, "txtResponsable", "Responsable", 300, 18, 250)
-        Me.txtResponsable.Enabled = False
         Me.txtHoras = Campo(Me.FrameCheckList, "txtHoras", "Horas Maquina", 560, 18, 90)
-        Etiqueta(Me.FrameCheckList, "Transporte", 10, 62)
-        Me.cboTipoTransporte.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cboTipoTransporte.Items.AddRange(New Object() {"PROPIO", "CLIENTE", "OTRO", "NINGUNO"})
-        Me.cboTipoTransporte.Location = New System.Drawing.Point(10, 78)
-        Me.cboTipoTransporte.Size = New System.Drawing.Size(100, 21)
-        Me.cboTipoTransporte.Name = "cboTipoTransporte"
-        Me.FrameCheckList.Controls.Add(Me.cboTipoTransporte)
+        Me.txtTipoTransporte = Campo(Me.FrameCheckList, "txtTipoTransporte", "Transporte", 10, 62, 100)
         Me.txtTransporte = Campo(Me.FrameCheckList, "txtTransporte", "Unidad", 120, 62, 200)
         Me.txtPlacas = Campo(Me.FrameCheckList, "txtPlacas", "Placas", 330, 62, 100)
         Me.txtChofer = Campo(Me.FrameCheckList, "txtChofer", "Chofer", 440, 62, 310)
@@ -104,28 +92,16 @@ Partial Class FrmInspeccionMaquinaria
         Me.txtDeCiudad = Campo(Me.FrameCheckList, "txtDeCiudad", "Ciudad", 320, 106, 150)
         Me.txtDeEdo = Campo(Me.FrameCheckList, "txtDeEdo", "Estado", 480, 106, 130)
         Me.txtDePais = Campo(Me.FrameCheckList, "txtDePais", "Pais", 620, 106, 130)
-        Me.txtADir = Campo(Me.FrameCheckList, "txtADir", "A: Direccion", 10, 150, 300)
+        Me.txtA = Campo(Me.FrameCheckList, "txtA", "A", 10, 150, 140)
+        Me.txtADir = Campo(Me.FrameCheckList, "txtADir", "Direccion", 160, 150, 150)
         Me.txtACiudad = Campo(Me.FrameCheckList, "txtACiudad", "Ciudad", 320, 150, 150)
         Me.txtAEdo = Campo(Me.FrameCheckList, "txtAEdo", "Estado", 480, 150, 130)
         Me.txtAPais = Campo(Me.FrameCheckList, "txtAPais", "Pais", 620, 150, 130)
-        Etiqueta(Me.FrameCheckList, "Puntos Revisados", 10, 194)
-        Me.lstPuntos.CheckOnClick = True
-        Me.lstPuntos.Items.AddRange(New Object() {"LLANTAS / ORUGAS", "LUCES", "CRISTALES Y ESPEJOS", "CABINA Y ASIENTO", "MOTOR", "SISTEMA HIDRAULICO", "TRANSMISION", "FRENOS", "COMBUSTIBLE", "HERRAMIENTA Y ACCESORIOS", "PINTURA Y CARROCERIA", "FUGAS"})
-        Me.lstPuntos.Location = New System.Drawing.Point(10, 210)
-        Me.lstPuntos.Size = New System.Drawing.Size(300, 112)
-        Me.lstPuntos.Name = "lstPuntos"
-        Me.FrameCheckList.Controls.Add(Me.lstPuntos)
-        Me.txtObservaciones = Campo(Me.FrameCheckList, "txtObservaciones", "Observaciones", 320, 194, 430)
-        Me.txtObservaciones.Multiline = True
-        Me.txtObservaciones.Size = New System.Drawing.Size(430, 112)
+        Me.FrameCheckList.Enabled = False
         '
-        'CmdAceptar / CmdSalir
+        'CmdSalir
         '
-        Me.CmdAceptar.Location = New System.Drawing.Point(580, 512)
-        Me.CmdAceptar.Size = New System.Drawing.Size(90, 30)
-        Me.CmdAceptar.Text = "&Aceptar"
-        Me.CmdAceptar.Name = "CmdAceptar"
-        Me.CmdSalir.Location = New System.Drawing.Point(678, 512)
+        Me.CmdSalir.Location = New System.Drawing.Point(678, 378)
         Me.CmdSalir.Size = New System.Drawing.Size(90, 30)
         Me.CmdSalir.Text = "&Salir"
         Me.CmdSalir.Name = "CmdSalir"
@@ -134,11 +110,10 @@ Partial Class FrmInspeccionMaquinaria
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(776, 550)
+        Me.ClientSize = New System.Drawing.Size(776, 416)
         Me.Controls.Add(Me.FrameOrigen)
         Me.Controls.Add(Me.FrameMaquinaria)
         Me.Controls.Add(Me.FrameCheckList)
-        Me.Controls.Add(Me.CmdAceptar)
         Me.Controls.Add(Me.CmdSalir)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -189,7 +164,7 @@ Partial Class FrmInspeccionMaquinaria
     Friend WithEvents dpFecha As System.Windows.Forms.DateTimePicker
     Friend WithEvents txtResponsable As System.Windows.Forms.TextBox
     Friend WithEvents txtHoras As System.Windows.Forms.TextBox
-    Friend WithEvents cboTipoTransporte As System.Windows.Forms.ComboBox
+    Friend WithEvents txtTipoTransporte As System.Windows.Forms.TextBox
     Friend WithEvents txtTransporte As System.Windows.Forms.TextBox
     Friend WithEvents txtPlacas As System.Windows.Forms.TextBox
     Friend WithEvents txtChofer As System.Windows.Forms.TextBox
@@ -197,12 +172,10 @@ Partial Class FrmInspeccionMaquinaria
     Friend WithEvents txtDeCiudad As System.Windows.Forms.TextBox
     Friend WithEvents txtDeEdo As System.Windows.Forms.TextBox
     Friend WithEvents txtDePais As System.Windows.Forms.TextBox
+    Friend WithEvents txtA As System.Windows.Forms.TextBox
     Friend WithEvents txtADir As System.Windows.Forms.TextBox
     Friend WithEvents txtACiudad As System.Windows.Forms.TextBox
     Friend WithEvents txtAEdo As System.Windows.Forms.TextBox
     Friend WithEvents txtAPais As System.Windows.Forms.TextBox
-    Friend WithEvents lstPuntos As System.Windows.Forms.CheckedListBox
-    Friend WithEvents txtObservaciones As System.Windows.Forms.TextBox
-    Private WithEvents CmdAceptar As System.Windows.Forms.Button
     Private WithEvents CmdSalir As System.Windows.Forms.Button
 End Class

@@ -70,6 +70,8 @@ Partial Public Class FrmMaquinaria
                 CboModelo.SelectedValue = dr.Item("id_Modelo")
                 CboModelo.Text = dr.Item("Modelo")
                 TxtSerie.Text = Trim(dr.Item("Serie"))
+                txtSerieMotor.Text = Trim(dr.Item("SerieMotor"))
+                txtSerieTransmision.Text = Trim(dr.Item("SerieTransmision"))
                 TxtId_Cliente.Text = Trim(dr.Item("Id_Cliente"))
                 TxtNomCliente.Text = Trim(dr.Item("Cliente"))
                 TxtId_Maquinaria.Text = dr.Item("Id_Maquinaria")

@@ -371,8 +371,7 @@ Err_Renamed:
                 txtSerieMotor.Text = Trim(RsLocal.Item("SerieMotor"))
                 txtSerieTransmision.Text = Trim(RsLocal.Item("SerieTransmision"))
 
-                ' Entrego is matched against the combo's value member, not its displayed text.
-                CboEntrego.SelectedValue = Trim(RsLocal.Item("Entrego"))
+                CboEntrego.Text = Trim(RsLocal.Item("Entrego"))
                 DpFecha.Text = Format(RsLocal.Item("Fecha"), "dd/MM/yyyy")
                 txtMovimiento.Text = Trim(RsLocal.Item("Movimiento"))
 

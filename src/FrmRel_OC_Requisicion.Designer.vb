@@ -385,8 +385,8 @@ Partial Class FrmRel_OC_Requisicion
         Me.GridArtiReq.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnKeystroke
         Me.GridArtiReq.Location = New System.Drawing.Point(3, 16)
         Me.GridArtiReq.Name = "GridArtiReq"
-        Me.GridArtiReq.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.GridArtiReq.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.Black
+        Me.GridArtiReq.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.GridArtiReq.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.Black
         Me.GridArtiReq.Size = New System.Drawing.Size(504, 435)
         Me.GridArtiReq.StandardTab = True
         Me.GridArtiReq.TabIndex = 468

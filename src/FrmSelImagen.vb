@@ -1,6 +1,6 @@
 ''' <summary>
-''' Muestra la foto que el llamador deja en selImagen (Byte()) antes de ShowDialog; se abre desde la
-''' columna "Ver Foto" del catalogo de maquinaria.
+''' Shows the photo the caller leaves in selImagen (Byte()) before ShowDialog; opened from the
+''' machinery catalogue's "Ver Foto" column.
 ''' </summary>
 Public Class FrmSelImagen
     Inherits System.Windows.Forms.Form

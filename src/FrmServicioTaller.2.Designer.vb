@@ -981,8 +981,8 @@ Partial Class FrmServicioTaller
         Me.GridServicios.Location = New System.Drawing.Point(4, 5)
         Me.GridServicios.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.GridServicios.Name = "GridServicios"
-        Me.GridServicios.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.GridServicios.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.GridServicios.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.GridServicios.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.GridServicios.Size = New System.Drawing.Size(1297, 319)
         Me.GridServicios.TabIndex = 1
         '

@@ -934,8 +934,8 @@ Partial Class FrmServicioTaller
         Me.GridPedidos.Location = New System.Drawing.Point(4, 179)
         Me.GridPedidos.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.GridPedidos.Name = "GridPedidos"
-        Me.GridPedidos.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.GridPedidos.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.GridPedidos.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.GridPedidos.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.GridPedidos.Size = New System.Drawing.Size(1297, 368)
         Me.GridPedidos.TabIndex = 363
         '
@@ -1060,8 +1060,8 @@ Partial Class FrmServicioTaller
         Me.GridMO.Name = "GridMO"
         DataGridViewCellStyle15.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GridMO.RowsDefaultCellStyle = DataGridViewCellStyle15
-        Me.GridMO.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.GridMO.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.GridMO.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.GridMO.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.GridMO.Size = New System.Drawing.Size(1297, 480)
         Me.GridMO.TabIndex = 374
         '

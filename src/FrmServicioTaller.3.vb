@@ -59,7 +59,7 @@ Partial Public Class FrmServicioTaller
         Glb_cnnServer.Dispose()
         Dim iTrans As SqlTransaction = Glb_cnnServer.BeginTransaction
         Dim sCmd As String
-        ' The column list and the Values list must stay in the same order: 26 columns, 26 values.
+        ' The column list and the Values list must stay in the same order: 25 columns, 25 values.
         sCmd = "Insert Into PedidosTaller ( "
         sCmd = sCmd + " id_empresa,    "
         sCmd = sCmd + " id_sucursal,   "
@@ -85,7 +85,7 @@ Partial Public Class FrmServicioTaller
         sCmd = sCmd + " fum,           "
         sCmd = sCmd + " id_usuario,    "
         sCmd = sCmd + " id_cliente ,"
-        sCmd = sCmd + " Version, Concepto) "
+        sCmd = sCmd + " Version) "
         sCmd = sCmd + " Values (       "
         sCmd = sCmd & "@Empresa,"
         sCmd = sCmd & "@Sucursal,"
@@ -126,7 +126,7 @@ Partial Public Class FrmServicioTaller
         sCmd = sCmd & "'" & Format(DateTime.Now, "yyyy/MM/dd HH:mm:ss") & "',"
         sCmd = sCmd & "@Usuario,"
         sCmd = sCmd & "@Cliente ,"
-        sCmd = sCmd & "'NetVoficina', @Concepto )"
+        sCmd = sCmd & "'NetVoficina' )"
         Dim iCommand As New SqlCommand(sCmd, Glb_cnnServer)
         iCommand.Parameters.AddWithValue("@Empresa", Trim(TxtEmpresa.Text))
         iCommand.Parameters.AddWithValue("@Sucursal", Trim(TxtProveedor.Text))
@@ -136,7 +136,6 @@ Partial Public Class FrmServicioTaller
         iCommand.Parameters.AddWithValue("@Depto", sDepto.Trim)
         iCommand.Parameters.AddWithValue("@Usuario", Trim(Glb_Usuario))
         iCommand.Parameters.AddWithValue("@Cliente", TxtIdCliente.Text.Trim)
-        iCommand.Parameters.AddWithValue("@Concepto", Trim(sConcepto))
         iCommand.Transaction = iTrans
         iCommand.ExecuteNonQuery()
         iTrans.Commit()

@@ -891,6 +891,7 @@ Partial Class FrmServicioTaller
         Me.cmdMO.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.cmdMO.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.cmdMO.UseVisualStyleBackColor = False
+        Me.cmdMO.Visible = False
         '
         'CmdCancela
         '

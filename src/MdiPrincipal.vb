@@ -29,7 +29,6 @@ Public Class MdiPrincipal
         Dim Crm As New ToolStripMenuItem("CRM")
         Crm.DropDownItems.Add("Casos CRM", Nothing, Sub() Abrir(New frmAbcCasos))
         Menu.Items.AddRange({Taller, Maquinaria, Compras, Crm})
-        Menu.Items.Add("Salir", Nothing, Sub() Close())
         Controls.Add(CboEmpresas)
         Controls.Add(Menu)
         MainMenuStrip = Menu
@@ -38,7 +37,8 @@ Public Class MdiPrincipal
     Private Sub MdiPrincipal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If Not IniciaSesion() Then
             MsgBox("El usuario " & Configuration.ConfigurationManager.AppSettings("Usuario") & " no existe", MsgBoxStyle.Critical, My.Application.Info.ProductName)
-            Close()
+            ' closed once Load has returned: a form closed inside its own Load is used after Dispose
+            BeginInvoke(New MethodInvoker(AddressOf Close))
             Exit Sub
         End If
         Dim Da As New SqlClient.SqlDataAdapter("SELECT Id, Id_Empresa FROM Gob_Empresas ORDER BY Id_Empresa", Glb_cnnServer)

@@ -821,8 +821,8 @@ Partial Class frmAbcCasos
         Me.GridActividades.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.GridActividades.RowsDefaultCellStyle = DataGridViewCellStyle4
-        Me.GridActividades.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.GridActividades.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.GridActividades.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.GridActividades.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.GridActividades.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.GridActividades.Size = New System.Drawing.Size(891, 173)
         Me.GridActividades.TabIndex = 406
@@ -1126,8 +1126,8 @@ Partial Class frmAbcCasos
         Me.GridMO.RowHeadersDefaultCellStyle = DataGridViewCellStyle24
         DataGridViewCellStyle25.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.GridMO.RowsDefaultCellStyle = DataGridViewCellStyle25
-        Me.GridMO.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.GridMO.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.GridMO.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.GridMO.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.GridMO.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.GridMO.Size = New System.Drawing.Size(891, 173)
         Me.GridMO.TabIndex = 249
@@ -1235,8 +1235,8 @@ Partial Class frmAbcCasos
         Me.GridComentarios.RowHeadersDefaultCellStyle = DataGridViewCellStyle29
         DataGridViewCellStyle30.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.GridComentarios.RowsDefaultCellStyle = DataGridViewCellStyle30
-        Me.GridComentarios.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.GridComentarios.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.GridComentarios.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.GridComentarios.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.GridComentarios.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.GridComentarios.Size = New System.Drawing.Size(897, 179)
         Me.GridComentarios.TabIndex = 407
@@ -1699,8 +1699,8 @@ Partial Class frmAbcCasos
         Me.Grid.RowHeadersDefaultCellStyle = DataGridViewCellStyle33
         DataGridViewCellStyle34.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.Grid.RowsDefaultCellStyle = DataGridViewCellStyle34
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
+        Me.Grid.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        Me.Grid.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.White
         Me.Grid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.Grid.Size = New System.Drawing.Size(905, 266)
         Me.Grid.TabIndex = 241

@@ -111,8 +111,8 @@ Partial Class frmComisionesMecanicosTaller
         Me.Grid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.Grid.Location = New System.Drawing.Point(3, 3)
         Me.Grid.Name = "Grid"
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Grid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.Black
+        Me.Grid.RowsDefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Grid.RowsDefaultCellStyle.SelectionForeColor = System.Drawing.Color.Black
         Me.Grid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.Grid.Size = New System.Drawing.Size(833, 310)
         Me.Grid.TabIndex = 76

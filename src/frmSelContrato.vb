@@ -1,5 +1,5 @@
 ''' <summary>
-''' Selector de contratos vigentes. Al aceptar deja el contrato en Glb_Contrato; "" si no se eligio.
+''' Picker of the contracts in force. Aceptar leaves the contract in Glb_Contrato; "" when none was chosen.
 ''' </summary>
 Public Class frmSelContrato
     Inherits System.Windows.Forms.Form
@@ -66,7 +66,7 @@ Public Class frmSelContrato
     End Sub
 
     ''' <summary>
-    ''' Cada vez que se muestra: nada elegido todavia, y la lista de contratos vigentes.
+    ''' Each time it is shown: nothing chosen yet, and the list of the contracts in force.
     ''' </summary>
     Private Sub frmSelContrato_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub

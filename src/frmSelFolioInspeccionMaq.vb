@@ -1,8 +1,8 @@
 ''' <summary>
-''' Selector del Check List (folio de inspeccion) de una maquinaria. Quien lo abre pone el id de la
-''' maquinaria en txtId_Maquinaria y el titulo en FrameOpciones; al aceptar deja el folio y sus datos
-''' en iFolioCheckList, sSerieCheckList, sResponsableCheckList, dFechaCheckList, sDe*/sA*, sChofer,
-''' sTransporte, sPlacas, sHorasMaq y sTipoTransprte. iFolioCheckList = 0 si no se eligio ninguno.
+''' Picker of a machine's checklist (inspection folio). The caller puts the machine's id in
+''' txtId_Maquinaria and the title in FrameOpciones; Aceptar leaves the folio and its data in
+''' iFolioCheckList, sSerieCheckList, sResponsableCheckList, dFechaCheckList, sDe*/sA*, sChofer,
+''' sTransporte, sPlacas, sHorasMaq and sTipoTransprte. iFolioCheckList = 0 when none was chosen.
 ''' </summary>
 Public Class frmSelFolioInspeccionMaq
     Inherits System.Windows.Forms.Form
@@ -106,7 +106,7 @@ Public Class frmSelFolioInspeccionMaq
     End Sub
 
     ''' <summary>
-    ''' Cada vez que se muestra: nada elegido todavia, y la lista de los check list de la maquinaria.
+    ''' Each time it is shown: nothing chosen yet, and the list of the machine's checklists.
     ''' </summary>
     Private Sub frmSelFolioInspeccionMaq_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub

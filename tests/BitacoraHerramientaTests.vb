@@ -42,17 +42,6 @@ Public Class BitacoraHerramientaTests
                        " SELECT 3, 'Maria Garza', Articulo, Nombre, @p1, '', now(), 'ADMIN', @p2 FROM alm.Articulos WHERE Articulo = @p0 RETURNING ID", articulo, cantidad, estatus)
     End Function
 
-    ''' <summary>
-    ''' The form's button of that name (the designers declare most of them Private).
-    ''' </summary>
-    Private Shared Function Boton(forma As Form, nombre As String) As Button
-        Return CType(forma.Controls.Find(nombre, True).Single, Button)
-    End Function
-
-    Private Shared Sub Clic(forma As Form, nombre As String)
-        Boton(forma, nombre).PerformClick()
-    End Sub
-
     Private Shared Sub Elige(grid As DataGridView, columna As Integer, valor As String)
         grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(columna).Value) = valor).Cells(columna)
     End Sub
@@ -80,10 +69,10 @@ Public Class BitacoraHerramientaTests
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(n).Value)).ToList
     End Function
 
-    Private Shared Function Exporta(boton As Button) As String()
+    Private Shared Function Exporta(forma As Form) As String()
         Dim Antes = Now.AddSeconds(-1)
         Responder("Yes")
-        boton.PerformClick()
+        Clic(forma, "BtnExportarAExcel")
         Dim Archivo = New DirectoryInfo(Excel.Application.Carpeta).GetFiles("*.xls").Where(Function(a) a.LastWriteTime >= Antes).OrderBy(Function(a) a.LastWriteTime).Last
         Return File.ReadAllLines(Archivo.FullName)
     End Function
@@ -128,9 +117,7 @@ Public Class BitacoraHerramientaTests
         Assert.Equal("2", F.txtId_EmpleadoFiltro.Text)
         Assert.Equal("Pedro Lopez", F.txtEmpleadoFiltro.Text)
 
-        ' a typed id finds its name even when the data panel holds another employee's
-        F.TxtNomEmpleado.Text = "Pedro Lopez"
-        F.txtEmpleadoFiltro.Text = ""
+        ' while browsing (the data panel empty) a typed id replaces the name
         F.txtId_EmpleadoFiltro.Text = "1"
         Manejar(F, "txtId_EmpleadoFiltro_LostFocus")
         Assert.Equal("Juan Perez", F.txtEmpleadoFiltro.Text)
@@ -244,7 +231,7 @@ Public Class BitacoraHerramientaTests
         Dim F = Bitacora()
         F.dpInicio.Value = Dia : F.dpFin.Value = Dia
         Clic(F, "CmdRefrescar")
-        Dim Lineas = Exporta(Boton(F, "BtnExportarAExcel"))
+        Dim Lineas = Exporta(F)
         Assert.Equal(2, Lineas.Length)
         Assert.Contains("CURSO DE SOLDADURA", Lineas(1))
     End Sub
@@ -258,7 +245,7 @@ Public Class BitacoraHerramientaTests
         Clic(F, "CmdCancela")
         Assert.Equal({"Accion Cancelada"}, Mensajes)
         Assert.False(F.FrmDatos.Visible)
-        Assert.True(Boton(F, "CmdNuevo").Enabled)
+        Assert.True(F.Controls.Find("CmdNuevo", True)(0).Enabled)
         Clic(F, "CmdSalir")
         Assert.True(F.IsDisposed)
     End Sub
@@ -279,6 +266,7 @@ Public Class BitacoraHerramientaTests
         Clic(F, "CmdRefrescar")
         Assert.Equal(2, F.Grid.Rows.Count)
         Assert.Equal(Color.Pink, F.Grid.Rows(1).DefaultCellStyle.BackColor)
+        Assert.NotEqual(Color.Pink, F.Grid.Rows(0).DefaultCellStyle.BackColor)
         F.CboTipoServicio.Text = "INACTIVOS"
         F.txtFiltroArticulo.Text = ""
         Clic(F, "CmdRefrescar")
@@ -293,8 +281,6 @@ Public Class BitacoraHerramientaTests
         Assert.Equal("3", F.txtId_EmpleadoFiltro.Text)
         Assert.Equal("Maria Garza", F.txtEmpleadoFiltro.Text)
 
-        F.TxtNomEmpleado.Text = "Maria Garza"
-        F.txtEmpleadoFiltro.Text = ""
         F.txtId_EmpleadoFiltro.Text = "2"
         Manejar(F, "txtId_EmpleadoFiltro_LostFocus")
         Assert.Equal("Pedro Lopez", F.txtEmpleadoFiltro.Text)
@@ -406,7 +392,7 @@ Public Class BitacoraHerramientaTests
         Dim F = Herramienta()
         F.txtId_EmpleadoFiltro.Text = "3"
         Clic(F, "CmdRefrescar")
-        Dim Lineas = Exporta(Boton(F, "BtnExportarAExcel"))
+        Dim Lineas = Exporta(F)
         Assert.Equal(2, Lineas.Length)
         Assert.Contains("TORQUIMETRO 1/2", Lineas(1))
     End Sub

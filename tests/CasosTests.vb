@@ -217,27 +217,6 @@ Public Class CasosTests
     ''' FrmServicioTaller's FINALIZAR path: only OptFinalizado, checked; the service ends TERMINADO.
     ''' </summary>
     <Fact>
-    Public Sub ComentarioFinalizaElServicio()
-        Dim Caso = NuevoServicio()
-        Dim D As New frmRegistrarComentarioCaso
-        D.txtFolioCaso.Text = Caso
-        D.lblMovimiento.Text = Movimiento
-        For Each Opcion In {D.OptServicio, D.OptDetenido, D.OptCancelado, D.OptPintura}
-            Opcion.Visible = False
-        Next
-        D.OptFinalizado.Visible = True
-        D.OptFinalizado.Checked = True
-        D.CmbAsignar.Enabled = False
-        Responder(Dialogo(Of frmRegistrarComentarioCaso)(Sub(C)
-                                                             C.TxtComentario.Text = "servicio terminado"
-                                                             Manejar(C, "cmdAceptar_Click")
-                                                         End Sub), "OK")
-        D.ShowDialog()
-        Assert.Equal("TERMINADO", Escalar("SELECT Estatus::text FROM RecepcionMaquinaria WHERE Movimiento = @p0", Movimiento))
-        Assert.Equal(1L, Escalar("SELECT count(*) FROM Casos_Observaciones WHERE Caso = @p0", CInt(Caso)))
-    End Sub
-
-    <Fact>
     Public Sub ImprimeMovimientosDelServicio()
         Dim F = DetalleCaso(NuevoServicio())
         Assert.Empty(Mensajes)

@@ -11,4 +11,19 @@ Public Class InicioTests
         Assert.Equal(Escalar("SELECT Id FROM Gob_Usuarios WHERE Usuario = 'ADMIN'"), Glb_Id_Usuario)
         Assert.Equal("TALLER", Glb_GrupoUsuario)
     End Sub
+
+    <Fact>
+    Public Sub UnUsuarioQueNoExisteCierraElPrograma()
+        Escalar("UPDATE Gob_Usuarios SET Usuario = 'ADMIN-FUERA' WHERE Usuario = 'ADMIN'")
+        Try
+            Dim Mdi As New MdiPrincipal
+            Responder("OK")
+            Mdi.Show()
+            Application.DoEvents()
+            Assert.Equal({"El usuario ADMIN no existe"}, Mensajes)
+            Assert.True(Mdi.IsDisposed)
+        Finally
+            Escalar("UPDATE Gob_Usuarios SET Usuario = 'ADMIN' WHERE Usuario = 'ADMIN-FUERA'")
+        End Try
+    End Sub
 End Class

@@ -127,6 +127,7 @@ Public Class MaquinariaTests
     Public Sub ModificaConPermisoYPasaElArticuloAUsada()
         Dim Id = Alta("000000")
         Escalar("INSERT INTO alm.Articulos (Articulo, Codigo, Division, Depto, Familia) VALUES (@p0, 1, 'MAQ', 'NUE', 'TRACN')", "M" & Serie)
+        Escalar("UPDATE Maquinaria SET SerieMotor = 'MOT-1', SerieTransmision = 'TRA-1' WHERE Id_Maquinaria = @p0", Id)
         Dim F = Catalogo()
         Responder(Autoriza("SUPER", "super"))
         Clic(F, "CmdModificar")
@@ -137,7 +138,7 @@ Public Class MaquinariaTests
         Responder("Yes", "OK")
         Clic(F, "CmdAceptar")
         Assert.Equal({"Deseas Modificar La Maquinaria con ID: " & Id & " ?", "Los Datos se Actualizaron Satisfactoriamente "}, Mensajes)
-        Assert.Equal("Cambio de prueba 2", Escalar("SELECT Comentarios || ' ' || Clasificacion FROM Maquinaria WHERE Id_Maquinaria = @p0", Id))
+        Assert.Equal("Cambio de prueba 2 MOT-1 TRA-1", Escalar("SELECT Comentarios || ' ' || Clasificacion || ' ' || SerieMotor || ' ' || SerieTransmision FROM Maquinaria WHERE Id_Maquinaria = @p0", Id))
         Assert.Equal("MAQ USA TRACU", Escalar("SELECT Division || ' ' || Depto || ' ' || Familia FROM alm.Articulos WHERE Articulo = @p0", "M" & Serie))
     End Sub
 
@@ -159,8 +160,10 @@ Public Class MaquinariaTests
     Public Sub EliminaConPermisoDelSupervisor()
         Dim Id = Alta("000001")
         Dim F = Catalogo()
-        Responder("Yes", Autoriza("SUPER", "super"), "OK")
+        ' a wrong password is refused and the prompt stays for another try
+        Responder("Yes", Autoriza("SUPER", "SUPER"), "OK", Autoriza("SUPER", "super"), "OK")
         Clic(F, "CmdEliminar")
+        Assert.Equal("Usuario o Password Incorrecto", Mensajes(1))
         Assert.Equal(0, Escalar("SELECT Estatus FROM Maquinaria WHERE Id_Maquinaria = @p0", Id))
         Assert.Equal(1, F.Grid.Rows.Count)
     End Sub

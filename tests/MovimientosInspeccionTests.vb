@@ -1,9 +1,9 @@
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' Movimientos de maquinaria (FrmMovimientosMaquinaria) e inspeccion diaria
-''' (FrmInspeccionDiaria), abiertas desde el menu. Cada prueba usa su propia maquina, check list y
-''' contrato, y los borra al terminar.
+''' Machinery movements (FrmMovimientosMaquinaria) and daily inspection (FrmInspeccionDiaria),
+''' opened from the menu. Each test uses its own machine, checklist and contract, and deletes them
+''' at the end.
 ''' </summary>
 Public Class MovimientosInspeccionTests
     Implements IDisposable
@@ -56,7 +56,7 @@ Public Class MovimientosInspeccionTests
     End Function
 
     Private Function NuevoMovimiento(Optional estatus As String = "CAPTURA") As String
-        Dim Mov = SP_InsertaMovtosMaquinaria({"DZA", "000001", IdMaq, "E", "TRASLADO", "Solicita", "Autoriza", "Concepto " & Serie, "", Format(Date.Today, "dd/MM/yyyy"), "T6", Folio, Folio, "Comentario"})(1)
+        Dim Mov = SP_InsertaMovtosMaquinaria({"DZA", "000001", IdMaq, "E", "TRASLADO", "Solicita", "Autoriza", "Concepto " & Serie, "Luis Soto", Format(Date.Today, "dd/MM/yyyy"), "T6", Folio, Folio, "Comentario"})(1)
         Escalar("UPDATE MovimientosMaquinaria SET Estatus = @p1 WHERE Movimiento = @p0", Mov, estatus)
         Return Mov
     End Function
@@ -134,7 +134,7 @@ Public Class MovimientosInspeccionTests
         Assert.Equal(Chofer, F.txtChofer.Text)
         F.TxtConcepto.Text = "Concepto cambiado"
         Responder("Yes", "OK") : Clic(F, "CmdAceptar")
-        Assert.Equal("Concepto cambiado", Escalar("SELECT Concepto::text FROM MovimientosMaquinaria WHERE Movimiento = @p0", Mov))
+        Assert.Equal("Concepto cambiado Luis Soto", Escalar("SELECT Concepto || ' ' || Entrego FROM MovimientosMaquinaria WHERE Movimiento = @p0", Mov))
     End Sub
 
     <Fact>
@@ -143,6 +143,7 @@ Public Class MovimientosInspeccionTests
         Dim F = ListaMovimientos()
         Clic(F, "cmdConsultar")
         Assert.Equal("Concepto " & Serie, F.TxtConcepto.Text)
+        Assert.Equal("Luis Soto", F.CboEntrego.Text)
         Assert.False(F.TxtConcepto.Enabled)
         Assert.False(F.SSTab.TabPages.Contains(F.TabConsulta))
         Clic(F, "CmdAceptar")
@@ -157,6 +158,13 @@ Public Class MovimientosInspeccionTests
         Manejar(F, "Grid_CellContentClick", New DataGridViewCellEventArgs(0, 0))
         Assert.Contains("se Actualizo Correctamente", Mensajes.Single)
         Assert.Equal("ACTUALIZADO", Escalar("SELECT Estatus::text FROM MovimientosMaquinaria WHERE Movimiento = @p0", Mov))
+        ' a confirmed movement is neither confirmed again nor opened to be modified
+        Responder()
+        F.Grid.CurrentCell = F.Grid.Rows(0).Cells(1)
+        Manejar(F, "Grid_CellContentClick", New DataGridViewCellEventArgs(0, 0))
+        Clic(F, "cmdModificar")
+        Assert.Empty(Mensajes)
+        Assert.True(F.SSTab.TabPages.Contains(F.TabConsulta))
     End Sub
 
     <Fact>
@@ -189,19 +197,6 @@ Public Class MovimientosInspeccionTests
         Assert.Equal("", F.TxtConcepto.Text)
         Clic(F, "CmdSalir")
         Assert.True(F.IsDisposed)
-    End Sub
-
-    <Fact>
-    Public Sub SoloMovimientosEnCapturaSeModificanOConfirman()
-        Dim Mov = NuevoMovimiento("ACTUALIZADO")
-        Dim F = ListaMovimientos()
-        Clic(F, "cmdModificar")
-        Assert.True(F.SSTab.TabPages.Contains(F.TabConsulta))
-        Assert.Equal("", F.TxtConcepto.Text)
-        Manejar(F, "Grid_CellContentClick", New DataGridViewCellEventArgs(0, 0))
-        Assert.Equal("1", SP_ModificarMovtosMaquinariaEstatus({Mov, Nothing})(0))
-        Assert.Equal("1", SP_ModificaraMovtosMaquinaria({"DZA", "000001", IdMaq, "E", "TRASLADO", "", "", "otro", "", Format(Date.Today, "dd/MM/yyyy"), "", Mov})(0))
-        Assert.Equal("Concepto " & Serie, Escalar("SELECT Concepto::text FROM MovimientosMaquinaria WHERE Movimiento = @p0", Mov))
     End Sub
 
     <Fact>

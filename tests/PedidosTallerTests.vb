@@ -110,8 +110,8 @@ Public Class PedidosTallerTests
                           "La Operacion : 'TALLER', Para la Empresa : DZA y Sucursal : MTY No Existe en la Base De Datos",
                           "Deseas Generar la Serie Automatica Para Esta Operacion : 'TALLER', de la Empresa : DZA y de la Sucursal : MTY",
                           "El Pedido " & Nuevo & "  De Tipo TALLER de Servicio Ha Sido Dado De Alta "}, Mensajes)
-            Assert.Equal("TALLER|ALMACEN|CAPTURA|NO|SERVICIO DE 1250 HORAS|1|2.0000|3364.00",
-                         Escalar("SELECT Tipo || '|' || GrupoGastos || '|' || Estatus || '|' || Confirmo || '|' || Concepto || '|' || Articulos || '|' || Cantidad || '|' || TotalPrecioVenta FROM PedidosTaller WHERE Pedido = @p0", Nuevo))
+            Assert.Equal("TALLER|ALMACEN|CAPTURA|NO|1|2.0000|3364.00",
+                         Escalar("SELECT Tipo || '|' || GrupoGastos || '|' || Estatus || '|' || Confirmo || '|' || Articulos || '|' || Cantidad || '|' || TotalPrecioVenta FROM PedidosTaller WHERE Pedido = @p0", Nuevo))
             Assert.Equal("REF-9-SELLOS|2.0000|2900.00|464.00|1640.00", Escalar("SELECT Articulo || '|' || Pedida || '|' || ImportePrecioVenta || '|' || ImpIvaPrecioVenta || '|' || ImporteCosto FROM PedidosTallerDet WHERE Pedido = @p0", Nuevo))
             Assert.Equal(CInt(Nuevo.Substring(4)), Escalar("SELECT Folio FROM Operaciones WHERE Operacion = 'TALLER' AND Id_Sucursal = 'MTY'"))
             Assert.Equal("REF-9-SELLOS", Forma.GridArti.Rows(0).Cells("Articulo").Value)
@@ -138,7 +138,7 @@ Public Class PedidosTallerTests
     End Sub
 
     <Fact>
-    Public Sub RegistraLaSalidaDelMecanicoConSuConcepto()
+    Public Sub RegistraLaSalidaDelMecanico()
         Try
             Dim Forma = AbrirServicio()
             Dim Concepto As Action(Of Form) = Sub(f)
@@ -152,7 +152,7 @@ Public Class PedidosTallerTests
             Dim Nuevo = CStr(Escalar("SELECT Pedido FROM PedidosTaller WHERE Movimiento = @p0 AND Fum >= @p1", Servicio, Inicio))
             Assert.Equal(Esperado, Nuevo)
             Assert.Equal("El Traslado " & Nuevo & " del Servicio Ha Sido Dado De Alta ", Mensajes.Last)
-            Assert.Equal("TRASLADO|TRASLADOS|LLEVAR SELLOS A LA OBRA", Escalar("SELECT Tipo || '|' || GrupoGastos || '|' || Concepto FROM PedidosTaller WHERE Pedido = @p0", Nuevo))
+            Assert.Equal("TRASLADO|TRASLADOS", Escalar("SELECT Tipo || '|' || GrupoGastos FROM PedidosTaller WHERE Pedido = @p0", Nuevo))
             Forma.Close()
         Finally
             Limpia()
@@ -315,20 +315,6 @@ Public Class PedidosTallerTests
         Finally
             Limpia()
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub AbreLasOrdenesDeServicioDelMovimiento()
-        Dim Forma = AbrirServicio()
-        Dim Filtro As String = ""
-        Responder(CType(Sub(f As Form)
-                            Dim o = CType(f, frmOrdenServicio)
-                            Filtro = o.CboFiltrar.Text & "|" & o.TxtFiltro.Text
-                            f.Close()
-                        End Sub, Action(Of Form)))
-        Clic(Forma, "cmdMO")
-        Assert.Equal("SERVICIO TALLER|" & Servicio, Filtro)
-        Forma.Close()
     End Sub
 
     <Fact>

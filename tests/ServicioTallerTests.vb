@@ -200,18 +200,22 @@ Public Class ServicioTallerTests
         Escalar("UPDATE RecepcionMaquinaria SET Accion = 'FINALIZAR' WHERE Movimiento = @p0", Servicio)
         Try
             Dim Forma = AbrirConLista()
-            Dim Dialogo As frmRegistrarComentarioCaso = Nothing
             Dim Datos As String = ""
             Responder(CType(Sub(f As Form)
-                                Dialogo = CType(f, frmRegistrarComentarioCaso)
-                                Datos = Dialogo.txtFolioCaso.Text & "|" & Dialogo.lblMovimiento.Text & "|" & Dialogo.lblEstatusCaso.Text & "|" & Dialogo.OptFinalizado.Checked & "|" & Dialogo.OptServicio.Visible
-                                f.Close()
-                            End Sub, Action(Of Form)))
+                                Dim d = CType(f, frmRegistrarComentarioCaso)
+                                Datos = d.txtFolioCaso.Text & "|" & d.lblMovimiento.Text & "|" & d.lblEstatusCaso.Text & "|" & d.OptFinalizado.Checked & "|" & d.OptServicio.Visible
+                                d.TxtComentario.Text = "SERVICIO TERMINADO DE PRUEBA"
+                                d.cmdAceptar.PerformClick()
+                            End Sub, Action(Of Form)), "OK")
             ClicCelda(Forma, Servicio, "ColFacturar")
             Assert.Equal("81|" & Servicio & "|ACTIVO|True|False", Datos)
+            Assert.Equal({"El Comentario se Registro Correctamente"}, Mensajes)
+            Assert.Equal("TERMINADO", Escalar("SELECT Estatus::text FROM RecepcionMaquinaria WHERE Movimiento = @p0", Servicio))
+            Assert.Equal(1L, Escalar("SELECT count(*) FROM Casos_Observaciones WHERE Caso = 81 AND Observacion = 'SERVICIO TERMINADO DE PRUEBA'"))
             Forma.Close()
         Finally
-            Escalar("UPDATE RecepcionMaquinaria SET Accion = 'PRE-FACTURAR' WHERE Movimiento = @p0", Servicio)
+            Escalar("DELETE FROM Casos_Observaciones WHERE Caso = 81 AND Observacion = 'SERVICIO TERMINADO DE PRUEBA'")
+            Escalar("UPDATE RecepcionMaquinaria SET Accion = 'PRE-FACTURAR', Estatus = 'SERVICIO' WHERE Movimiento = @p0", Servicio)
         End Try
     End Sub
 
@@ -234,10 +238,17 @@ Public Class ServicioTallerTests
         Responder(CType(Sub(f As Form)
                             Dim d = CType(f, frmRegistrarLlamadaCaso)
                             Datos = d.txtFolioCaso.Text & "|" & d.lblEstatusCaso.Text & "|" & d.txtMaquinaria.Text
-                            f.Close()
-                        End Sub, Action(Of Form)))
-        ClicCelda(Forma, Servicio, "ColLlamadas")
-        Assert.Equal("81|ACTIVO|CATERPILLAR-RETROEXCAVADORA-416F-CAT416-0081", Datos)
+                            d.TxtObservaciones.Text = "LLAMADA DE PRUEBA"
+                            d.cmdAceptar.PerformClick()
+                        End Sub, Action(Of Form)), "OK")
+        Try
+            ClicCelda(Forma, Servicio, "ColLlamadas")
+            Assert.Equal("81|ACTIVO|CATERPILLAR-RETROEXCAVADORA-416F-CAT416-0081", Datos)
+            Assert.Equal({"La Llamada se Registro Correctamente"}, Mensajes)
+            Assert.Equal("ADMIN", Escalar("SELECT Id_Usuario::text FROM Casos_Llamadas WHERE Caso = 81 AND Observaciones = 'LLAMADA DE PRUEBA'"))
+        Finally
+            Escalar("DELETE FROM Casos_Llamadas WHERE Caso = 81 AND Observaciones = 'LLAMADA DE PRUEBA'")
+        End Try
         Forma.Close()
     End Sub
 
@@ -248,10 +259,20 @@ Public Class ServicioTallerTests
         Responder(CType(Sub(f As Form)
                             Dim d = CType(f, frmRegistrarComentarioCaso)
                             Datos = d.lblMovimiento.Text & "|" & d.OptDetenido.Visible & "|" & d.OptFinalizado.Visible
-                            f.Close()
-                        End Sub, Action(Of Form)))
-        ClicCelda(Forma, Servicio, "ColComentarios")
-        Assert.Equal(Servicio & "|True|False", Datos)
+                            d.OptDetenido.Checked = True
+                            d.TxtComentario.Text = "ESPERA DE REFACCIONES DE PRUEBA"
+                            d.cmdAceptar.PerformClick()
+                        End Sub, Action(Of Form)), "OK")
+        Try
+            ClicCelda(Forma, Servicio, "ColComentarios")
+            Assert.Equal(Servicio & "|True|False", Datos)
+            Assert.Equal({"El Comentario se Registro Correctamente"}, Mensajes)
+            Assert.Equal("DETENIDO", Escalar("SELECT Estatus::text FROM RecepcionMaquinaria WHERE Movimiento = @p0", Servicio))
+            Assert.Equal(1L, Escalar("SELECT count(*) FROM Casos_Observaciones WHERE Caso = 81 AND Observacion = 'ESPERA DE REFACCIONES DE PRUEBA'"))
+        Finally
+            Escalar("DELETE FROM Casos_Observaciones WHERE Caso = 81 AND Observacion = 'ESPERA DE REFACCIONES DE PRUEBA'")
+            Escalar("UPDATE RecepcionMaquinaria SET Estatus = 'SERVICIO' WHERE Movimiento = @p0", Servicio)
+        End Try
         Forma.Close()
     End Sub
 
@@ -261,35 +282,12 @@ Public Class ServicioTallerTests
         Dim Datos As String = ""
         Responder(CType(Sub(f As Form)
                             Dim d = CType(f, FrmInspeccionMaquinaria)
-                            Datos = d.lbl_Origen.Text & "|" & d.txtChofer.Text & "|" & String.Join(",", d.lstPuntos.CheckedItems.Cast(Of String)) & "|" & d.FrameCheckList.Enabled
+                            Datos = d.lbl_Origen.Text & "|" & d.txtChofer.Text & "|" & d.txtA.Text & "|" & d.FrameCheckList.Enabled
                             f.Close()
                         End Sub, Action(Of Form)))
         ClicCelda(Forma, Servicio, "ColCheckList")
-        Assert.Equal("Servicio Taller " & Servicio & " Caso 81|LUIS SOTO|LUCES,MOTOR,SISTEMA HIDRAULICO|False", Datos)
+        Assert.Equal("Servicio Taller " & Servicio & " Caso 81|LUIS SOTO|AV. INDUSTRIAL 100|False", Datos)
         Forma.Close()
-    End Sub
-
-    <Fact>
-    Public Sub GuardaElCheckListCuandoNoEsSoloConsulta()
-        Dim Forma As New FrmInspeccionMaquinaria
-        Forma.txtSerie.Text = "IM"
-        Forma.txtFolio.Text = "83"
-        Forma.TxtId_Maquinaria.Text = "83"
-        Forma.txtAccion.Text = "2"
-        Try
-            Responder(CType(Sub(f As Form)
-                                Dim d = CType(f, FrmInspeccionMaquinaria)
-                                d.lstPuntos.SetItemChecked(d.lstPuntos.Items.IndexOf("FRENOS"), True)
-                                d.txtObservaciones.Text = "BALATAS GASTADAS"
-                                Clic(d, "CmdAceptar")
-                            End Sub, Action(Of Form)), "OK")
-            Forma.ShowDialog()
-            Assert.Equal({"El Check List de Inspeccion IM-83 se Guardo Correctamente"}, Mensajes)
-            Assert.Equal("LLANTAS / ORUGAS|LUCES|FRENOS|BALATAS GASTADAS", Escalar("SELECT Puntos || '|' || Observaciones FROM InspeccionMaq WHERE Serie = 'IM' AND Folio = 83"))
-        Finally
-            Escalar("UPDATE InspeccionMaq SET Puntos = 'LUCES|LLANTAS / ORUGAS', Observaciones = '', Movimiento = NULL, Tipo = NULL WHERE Serie = 'IM' AND Folio = 83")
-            Forma.Dispose()
-        End Try
     End Sub
 
     ''' <summary>

@@ -5,7 +5,7 @@ Namespace CrystalDecisions.Shared
     ''' Export formats; the stand-in exports every format as plain text.
     ''' </summary>
     Public Enum ExportFormatType
-        PortableDocFormat = 5
+        PortableDocFormat
     End Enum
 
 End Namespace

@@ -63,8 +63,7 @@ Namespace Global.System.Data.SqlClient
             Dim Cmd As New NpgsqlCommand(TSql.Traduce(CommandText, Nombres), Connection.Abierta)
             For i As Integer = 0 To Nombres.Count - 1
                 Dim Parametro As SqlParameter = Parameters.Busca(Nombres(i))
-                ' SQL Server's own error for a name the command doesn't carry.
-                If Parametro Is Nothing Then Throw New InvalidOperationException("Must declare the scalar variable ""@" & Nombres(i) & """.")
+                If Parametro Is Nothing Then Throw New InvalidOperationException("The text uses @" & Nombres(i) & ", and the command has no parameter of that name.")
                 Cmd.Parameters.Add(Parametro.ParaPostgres("p" & i))
             Next
             Return Cmd

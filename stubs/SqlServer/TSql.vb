@@ -1,6 +1,6 @@
 ' Stand-in for SQL Server's client (System.Data.SqlClient): the T-SQL the program sends, rewritten for
 ' PostgreSQL before Npgsql runs it. What is plainer as a function or operator (text + text, GETDATE,
-' LEN, YEAR/MONTH/DAY, DATEADD, DATEDIFF) is in tsql.sql, loaded into the database.
+' LEN, YEAR/MONTH/DAY, DATEDIFF) is in tsql.sql, loaded into the database.
 Imports System.Collections.Generic
 Imports System.Text.RegularExpressions
 
@@ -21,14 +21,13 @@ Namespace Global.System.Data.SqlClient
         Friend Shared Function Traduce(ByVal Sql As String, ByVal Nombres As List(Of String)) As String
             Dim Literales As New List(Of String)
             Dim Texto As String = OcultaLiterales(Sql, Literales)
-            Texto = QuitaCorchetes(Texto)
             Texto = InsertSinInto(Texto)
             Texto = DeleteSinFrom(Texto)
             Texto = LikeSinMayusculas(Texto)
             Texto = ParteDeFecha(Texto)
             Texto = ConvertACast(Texto)
             Texto = CoalesceVacio(Texto, Literales)
-            Texto = DistintoDeVacio(Texto, Literales)
+            Texto = ComparaConVacio(Texto, Literales)
             Texto = TopALimit(Texto)
             Texto = Parametros(Texto, Nombres)
             Return Regex.Replace(Texto, ChrW(1) & "(\d+)" & ChrW(2), Function(m) Literales(CInt(m.Groups(1).Value)))
@@ -43,15 +42,6 @@ Namespace Global.System.Data.SqlClient
                                      Literales.Add(m.Value)
                                      Return ChrW(1) & (Literales.Count - 1) & ChrW(2)
                                  End Function)
-        End Function
-
-        ''' <summary>
-        ''' [Name] → Name (PostgreSQL folds it as SQL Server ignores its case); a name with spaces or
-        ''' signs becomes "Name".
-        ''' </summary>
-        Private Shared Function QuitaCorchetes(ByVal Texto As String) As String
-            Return Regex.Replace(Texto, "\[([^\]]*)\]",
-                                 Function(m) If(Regex.IsMatch(m.Groups(1).Value, "^\w+$"), m.Groups(1).Value, """" & m.Groups(1).Value & """"))
         End Function
 
         ''' <summary>
@@ -76,16 +66,15 @@ Namespace Global.System.Data.SqlClient
         End Function
 
         ''' <summary>
-        ''' DATEADD(day, ...) / DATEDIFF(minute, ...) → DATEADD('day', ...): the functions in tsql.sql take
-        ''' the date part as text.
+        ''' DATEDIFF(minute, ...) → DATEDIFF('minute', ...): the function in tsql.sql takes the date part
+        ''' as text.
         ''' </summary>
         Private Shared Function ParteDeFecha(ByVal Texto As String) As String
-            Return Regex.Replace(Texto, "\b(DATEADD|DATEDIFF)\s*\(\s*(\w+)\s*,", "$1('$2',", Opciones)
+            Return Regex.Replace(Texto, "\b(DATEDIFF)\s*\(\s*(\w+)\s*,", "$1('$2',", Opciones)
         End Function
 
         ''' <summary>
-        ''' CONVERT(type, x) → CAST(x AS type); with a style, dates become text through to_char (or text
-        ''' becomes a date through to_timestamp) in the style's pattern.
+        ''' CONVERT(type, x) → CAST(x AS type).
         ''' </summary>
         Private Shared Function ConvertACast(ByVal Texto As String) As String
             Dim Hallados As MatchCollection = Regex.Matches(Texto, "\bCONVERT\s*\(", Opciones)
@@ -94,27 +83,18 @@ Namespace Global.System.Data.SqlClient
                 Dim Inicio As Integer = Hallados(i).Index
                 Dim Fin As Integer = FinDeNivel(Texto, Hallados(i).Index + Hallados(i).Length)
                 Dim Args As List(Of String) = PartesPorComa(Texto.Substring(Hallados(i).Index + Hallados(i).Length, Fin - Hallados(i).Index - Hallados(i).Length))
-                Dim Tipo As String = TipoPostgres(Args(0))
-                Dim Nuevo As String
-                If Args.Count < 3 Then
-                    Nuevo = "CAST(" & Args(1) & " AS " & Tipo & ")"
-                ElseIf Tipo.StartsWith("varchar") OrElse Tipo = "text" Then
-                    Nuevo = "CAST(to_char(" & Args(1) & ", '" & Patron(Args(2)) & "') AS " & Tipo & ")"
-                Else
-                    Nuevo = "CAST(to_timestamp(" & Args(1) & ", '" & Patron(Args(2)) & "') AS " & Tipo & ")"
-                End If
-                Texto = Texto.Substring(0, Inicio) & Nuevo & Texto.Substring(Fin + 1)
+                Texto = Texto.Substring(0, Inicio) & "CAST(" & Args(1) & " AS " & TipoPostgres(Args(0)) & ")" & Texto.Substring(Fin + 1)
             Next
             Return Texto
         End Function
 
         ''' <summary>
-        ''' x <> '' → CAST(x AS text) <> '': T-SQL compares a number with '' (as 0), where PostgreSQL
-        ''' rejects '' as a number.
+        ''' x <> '' and x = '' (not the assignment after SET or a comma) → CAST(x AS text) <> '': T-SQL
+        ''' compares a number with '' (as 0), where PostgreSQL rejects '' as a number.
         ''' </summary>
-        Private Shared Function DistintoDeVacio(ByVal Texto As String, ByVal Literales As List(Of String)) As String
-            Return Regex.Replace(Texto, "(\b[\w.]+)\s*<>\s*(" & ChrW(1) & "(\d+)" & ChrW(2) & ")",
-                                 Function(m) If(Literales(CInt(m.Groups(3).Value)) = "''", "CAST(" & m.Groups(1).Value & " AS text) <> " & m.Groups(2).Value, m.Value))
+        Private Shared Function ComparaConVacio(ByVal Texto As String, ByVal Literales As List(Of String)) As String
+            Return Regex.Replace(Texto, "(?<![\w.]|\bSET\s+|,\s*)([\w.]+)\s*(<>|=)\s*(" & ChrW(1) & "(\d+)" & ChrW(2) & ")",
+                                 Function(m) If(Literales(CInt(m.Groups(4).Value)) = "''", "CAST(" & m.Groups(1).Value & " AS text) " & m.Groups(2).Value & " " & m.Groups(3).Value, m.Value), Opciones)
         End Function
 
         ''' <summary>
@@ -154,20 +134,6 @@ Namespace Global.System.Data.SqlClient
                 Case "tinyint" : Return "smallint"
                 Case "bit" : Return "int"
                 Case Else : Return Tipo.Trim
-            End Select
-        End Function
-
-        ''' <summary>
-        ''' The to_char pattern of a CONVERT date style.
-        ''' </summary>
-        Private Shared Function Patron(ByVal Estilo As String) As String
-            Select Case Estilo.Trim
-                Case "103" : Return "DD/MM/YYYY"
-                Case "108" : Return "HH24:MI:SS"
-                Case "111" : Return "YYYY/MM/DD"
-                Case "112" : Return "YYYYMMDD"
-                Case "120" : Return "YYYY-MM-DD HH24:MI:SS"
-                Case Else : Throw New NotSupportedException("CONVERT style " & Estilo)
             End Select
         End Function
 

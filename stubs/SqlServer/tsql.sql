@@ -31,19 +31,6 @@ CREATE OR REPLACE FUNCTION month(d timestamp) RETURNS integer
 CREATE OR REPLACE FUNCTION day(d timestamp) RETURNS integer
     LANGUAGE sql IMMUTABLE AS 'SELECT extract(day FROM d)::integer';
 
--- DATEADD(part, n, d): TSql.vb passes the part as text ('day', 'mi', ...).
-CREATE OR REPLACE FUNCTION dateadd(parte text, n integer, d timestamp) RETURNS timestamp
-    LANGUAGE sql IMMUTABLE AS $$
-    SELECT d + n * CASE lower(parte)
-        WHEN 'year' THEN interval '1 year'   WHEN 'yy' THEN interval '1 year'  WHEN 'yyyy' THEN interval '1 year'
-        WHEN 'month' THEN interval '1 month' WHEN 'mm' THEN interval '1 month' WHEN 'm' THEN interval '1 month'
-        WHEN 'week' THEN interval '1 week'   WHEN 'wk' THEN interval '1 week'  WHEN 'ww' THEN interval '1 week'
-        WHEN 'day' THEN interval '1 day'     WHEN 'dd' THEN interval '1 day'   WHEN 'd' THEN interval '1 day'
-        WHEN 'hour' THEN interval '1 hour'   WHEN 'hh' THEN interval '1 hour'
-        WHEN 'minute' THEN interval '1 minute' WHEN 'mi' THEN interval '1 minute' WHEN 'n' THEN interval '1 minute'
-        WHEN 'second' THEN interval '1 second' WHEN 'ss' THEN interval '1 second' WHEN 's' THEN interval '1 second'
-    END $$;
-
 -- DATEDIFF(part, a, b): as T-SQL, the number of part boundaries crossed from a to b.
 CREATE OR REPLACE FUNCTION datediff(parte text, a timestamp, b timestamp) RETURNS integer
     LANGUAGE sql IMMUTABLE AS $$
