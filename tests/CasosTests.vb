@@ -17,12 +17,13 @@ Public Class CasosTests
     End Function
 
     ''' <summary>
-    ''' A workshop service of machine 1 (client 000001) with one updated parts order of one line, and its case.
+    ''' A workshop service of machine 1 (client 000001), received by the seed's receiver (employee 3),
+    ''' with one updated parts order of one line, and its case.
     ''' </summary>
     Private Function NuevoServicio() As String
         Movimiento = "PC-" & Marca.Substring(Marca.Length - 8)
         Dim Folio As Integer = Escalar("INSERT INTO RecepcionMaquinaria (Movimiento, Estatus, TipoServicio, Id_Maquinaria, Concepto, id_Empleado, id_usuario_Recibio, Id_Empresa, Id_sucursal_Taller, Id_sucursal_Proveedor)" &
-                                       " VALUES (@p0, 'SERVICIO', 'FACTURABLE', 1, 'cambio de bomba', 1, 1, 1, 1, 1) RETURNING Folio", Movimiento)
+                                       " VALUES (@p0, 'SERVICIO', 'FACTURABLE', 1, 'cambio de bomba', 1, 3, 1, 1, 1) RETURNING Folio", Movimiento)
         Escalar("INSERT INTO alm.Articulos (Articulo) VALUES (@p0)", Movimiento)
         Escalar("INSERT INTO PedidosTaller (Pedido, Movimiento, Tipo, Estatus) VALUES (@p0, @p0, 'REFACCIONES', 'ACTUALIZAD')", Movimiento)
         Escalar("INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Factura, Cotizacion, Estatus, Costo, PrecioVenta, ImporteCosto, ImportePrecioVenta, Pedida, Recibida)" &
@@ -113,6 +114,12 @@ Public Class CasosTests
         Manejar(F, "cmdRegresar_Click")
         Assert.True(F.TabIndice.Visible)
         Assert.Equal("", F.TxtFolioCaso.Text)
+
+        ' the list's blank closing row is no case
+        F.Grid.CurrentCell = F.Grid.Rows(1).Cells("ColFolio")
+        Responder("OK")
+        Manejar(F, "Grid_CellContentClick", New DataGridViewCellEventArgs(0, 1))
+        Assert.Equal({"El Caso Con Folio :  No Ha Sido Localizado, Refresca Los Datos"}, Mensajes)
     End Sub
 
     <Fact>
@@ -229,6 +236,7 @@ Public Class CasosTests
         Dim Renglones = CType(Reporte.Controls.Find("Grid", True)(0), DataGridView).Rows
         Assert.Equal(1, Renglones.Count)
         Assert.Equal(Movimiento, Renglones(0).Cells("Movimiento").Value)
+        Assert.Equal("Maria Garza", Renglones(0).Cells("Recibio").Value)
     End Sub
 
     <Fact>

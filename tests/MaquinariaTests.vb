@@ -11,6 +11,7 @@ Public Class MaquinariaTests
     Private ReadOnly Serie As String = "T5-" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Escalar("DELETE FROM MovimientosMaquinaria WHERE Movimiento = @p0", Serie)
         Escalar("DELETE FROM MaquinariaEnVenta WHERE Id_MaquinariaEnVta IN (SELECT Id_Maquinaria FROM Maquinaria WHERE Serie = @p0)", Serie)
         Escalar("DELETE FROM alm.Articulos WHERE Articulo = @p0", "M" & Serie)
         Escalar("DELETE FROM Maquinaria WHERE Serie = @p0", Serie)
@@ -59,9 +60,12 @@ Public Class MaquinariaTests
     <Fact>
     Public Sub ListaYFiltraLaMaquinaria()
         Dim Id = Alta("000001")
+        ' moved with the seed's checklist CHK-1, whose destination is the last location
+        Escalar("INSERT INTO MovimientosMaquinaria (Movimiento, Id_Maquinaria, SerieCheckList, FolioCheckList, Fecha) VALUES (@p0, @p1, 'CHK', 1, now())", Serie, Id)
         Dim F = Catalogo()
         Assert.Equal(2, F.Grid.Rows.Count)
         Assert.Equal(Id, F.Grid.Rows(0).Cells("ColId_Maquinaria").Value)
+        Assert.Equal("Calle 1 #10 Monterrey, Nuevo Leon, Mexico", F.Grid.Rows(0).Cells("ColUltUbicacion").Value)
         Assert.Equal("Constructora Alfa", F.Grid.Rows(0).Cells("ColCliente").Value)
         Assert.Equal("6110J", F.Grid.Rows(0).Cells("ColModelo").Value)
         Assert.Equal(Color.Yellow, F.Grid.Rows(1).DefaultCellStyle.BackColor)
@@ -154,6 +158,12 @@ Public Class MaquinariaTests
         Assert.False(F.TxtSerie.Enabled)
         Clic(F, "CmdAceptar")
         Assert.Same(F.TabCatalogo, F.SSTab.SelectedTab)
+        ' the seed's workshop machine 81 is found as well, with its motor serie
+        F.TxtSerieFiltro.Text = "CAT416-0081"
+        Clic(F, "CmdRefrescar")
+        F.Grid.CurrentCell = F.Grid.Rows(0).Cells(0)
+        Clic(F, "CmdConsultar")
+        Assert.Equal("MOT-C7-0081", F.txtSerieMotor.Text)
     End Sub
 
     <Fact>

@@ -150,7 +150,9 @@ Public Class OrdenServicioTests
 
     <Fact>
     Public Sub AgregaYEliminaLaManoDeObraDeLaOrden()
-        CreaOrden("ZT10-OS1", -1, "CAPTURA", "EJECUTAR")
+        ' an order of the seed's service, whose labour order MO0100000081 holds a line of 2.00 hours
+        Escalar("INSERT INTO OrdenesServicio (Orden, Folio, Id_Empresa, Tipo, Fecha, Id_Empleado, Concepto, FolioCaso, MovimientoTaller, PedidoTaller, Estatus, tempAccion)" &
+                " VALUES ('ZT10-OS1', -1, 'DZA', 'FACTURABLE', now(), 1, 'PRUEBA I10 ZT10-OS1', 81, 'ST0100000081', 'MO0100000081', 'CAPTURA', 'EJECUTAR')")
         Dim Forma = Modifica("ZT10-OS1")
         Forma.dtpHrInicio.Text = "08:00"
         Forma.dtpHrFin.Text = "10:45"
@@ -163,9 +165,9 @@ Public Class OrdenServicioTests
 
         Assert.Empty(Mensajes)
         Assert.Equal(1, Forma.GridMO.Rows.Count)
-        Assert.Equal("08:00|10:45|2.75|412.50|66.00|478.50|1|ZT10-SERV", Escalar("SELECT concat_ws('|', HrInicio, HrFin, Horas, ImportePrecioVenta, ImpIvaPrecioVenta, SubtotalPrecioVenta, Id_Empleado, Movimiento) FROM PedidosTallerMO WHERE Orden = 'ZT10-OS1' AND Pedido = 'MOZT10' AND Estatus = 'Activo'"))
+        Assert.Equal("08:00|10:45|2.75|412.50|66.00|478.50|1|ST0100000081", Escalar("SELECT concat_ws('|', HrInicio, HrFin, Horas, ImportePrecioVenta, ImpIvaPrecioVenta, SubtotalPrecioVenta, Id_Empleado, Movimiento) FROM PedidosTallerMO WHERE Orden = 'ZT10-OS1' AND Pedido = 'MO0100000081' AND Estatus = 'Activo'"))
         Assert.Equal("1|2.75", Escalar("SELECT concat_ws('|', Renglones, Horas) FROM OrdenesServicio WHERE Orden = 'ZT10-OS1'"))
-        Assert.Equal(2.75D, Escalar("SELECT TotalHorasReales FROM RecepcionMaquinaria WHERE Movimiento = 'ZT10-SERV'"))
+        Assert.Equal(4.75D, Escalar("SELECT TotalHorasReales FROM RecepcionMaquinaria WHERE Movimiento = 'ST0100000081'"))
         Assert.Equal("2.75", Forma.Txt_E_TotHorasR.Text)
 
         Forma.GridMO.CurrentCell = Forma.GridMO.Rows(0).Cells("ColRenglon")
@@ -173,6 +175,7 @@ Public Class OrdenServicioTests
         Assert.Equal(0, Forma.GridMO.Rows.Count)
         Assert.Equal("Eliminado", Escalar("SELECT Estatus FROM PedidosTallerMO WHERE Orden = 'ZT10-OS1'"))
         Assert.Equal(0, Escalar("SELECT Renglones FROM OrdenesServicio WHERE Orden = 'ZT10-OS1'"))
+        Assert.Equal("2.00", Escalar("SELECT TotalHorasReales::text FROM RecepcionMaquinaria WHERE Movimiento = 'ST0100000081'"))
     End Sub
 
     <Fact>

@@ -20,6 +20,8 @@ Public Class RequisicionesComisionesTests
     <Fact>
     Public Sub RelacionaRequisicionesConLaOrdenElegida()
         Dim Forma = AbrirRelacion()
+        ' an earlier link without quantity, of other lines, does not block this one
+        Escalar("INSERT INTO RelOC_Requisicion (Requisicion, ArticuloReq, RenglonReq, Pedido, ArticuloOC, RenglonOC, Cantidad) VALUES ('REQ-2', 'X', 9, 'OC-X', 'X', 9, 0)")
         Assert.Equal(3, Forma.GridArtiReq.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells("Requisicion").Value).StartsWith("REQ-")))
         Forma.TxtProovedor.Text = "101"
         Manejar(Forma, "TxtProovedor_LostFocus")
