@@ -14,7 +14,9 @@ Public Class FrmAntMaquinariaVenta
 
         If [OF].ShowDialog = DialogResult.OK Then
             ' Image.FromFile keeps the chosen file open for as long as the Image object is alive.
+            Dim Previa As Image = pictureBox1.Image
             pictureBox1.Image = Image.FromFile([OF].FileName)
+            If Previa IsNot Nothing Then Previa.Dispose()
             pictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         End If
     End Sub
@@ -25,7 +27,9 @@ Public Class FrmAntMaquinariaVenta
         [OF].Filter = "Image (*.jpg) |*.jpg;*.jpeg|(*.png) |*.png|(*.*) |*.* "
 
         If [OF].ShowDialog = DialogResult.OK Then
+            Dim Previa As Image = PictureBox2.Image
             PictureBox2.Image = Image.FromFile([OF].FileName)
+            If Previa IsNot Nothing Then Previa.Dispose()
             PictureBox2.SizeMode = PictureBoxSizeMode.StretchImage
         End If
     End Sub
@@ -36,7 +40,9 @@ Public Class FrmAntMaquinariaVenta
         [OF].Filter = "Image (*.jpg) |*.jpg;*.jpeg|(*.png) |*.png|(*.*) |*.* "
 
         If [OF].ShowDialog = DialogResult.OK Then
+            Dim Previa As Image = PictureBox3.Image
             PictureBox3.Image = Image.FromFile([OF].FileName)
+            If Previa IsNot Nothing Then Previa.Dispose()
             PictureBox3.SizeMode = PictureBoxSizeMode.StretchImage
         End If
     End Sub
@@ -47,7 +53,9 @@ Public Class FrmAntMaquinariaVenta
         [OF].Filter = "Image (*.jpg) |*.jpg;*.jpeg|(*.png) |*.png|(*.*) |*.* "
 
         If [OF].ShowDialog = DialogResult.OK Then
+            Dim Previa As Image = PictureBox4.Image
             PictureBox4.Image = Image.FromFile([OF].FileName)
+            If Previa IsNot Nothing Then Previa.Dispose()
             PictureBox4.SizeMode = PictureBoxSizeMode.StretchImage
         End If
     End Sub
@@ -163,6 +171,7 @@ Public Class FrmAntMaquinariaVenta
         ' This is reached only if ExecuteNonQuery did not raise an error. Any error jumps to Err_,
         ' which returns False and shows the message.
         InsertarMaquinaria = True
+        Accion = 2
         '
         Cursor = Cursors.Default
         MsgBox("La maquinaria se inserto exitosamente.", MsgBoxStyle.OkOnly, "Operacion exitosa")
@@ -370,28 +379,28 @@ Err_:
             CmbMoneda.Text = Trim(LsDRead("Moneda"))
             CmbUbicacion.Text = Trim(LsDRead("Ubicacion"))
 
-            If Not LsDRead("ImgFrontal").ToString.Trim().Length > 0 Then
+            If Not DirectCast(LsDRead("ImgFrontal"), Byte()).Length > 0 Then
 
             Else
                 pictureBox1.Image = ByteArrayToImage(LsDRead("ImgFrontal"))
                 pictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
             End If
 
-            If Not LsDRead("ImgTrasera").ToString.Trim().Length > 0 Then
+            If Not DirectCast(LsDRead("ImgTrasera"), Byte()).Length > 0 Then
 
             Else
                 PictureBox2.Image = ByteArrayToImage(LsDRead("ImgTrasera"))
                 PictureBox2.SizeMode = PictureBoxSizeMode.StretchImage
             End If
 
-            If Not LsDRead("ImgLateralDer").ToString.Trim().Length > 0 Then
+            If Not DirectCast(LsDRead("ImgLateralDer"), Byte()).Length > 0 Then
 
             Else
                 PictureBox3.Image = ByteArrayToImage(LsDRead("ImgLateralDer"))
                 PictureBox3.SizeMode = PictureBoxSizeMode.StretchImage
             End If
 
-            If Not LsDRead("ImgLateralIzq").ToString.Trim().Length > 0 Then
+            If Not DirectCast(LsDRead("ImgLateralIzq"), Byte()).Length > 0 Then
 
             Else
                 PictureBox4.Image = ByteArrayToImage(LsDRead("ImgLateralIzq"))
@@ -403,13 +412,16 @@ Err_:
 
             LsDRead.Close()
         Else
+            LsDRead.Close()
             Accion = 1
         End If
 
         LsDRead = Nothing
 
+        CargaDatosVenta = True
         Exit Function
 Err_:
+        If LsDRead IsNot Nothing Then LsDRead.Close()
         LsDRead = Nothing
         '
         CargaDatosVenta = False
