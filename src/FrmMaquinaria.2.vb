@@ -80,7 +80,7 @@ Partial Public Class FrmMaquinaria
         TxtId_Maquinaria.Text = ""
         TxtId_Cliente.Text = ""
         TxtNomCliente.Text = ""
-        DpFecha.Value = CDate(Format(Date.Today, "dd/MM/yyyy"))
+        DpFecha.Value = Date.Today
         CboMarca.Text = ""
         CboTipoMaquinaria.Text = ""
         CboModelo.Text = ""
@@ -88,7 +88,7 @@ Partial Public Class FrmMaquinaria
         txtSerieMotor.Text = ""
         txtSerieTransmision.Text = ""
         TxtComentarios.Text = ""
-        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         TxtUsuario.Text = ""
         ' The tax field restarts at "0" rather than blank.
         txtIVA.Text = CStr(0)
