@@ -176,33 +176,35 @@ Partial Public Class FrmMaquinaria
             ' This runs on the shared connection Glb_cnnServer, so the reader has to be closed
             ' before another command can use that connection.
             Dim reader As SqlDataReader = cmd.ExecuteReader
+            Try
+                If reader.HasRows Then
+                    ' If several rows come back, the last one read wins.
+                    While reader.Read()
+                        txtDivisionMnueva.Text = Trim(reader.Item("MNuevaDivision"))
+                        txtDeptoMnueva.Text = Trim(reader.Item("MNuevaDepto"))
+                        txtFamiliaMnueva.Text = Trim(reader.Item("MNuevaFamilia"))
 
-            If reader.HasRows Then
-                ' If several rows come back, the last one read wins.
-                While reader.Read()
-                    txtDivisionMnueva.Text = Trim(reader.Item("MNuevaDivision"))
-                    txtDeptoMnueva.Text = Trim(reader.Item("MNuevaDepto"))
-                    txtFamiliaMnueva.Text = Trim(reader.Item("MNuevaFamilia"))
-
-                    txtDivisionMusada.Text = Trim(reader.Item("MUsadaDivision"))
-                    txtDeptoMusada.Text = Trim(reader.Item("MUsadaDepto"))
-                    txtFamiliaMusada.Text = Trim(reader.Item("MUsadaFamilia"))
+                        txtDivisionMusada.Text = Trim(reader.Item("MUsadaDivision"))
+                        txtDeptoMusada.Text = Trim(reader.Item("MUsadaDepto"))
+                        txtFamiliaMusada.Text = Trim(reader.Item("MUsadaFamilia"))
 
 
-                End While
+                    End While
 
-            Else
-                txtDivisionMnueva.Text = ""
-                txtDeptoMnueva.Text = ""
-                txtFamiliaMnueva.Text = ""
+                Else
+                    txtDivisionMnueva.Text = ""
+                    txtDeptoMnueva.Text = ""
+                    txtFamiliaMnueva.Text = ""
 
-                txtDivisionMusada.Text = ""
-                txtDeptoMusada.Text = ""
-                txtFamiliaMusada.Text = ""
+                    txtDivisionMusada.Text = ""
+                    txtDeptoMusada.Text = ""
+                    txtFamiliaMusada.Text = ""
 
-            End If
-            reader.Close()
-            reader = Nothing
+                End If
+            Finally
+                reader.Close()
+                reader = Nothing
+            End Try
         End If
 
         ' Unlike the load above, this visibility switch also runs during the first fill, while
@@ -227,17 +229,22 @@ Partial Public Class FrmMaquinaria
     Private Sub btnbuscar_Click(sender As Object, e As EventArgs) Handles btnbuscar.Click
         Dim ofd As New OpenFileDialog
 
-        ' The "*.*" group lets any file through, and Bitmap.FromFile throws if the file is not an
-        ' image. The file stays locked while the bitmap is in use.
+        ' The "*.*" group lets any file through, and Image.FromStream throws if the file is not an
+        ' image. The file is read into memory, so it is not kept locked.
         ofd.Filter = "Image (*.jpg) |*.jpg;*.jpeg|(*.png) |*.png|(*.*) |*.* "
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
-            pictureBox1.Image = Bitmap.FromFile(ofd.FileName)
+            Dim nueva As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(ofd.FileName)))
+            Dim anterior As Image = pictureBox1.Image
+            pictureBox1.Image = nueva
+            If anterior IsNot Nothing Then anterior.Dispose()
             pictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         End If
     End Sub
 
     Private Sub btnBorrarImg_Click(sender As Object, e As EventArgs) Handles btnBorrarImg.Click
+        Dim anterior As Image = pictureBox1.Image
         pictureBox1.Image = Nothing
+        If anterior IsNot Nothing Then anterior.Dispose()
     End Sub
 
     Private Sub txtId_ClienteFiltro_TextChanged(sender As Object, e As EventArgs) Handles txtId_ClienteFiltro.TextChanged
