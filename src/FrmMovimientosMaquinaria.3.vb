@@ -30,10 +30,11 @@ Partial Public Class FrmMovimientosMaquinaria
         Resetear()
         Call ResetTABS()
 
-        ' The round trip through text drops the fractional seconds, so 14:05:09.734 becomes
-        ' 14:05:09. CDate reads the text with the current culture, so that culture has to take the
-        ' day before the month.
-        DpFecha.Value = CDate(Format(Date.Now, "dd/MM/yyyy HH:mm:ss"))
+        ' The fractional seconds are dropped, so 14:05:09.734 becomes
+        ' 14:05:09. The date is built from its parts, so the current culture does not
+        ' affect the order of day and month.
+        Dim dAhora As Date = Date.Now
+        DpFecha.Value = New Date(dAhora.Year, dAhora.Month, dAhora.Day, dAhora.Hour, dAhora.Minute, dAhora.Second)
 
         Me.Text = My.Application.Info.ProductName & " ( Nuevo Regsitro de Recepcion de Maquinaria )"
     End Sub
