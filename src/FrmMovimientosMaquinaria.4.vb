@@ -234,7 +234,7 @@ Partial Public Class FrmMovimientosMaquinaria
 
                 ' Values must be added in the same order as the grid's columns. cmdConsultar later
                 ' reads ColMovimiento, ColTipoMovto and ColReferencia by name from these cells.
-                Grid.Rows.Add(Acep, Trim(RsLocal.Item("Movimiento")), Trim(RsLocal.Item("E_S")), Trim(RsLocal.Item("TipoMovimiento")), Trim(RsLocal.Item("Referencia")), Trim(RsLocal.Item("Estatus")), Format(RsLocal.Item("Fecha"), "dd/MM/yyyy"), Trim(RsLocal.Item("Concepto")), Trim(RsLocal.Item("Id_Maquinaria")), Trim(RsLocal.Item("TipoMaquinaria")), Trim(RsLocal.Item("Marca")), Trim(RsLocal.Item("Modelo")), Trim(RsLocal.Item("Serie")), Format(RsLocal.Item("fum"), "dd/MM/yyyy hh:mm:ss"), RsLocal.Item("Id_Usuario"))
+                Grid.Rows.Add(Acep, Trim(RsLocal.Item("Movimiento")), Trim(RsLocal.Item("E_S")), Trim(RsLocal.Item("TipoMovimiento")), Trim(RsLocal.Item("Referencia")), Trim(RsLocal.Item("Estatus")), Format(RsLocal.Item("Fecha"), "dd/MM/yyyy"), Trim(RsLocal.Item("Concepto")), Trim(RsLocal.Item("Id_Maquinaria")), Trim(RsLocal.Item("TipoMaquinaria")), Trim(RsLocal.Item("Marca")), Trim(RsLocal.Item("Modelo")), Trim(RsLocal.Item("Serie")), Format(RsLocal.Item("fum"), "dd/MM/yyyy HH:mm:ss"), RsLocal.Item("Id_Usuario"))
                 Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.White
                 Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Black
 
@@ -282,6 +282,7 @@ Partial Public Class FrmMovimientosMaquinaria
 ' Any failure while reading restores the cursor and shows the message. Rows added before the
 ' failure stay in the grid.
 Err_Renamed:
+        If Not RsLocal Is Nothing Then RsLocal.Close()
         RsLocal = Nothing
         Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
@@ -395,6 +396,7 @@ Err_Renamed:
 
         Exit Function
 Err_Renamed:
+        If Not RsLocal Is Nothing Then RsLocal.Close()
         RsLocal = Nothing
         ' Any error while loading returns False, so cmdConsultar shows its not-found message after
         ' the error box.
