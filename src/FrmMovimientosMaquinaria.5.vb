@@ -54,6 +54,10 @@ Partial Public Class FrmMovimientosMaquinaria
                 txtAEdo.Text = ""
                 txtAPais.Text = ""
                 dpFechaChekList.Value = Now.Date
+                txtChofer.Text = ""
+                txtTransporte.Text = ""
+                txtHoras.Text = ""
+                txtPlacasTransporte.Text = ""
                 rbPropio.Checked = False
                 rbCliente.Checked = False
                 rbNinguno.Checked = False
@@ -163,7 +167,7 @@ Partial Public Class FrmMovimientosMaquinaria
         Dim sSql As String = ""
         ' Coalesce turns missing columns into '' or 0 so they can be put into the text boxes.
         ' Responsable comes from a subquery with no Coalesce, so a folio whose employee is not
-        ' found returns null, the assignment fails and control jumps to L0.
+        ' found returns null, which is shown as an empty box.
         sSql = sSql & " SELECT F.Serie ,F.Folio,I.Fecha,coalesce(I.Horas,0) as Horas, Coalesce(I.DeDir,'') as DeDir,Coalesce(I.DeCiudad,'') as DeCiudad,Coalesce(I.DeEdo,'') as DeEdo,Coalesce(I.DePais,'') as DePais,"
         sSql = sSql & " (Select  E.NOMBRE  FROM Nom_Empleados  E WHERE E.ID_EMPLEADO = F.Id_Empleado ) AS Responsable ,Coalesce(I.Chofer,'') as Chofer,Coalesce(I.TipoTransporte,'') as TipoTransporte,Coalesce(I.Transporte,'') as Transporte,Coalesce(I.Placas,'') as Placas,"
         sSql = sSql & " Coalesce(I.ADir,'') as ADir,Coalesce(I.ACiudad,'') as ACiudad,Coalesce(I.AEdo,'') as AEdo,Coalesce(I.APais,'') as APais"
@@ -200,7 +204,7 @@ Partial Public Class FrmMovimientosMaquinaria
             Do While drVentas.Read()
                 txtSerieInspeccionMaq.Text = drVentas.Item("Serie")
                 txtFolioInspeccionMaq.Text = drVentas.Item("Folio")
-                txtResponsableCheckList.Text = drVentas.Item("Responsable")
+                txtResponsableCheckList.Text = drVentas.Item("Responsable").ToString()
 
                 txtDeDir.Text = drVentas.Item("DeDir")
                 txtDeCiudad.Text = drVentas.Item("DeCiudad")
