@@ -22,10 +22,12 @@ Partial Public Class FrmServicioTaller
 
             ' The checklist cell holds "serie--folio". For "AB--15", InStr gives 3, so the folio
             ' is "15" and the serie is "AB". An empty part after "--" gives folio 0.
-            iFolio_CheckList = IIf(Len(Mid(sFolio_CheckList, InStr(sFolio_CheckList, "--") + 2, Len(sFolio_CheckList))) = 0, 0, Mid(sFolio_CheckList, InStr(sFolio_CheckList, "--") + 2, Len(sFolio_CheckList)))
-            ' The serie is the text before the first "--". It goes to the inspection form when the
-            ' checklist column is clicked.
-            sSerie = Mid(sFolio_CheckList, 1, InStr(sFolio_CheckList, "--") - 1)
+            If InStr(sFolio_CheckList, "--") > 0 Then
+                iFolio_CheckList = IIf(Len(Mid(sFolio_CheckList, InStr(sFolio_CheckList, "--") + 2, Len(sFolio_CheckList))) = 0, 0, Mid(sFolio_CheckList, InStr(sFolio_CheckList, "--") + 2, Len(sFolio_CheckList)))
+                ' The serie is the text before the first "--". It goes to the inspection form when the
+                ' checklist column is clicked.
+                sSerie = Mid(sFolio_CheckList, 1, InStr(sFolio_CheckList, "--") - 1)
+            End If
 
 
             ' A movement that already authorizes invoicing counts as pre-invoiced. The pre-invoice
