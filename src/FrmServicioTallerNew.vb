@@ -230,12 +230,12 @@ Salir:
         Dim sSql As String
         sSql = " Update PedidosTaller Set Confirmo ='" & IIf(iOpc = 1, "SI", "CANCPOS") & "'"
         sSql = sSql & ",codigoAutorizacion=0"
-        sSql = sSql & " , Autoriza =" & Glb_Id_Usuario & " ,"
+        sSql = sSql & " , Autoriza =" & Glb_Id_Usuario
         If iOpc = 1 Then
             If TipoAutorizacion.Trim.ToUpper = "AGREGAR" Then
-                sSql = sSql & " estatus = (case when Tipo='TRASLADO' THEN 'ACTUALIZAD' ELSE estatus END) "
+                sSql = sSql & " , estatus = (case when Tipo='TRASLADO' THEN 'ACTUALIZAD' ELSE estatus END) "
             ElseIf TipoAutorizacion.Trim.ToUpper = "CANCELAR" Then
-                sSql = sSql & " estatus = 'CANCELADO'"
+                sSql = sSql & " , estatus = 'CANCELADO'"
             End If
         End If
         sSql = sSql & " Where Pedido = @Pedido"
@@ -402,6 +402,7 @@ Salir:
         Exit Function
 Error1:
         Cursor = Cursors.Default
+        If Not dr Is Nothing Then dr.Close()
         dr = Nothing
         CargarDatosReporte = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReportePedidos)")
