@@ -68,7 +68,8 @@ Partial Public Class frmAbcCasos
         Conexiones.pubRellenarCboSucursales(CboSucursal, Glb_Id_Empresa, {Glb_GrupoUsuario, False, "sucursal"})
         Conexiones.CargaEmpleados(CboMecanicoResponsable, True, "", "Mecanico")
         ' The start date defaults to 30 days before today.
-        DpFechaIni.Value = Format(DateAdd(DateInterval.Day, -30, Date.Today), "dd/MM/yyyy")
+        DpFechaIni.Value = DateAdd(DateInterval.Day, -30, Date.Today)
+        Conexiones.CargaTiposActividadesCRM(LstTiposActividades)
 
         ' This guards the empty case, since setting SelectedIndex to 0 on an empty ListBox throws.
         If LstTiposActividades.Items.Count >= 1 Then
@@ -91,7 +92,6 @@ Partial Public Class frmAbcCasos
         If IsNumeric(TxtFiltro.Text) Then
             RellenaGrid()
         End If
-        Conexiones.CargaTiposActividadesCRM(LstTiposActividades)
     End Sub
 
     Private Sub frmAbcCasosCRM_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
