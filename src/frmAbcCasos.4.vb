@@ -108,7 +108,7 @@ Partial Public Class frmAbcCasos
                 lblEstatus.Text = Trim(dr.Item("EstatusCaso"))
                 DpFechaVence.Value = CDate(Format(dr.Item("FechaVence"), "dd/MM/yyyy"))
                 TxtUsuario.Text = Trim(dr.Item("Id_Usuario"))
-                TxtFum.Text = Format(dr.Item("Fum"), "dd/MM/yyyy hh:mm:ss")
+                TxtFum.Text = Format(dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss")
                 txtServicio.Text = dr.Item("ServicioTaller")
                 ' The due-date check is stored as the text "SI".
                 If Trim(dr.Item("ChecaVence")) = "SI" Then
@@ -164,6 +164,7 @@ Partial Public Class frmAbcCasos
         dr = Nothing
         Exit Function
 L8:
+        If Not dr Is Nothing Then dr.Close()
         dr = Nothing
         TraerDatosFolioCaso = False
         MsgBox(Err.Description, , "Error ( TraerDatosFolioCaso )")
