@@ -370,6 +370,7 @@ Err_Update:
         Exit Function
 MyErr:
         Me.Cursor = Cursors.Default
+        If Not drMvtos Is Nothing Then drMvtos.Close()
         drMvtos = Nothing
         GeneraReporteServicio = False
         MsgBox(Err.Description, vbOKOnly, "Error ( GeneraReportePedidos)")
