@@ -24,7 +24,7 @@ Public Class frmAltaCasos
                                    "Fecha de Creacion :" & _
                                    "</td>" & _
                                    "<td colspan='2'>" & _
-                                   Format(Date.Now, "dd/MM/yyyy hh:mm:ss") & _
+                                   Format(Date.Now, "dd/MM/yyyy HH:mm:ss") & _
                                    "</td>" & _
                                    "</tr>" & _
                                    "<tr>" & _
@@ -123,6 +123,7 @@ Public Class frmAltaCasos
         Exit Function
 
 ys:
+        Me.Cursor = Cursors.Default
         MsgBox("Ocurrio el Siguiente Error : " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error Al Enviar Mail")
 
     End Function
@@ -178,7 +179,7 @@ ys:
                           Trim(CmbTipoCaso.Text), Trim(CmbEstatus.Text), 0, Trim(CmbOrigen.Text),
                           Trim(CmbPrioridad.Text), Trim(vEnviarCorreo), Format(DpFechaVence.Value, "yyyy/MM/dd"),
                           Trim(TxtDescripcion.Text), Trim(CmbUsuarioAsignado.SelectedValue), 0,
-                          Format(Date.Now, "yyyy/MM/dd hh:mm:ss"), Glb_Usuario) Then
+                          Format(Date.Now, "yyyy/MM/dd HH:mm:ss"), Glb_Usuario) Then
 
             MsgBox("El Caso se Registro Correctamente", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Caso Registrado")
 
@@ -202,9 +203,8 @@ ys:
         TxtFum.Text = Format(Date.Today, "dd/MM/yyyy hh:mm:ss")
         TxtUsuario.Text = Trim(Glb_Usuario)
         TxtDescripcion.Text = ""
-        ' The formatted string is converted back to a Date, so dd/MM/yyyy must parse under the
-        ' current culture.
-        DpFechaCreacion.Value = Format(Date.Today, "dd/MM/yyyy")
+        ' Today's date is assigned directly, with no time of day.
+        DpFechaCreacion.Value = Date.Today
         TxtIdCliente.Text = ""
         TxtNomCliente.Text = ""
         CmbTipoCaso.Text = "INFORMACION"
