@@ -32,10 +32,9 @@ Public Class frmBuscarPedido
         NetVariables.FechaInicial = DateAdd("d", 0 - NumDiaSemana, Date.Now)
         NetVariables.FechaFinal = DateAdd("d", 0 - NumDiaSemana + 6, Date.Now)
 
-        ' Formatting to a date-only text and parsing it back drops the time of day, so both
-        ' pickers hold midnight. The parse expects the current culture to read the day first.
-        Me.DpFechaIni.Value = CDate(Format(CDate(NetVariables.FechaInicial), "dd/MM/yyyy"))
-        Me.DpFechaFin.Value = CDate(Format(CDate(NetVariables.FechaFinal), "dd/MM/yyyy"))
+        ' Taking only the date part drops the time of day, so both pickers hold midnight.
+        Me.DpFechaIni.Value = CDate(NetVariables.FechaInicial).Date
+        Me.DpFechaFin.Value = CDate(NetVariables.FechaFinal).Date
 
         'Barra de estado
         Me.Barra.Value = Me.Barra.Maximum
@@ -298,6 +297,7 @@ ErrorFormato:
 
             Loop
         End If
+        Dr.Close()
 
         Me.Cursor = Cursors.Default
 
