@@ -119,6 +119,8 @@ Public Class frmComisionesMecanicosTaller
         ' rows again together with the new ones.
         dtDetalleComisiones.Rows.Clear()
         Grid.Rows.Clear()
+        Me.txtTotalMO.Text = ""
+        Me.txtComision.Text = ""
         Me.Barra.Minimum = 0
         Me.Barra.Value = 0
 
