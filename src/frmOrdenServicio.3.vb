@@ -138,6 +138,7 @@ e:
         ' Restores the cursor so a failed load does not leave the wait cursor showing.
         Cursor = Cursors.Default
 
+        If dr2 IsNot Nothing Then dr2.Close()
         dr2 = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
 
@@ -382,6 +383,7 @@ e:
 
         Exit Function
 e:
+        If dr IsNot Nothing Then dr.Close()
         dr = Nothing
         TraerDatosOS = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerDatosOS )")
