@@ -259,6 +259,11 @@ Err:
 
         ' Llenar la tabla con informacion
         dr = SP_ReporteVentas(sOSTaller)
+        Dim tblDatos As New DataTable
+        For iCol As Integer = 0 To dr.FieldCount - 1
+            If Not tblDatos.Columns.Contains(dr.GetName(iCol)) Then tblDatos.Columns.Add(dr.GetName(iCol))
+        Next
+        tblDes = tblDatos.NewRow
         While dr.Read
             tblDes("NombreEmpresa") = dr("NombreEmpresa").ToString
             tblDes("Detalle1") = dr("Detalle1").ToString
@@ -331,6 +336,7 @@ Err:
             End If
 
             MailsCopia = MailVendedor.Trim & ";"
+            MSG.CC.Add(MailVendedor.Trim)
 
             If MsgBox("Se enviara el correo a los suiguientes destinatarios: " & MailsCopia, MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Deseas Continuar?") = MsgBoxResult.No Then
                 Exit Sub
@@ -574,6 +580,7 @@ Err:
         Return True
 
 Err:
+        If Not dr Is Nothing AndAlso Not dr.IsClosed Then dr.Close()
         dr = Nothing
         TraerDatosServicio = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (TraerDatosServicio)")
