@@ -44,7 +44,7 @@ Public Class FrmAsigHerramienta
         TxtId_Registro.Text = ""
         TxtId_Empleado.Text = ""
         TxtNomEmpleado.Text = ""
-        DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFecha.Value = Date.Today
         TxtArticulo.Text = ""
         TxtCodigo.Text = ""
         txtDisponible.Text = ""
@@ -212,7 +212,7 @@ Public Class FrmAsigHerramienta
                                     Trim(Rs("id_articulo")),
                                     Trim(Rs("descripcion")),
                                     Trim(Rs("cantidad")),
-                                    Format(Rs("fum"), "dd/MM/yyyy hh:mm:ss"),
+                                    Format(Rs("fum"), "dd/MM/yyyy HH:mm:ss"),
                                     Trim(Rs("comentarios")),
                                     Trim(Rs("usuario")))
 
@@ -230,6 +230,7 @@ Public Class FrmAsigHerramienta
         Rs = Nothing
         Exit Sub
 L0:
+        If Not Rs Is Nothing Then Rs.Close()
         Rs = Nothing
         Cursor = Cursors.Default
         Barra.Value = Barra.Maximum
@@ -248,7 +249,7 @@ L0:
         ActivaControles()
         Reset()
         TxtId_Empleado.Focus()
-        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        DpFecha.Value = Date.Now
         Me.Text = My.Application.Info.ProductName & " ( Nuevo Registro de Bitacora )"
     End Sub
     Private Function TraerDatos(ByVal Id As Integer) As Boolean
@@ -289,7 +290,7 @@ L0:
                     Existencias = traeExistenciaHerramienta(TxtArticulo.Text, txt_Id_Sucursal.Text)
                     txtExistencia.Text = Existencias(0)
                     txtDisponible.Text = Existencias(1)
-                    DpFecha.Value = Format(rs("fum"), "dd/MM/yyyy hh:mm:ss")
+                    DpFecha.Value = rs("fum")
 
                 End While
                 TraerDatos = True
@@ -301,6 +302,7 @@ L0:
         rs = Nothing
         Exit Function
 L0:
+        If Not rs Is Nothing Then rs.Close()
         rs = Nothing
         TraerDatos = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (TraerDatos)")

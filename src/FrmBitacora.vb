@@ -57,9 +57,8 @@ Public Class FrmBitacora
         TxtId_Registro.Text = ""
         TxtId_Empleado.Text = ""
         TxtNomEmpleado.Text = ""
-        ' Format returns a string, and the assignment converts it back to a Date using the current
-        ' culture. This drops the time of day.
-        DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+        ' Today's date, with no time of day.
+        DpFecha.Value = Date.Today
         TxtInicio.Text = ""
         TxtFin.Text = ""
         TxtServicio.Text = ""
@@ -264,7 +263,7 @@ Public Class FrmBitacora
                               Trim(Dr.Item("Cotizacion")),
                               Trim(Dr.Item("Factura")),
                               Trim(Dr.Item("Descripcion")),
-                              Format(Dr.Item("fum"), "dd/MM/yyyy hh:mm:ss"),
+                              Format(Dr.Item("fum"), "dd/MM/yyyy HH:mm:ss"),
                               Trim(Dr.Item("Usuario")))
                 n += 1
             End While
@@ -277,6 +276,7 @@ Public Class FrmBitacora
         Exit Sub
 ' On error the cursor is restored and the progress bar is shown as full.
 L0:
+        If Not Dr Is Nothing Then Dr.Close()
         Dr = Nothing
         Me.Cursor = Cursors.Default
         Barra.Value = Barra.Maximum
@@ -292,7 +292,7 @@ L0:
         ActivaControles()
         Reset()
         TxtId_Empleado.Focus()
-        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        DpFecha.Value = Date.Now
         Text = My.Application.Info.ProductName & " ( Nuevo Registro de Bitacora )"
     End Sub
     Private Function TraerDatos(ByVal Id As Integer) As Boolean
@@ -319,7 +319,7 @@ L0:
         If Dr.HasRows Then
             Do While Dr.Read
                 n += 1
-                DpFecha.Value = Format(Dr.Item("Fecha"), "dd/MM/yyyy")
+                DpFecha.Value = CDate(Dr.Item("Fecha")).Date
                 ' The classification must be set before TxtServicio. Setting it raises
                 ' SelectedIndexChanged, which clears TxtServicio for anything other than "SERVICIO
                 ' DE TALLER" and shows or hides CmbPermisos.
@@ -343,6 +343,7 @@ L0:
         Dr.Close() : Dr = Nothing
         Exit Function
 L0:
+        If Not Dr Is Nothing Then Dr.Close()
         Dr = Nothing
         TraerDatos = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (TraerDatos)")
@@ -663,7 +664,7 @@ L0:
             ' Selecting index 0 raises SelectedIndexChanged, which sets control visibility for the
             ' first classification. CmbPermisos is then hidden explicitly below.
             CboClasificacion.SelectedIndex = 0
-            DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+            DpFecha.Value = Date.Today
             TxtInicio.Text = ""
             TxtFin.Text = ""
             TxtServicio.Text = ""

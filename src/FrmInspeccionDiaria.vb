@@ -555,8 +555,8 @@ L0:
                               Trim(dr("Modelo")),
                               Trim(dr("TipoMaquinaria")),
                               Trim(dr("empleado")),
-                              Format(dr("Fecha"), "dd/MM/yyyy hh:mm:ss"),
-                              Format(dr("fum"), "dd/MM/yyyy hh:mm:ss"),
+                              Format(dr("Fecha"), "dd/MM/yyyy HH:mm:ss"),
+                              Format(dr("fum"), "dd/MM/yyyy HH:mm:ss"),
                               Trim(dr("Id_Usuario")))
 
             End While
@@ -576,6 +576,7 @@ L0:
 ' The error path restores the cursor and reports the message. The grid keeps whatever rows were
 ' added before the failure.
 L0:
+        If Not dr Is Nothing Then dr.Close()
         dr = Nothing
         Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
@@ -645,9 +646,7 @@ L0:
                 TxtIdMaquinaria.Text = Trim(dr("Id_Maquinaria"))
                 ' txtCodint shows the machine id too, the same as the machine selector does.
                 txtCodint.Text = Trim(dr("Id_Maquinaria"))
-                ' The formatted text is converted back to Date under the current culture. It reads
-                ' as day/month/year only where that is the culture's order.
-                DpFechaRec.Value = Format(dr("Fecha"), "dd/MM/yyyy")
+                DpFechaRec.Value = CDate(dr("Fecha")).Date
                 TxtId_Cliente.Text = Trim(dr("Id_Cliente"))
                 TxtNomCliente.Text = Trim(dr("Cliente"))
                 txtIDEmpleado.Text = Trim(dr("Id_Empleado"))

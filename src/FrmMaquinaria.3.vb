@@ -427,7 +427,7 @@ L0:
                                FormatCurrency(rs.Item("Acondicionamiento"), 2),
                                FormatCurrency(rs.Item("CostoFinal"), 2),
                                rs.Item("Hrs_MO"), Trim(rs.Item("UltimaUbicacion")),
-                                Format(rs.Item("fum"), "dd/MM/yyyy hh:mm:ss"), Trim(rs.Item("Usuario")), Trim(rs.Item("Comentarios")))
+                                Format(rs.Item("fum"), "dd/MM/yyyy HH:mm:ss"), Trim(rs.Item("Usuario")), Trim(rs.Item("Comentarios")))
                 ' Cells are found by column name, so ColCosto, ColHrsMO and ColAcondicionamiento
                 ' must exist in the grid. A zero cost or zero labour hours shows in coral; a zero
                 ' conditioning cost shows in gray.
@@ -468,6 +468,7 @@ L0:
         Exit Sub
 
 L0:
+        If Not rs Is Nothing Then rs.Close()
         rs = Nothing
         Me.Cursor = Cursors.Default
         Barra.Value = Barra.Maximum
@@ -490,8 +491,8 @@ L0:
         CboMarca.SelectedIndex = 0
         CboTipoMaquinaria.SelectedIndex = 0
         CargaModelosMaquinaria(CboModelo, CboTipoMaquinaria.SelectedValue, CboMarca.SelectedValue, False)
-        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
-        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
+        DpFecha.Value = Date.Now
         Me.Text = My.Application.Info.ProductName & " ( Nuevo Regsitro de Maquinaria )"
         TxtId_Cliente.Focus()
 

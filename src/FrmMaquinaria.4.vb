@@ -55,7 +55,7 @@ Partial Public Class FrmMaquinaria
         If dr.HasRows = True Then
             Do While dr.Read = True
                 K = K + 1
-                DpFecha.Value = Format(dr.Item("FechaAlta"), "dd/MM/yyyy")
+                DpFecha.Value = CDate(dr.Item("FechaAlta")).Date
                 CboTipoMaquinaria.Text = dr.Item("TipoMaquinaria")
                 CboTipoMaquinaria.SelectedValue = dr.Item("id_TipoMaquinaria")
                 CboMarca.SelectedValue = dr.Item("id_Marca")
@@ -77,7 +77,7 @@ Partial Public Class FrmMaquinaria
                 TxtId_Maquinaria.Text = dr.Item("Id_Maquinaria")
                 TxtUsuario.Text = Trim(dr.Item("Usuario"))
                 TxtComentarios.Text = Trim(dr.Item("Comentarios"))
-                TxtFum.Text = Format(dr.Item("Fum"), "dd/MM/yyyy hh:mm:ss")
+                TxtFum.Text = Format(dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss")
 
                 ' Both warehouse structures of the model are shown. Clasificacion decides which
                 ' one is used when the article is written.

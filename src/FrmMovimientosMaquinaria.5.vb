@@ -253,6 +253,7 @@ Partial Public Class FrmMovimientosMaquinaria
 ' Error path only. The message shows Err.Description and the function returns False; the normal
 ' path leaves at Return True above.
 L0:
+        If Not drVentas Is Nothing Then drVentas.Close()
         drVentas = Nothing
         TraerFolioCheckList = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (TraerFolioCheckList)")

@@ -114,6 +114,7 @@ Public Class FrmRel_OC_Requisicion
 
 L0:
         Cursor = Cursors.Default
+        If Not ckReader Is Nothing Then ckReader.Close()
         ckReader = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
     End Sub
@@ -306,10 +307,12 @@ L0:
         ckReader = Nothing
         GridArtOC.Focus()
 
+        RellenaGridDetallePedidos = True
         Exit Function
 
 L0:
         Cursor = Cursors.Default
+        If Not ckReader Is Nothing Then ckReader.Close()
         ckReader = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGridDetalleOC )")
     End Function

@@ -234,9 +234,11 @@ Err_Renamed:
 
             Loop
         End If
+        iReader.Close()
         Cursor = Cursors.Default
         Exit Sub
 Err_Renamed:
+        If Not iReader Is Nothing Then iReader.Close()
         Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGridPedidosArti)")
     End Sub
@@ -284,6 +286,7 @@ Err_Renamed:
         iReader = Nothing
         Exit Sub
 Err_Renamed:
+        If Not iReader Is Nothing Then iReader.Close()
         iReader = Nothing
         Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
@@ -406,6 +409,7 @@ Err_Renamed:
         iRes = Nothing
         Exit Function
 errH:
+        If Not iRes Is Nothing Then iRes.Close()
         iRes = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error al Verificar articulos Entregados")
     End Function

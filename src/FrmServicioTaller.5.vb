@@ -325,6 +325,7 @@ Partial Public Class FrmServicioTaller
 ' Any error jumps here. Rows already added stay in the grid, and the cursor is restored before the
 ' message.
 Falla:
+        If Not Rs Is Nothing Then Rs.Close()
         Rs = Nothing
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, , "Error (RellenaGridPedidos)")

@@ -180,6 +180,7 @@ L0:
 ' On any error the message is shown and the current bRes is returned, so callers cannot tell a
 ' failed check from a real answer.
 L1:
+        If Not rdpro Is Nothing Then rdpro.Close()
         rdpro = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error al Verificar Serivicio Facturado Completo")
         Return bRes
@@ -420,9 +421,7 @@ L1:
         ActivaControles()
         Reset()
         ResetTABS(3)
-        ' The formatted text is converted back to a date by implicit conversion, which parses it
-        ' under the current culture.
-        DpFechaRec.Value = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
+        DpFechaRec.Value = Date.Now
         CboTaller.Focus()
         Me.Text = My.Application.Info.ProductName & " ( Nuevo Regsitro de Recepcion de Maquinaria )"
     End Sub

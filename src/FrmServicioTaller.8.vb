@@ -56,9 +56,8 @@ Partial Public Class FrmServicioTaller
 
                 TxtId_Recepcion.Text = Trim(RsTmp!Folio)
                 lblEstatusServicio.Text = Trim(RsTmp!Estatus).ToUpper
-                ' Format drops the time part. The resulting string is converted back to a Date on
-                ' assignment, so the current culture has to read it day first.
-                DpFechaRec.Value = Format(RsTmp!FechaRecepcion, "dd/MM/yyyy")
+                ' Only the date part is kept, without the time.
+                DpFechaRec.Value = CDate(RsTmp!FechaRecepcion).Date
                 sMovimiento = Trim(RsTmp!Movimiento)
                 CboTaller.Text = Trim(RsTmp!sucursal_taller)
                 ' SelectedValue is set after Text, so a bound item with that value replaces the
@@ -67,7 +66,7 @@ Partial Public Class FrmServicioTaller
                 CboTaller.SelectedValue = RsTmp!id_Taller
                 CboSucursalProveedor.Text = Trim(RsTmp!sucursal_proveedor)
                 CboSucursalProveedor.SelectedValue = RsTmp!id_Proveedor
-                dpEntrega.Value = Format(RsTmp!FechaCompromiso, "dd/MM/yyyy")
+                dpEntrega.Value = CDate(RsTmp!FechaCompromiso).Date
                 CboMecanico_R.SelectedValue = RsTmp!id_Empleado
 
                 CboRecibio.SelectedValue = RsTmp!Id_usuario_Recibio
@@ -104,6 +103,7 @@ Partial Public Class FrmServicioTaller
         RsTmp = Nothing
         Exit Function
 ErrFunc:
+        If Not RsTmp Is Nothing Then RsTmp.Close()
         RsTmp = Nothing
         TraerDatos = False
         MsgBox(Err.Description, vbOKOnly, "Error (TraerDatos)")
@@ -169,8 +169,8 @@ ErrFunc:
                 txtSerieInspeccionMaq.Text = RsTmp!Serie
                 txtFolioInspeccionMaq.Text = RsTmp!Folio
                 ' Responsable is not coalesced. When the employee is missing the value is NULL,
-                ' this assignment raises, and the function takes the error path.
-                txtResponsableCheckList.Text = RsTmp!Responsable
+                ' which is shown as an empty box.
+                txtResponsableCheckList.Text = RsTmp!Responsable.ToString()
                 txtDeDir.Text = RsTmp!DeDir
                 txtDeCiudad.Text = RsTmp!DeCiudad
                 txtDeEdo.Text = RsTmp!DeEdo
@@ -187,6 +187,7 @@ ErrFunc:
         TraerFolioCheckList = True
         Exit Function
 ErrFunc:
+        If Not RsTmp Is Nothing Then RsTmp.Close()
         RsTmp = Nothing
         TraerFolioCheckList = False
         MsgBox(Err.Description, vbOKOnly, "Error (TraerFolioCheckList)")

@@ -132,7 +132,7 @@ Partial Public Class FrmServicioTaller
 
         ' After a successful insert, employee, classification, type and times are kept so the next
         ' entry can reuse them.
-        DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFecha.Value = Date.Today
         txtTotalHoras.Text = 0
         txtHrsFacturables.Text = 0
         txtPrecioVta.Text = 0

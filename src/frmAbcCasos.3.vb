@@ -236,7 +236,7 @@ Partial Public Class frmAbcCasos
                               Trim(SqlLector("ChecaVence")),
                               Format(SqlLector("FechaVence"), "dd/MM/yyyy"),
                               Trim(SqlLector("UsuarioGenera")),
-                              Format(SqlLector("fum"), "dd/MM/yyyy hh:mm:ss"),
+                              Format(SqlLector("fum"), "dd/MM/yyyy HH:mm:ss"),
                               SqlLector("Genera"))
 
                 Select Case Trim(SqlLector("TipoCaso"))
@@ -307,6 +307,7 @@ Partial Public Class frmAbcCasos
         SqlLector = Nothing
         Exit Sub
 SalirTabla:
+        If Not SqlLector Is Nothing Then SqlLector.Close()
         SqlLector = Nothing
         Me.Cursor = Cursors.Default
         Barra.Value = Barra.Maximum

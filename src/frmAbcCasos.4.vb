@@ -28,7 +28,7 @@ Partial Public Class frmAbcCasos
         BtnAgregarLlamada.Enabled = False
         BtnConcluirCaso.Enabled = False
 
-        DpFechaCreacion.Value = CDate(Format(Date.Today, "dd/MM/yyyy"))
+        DpFechaCreacion.Value = Date.Today
         TxtFolioCaso.Text = ""
         TxtDescripcion.Text = ""
         TxtIdCliente.Text = ""
@@ -38,9 +38,9 @@ Partial Public Class frmAbcCasos
 
         lblEstatus.Text = ""
 
-        DpFechaVence.Value = CDate(Format(Date.Today, "dd/MM/yyyy"))
+        DpFechaVence.Value = Date.Today
         TxtUsuario.Text = Trim(Glb_Usuario)
-        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         ChkVence.Checked = False
         lblTipo.Text = ""
         EstatusCaso = ""
@@ -83,7 +83,7 @@ Partial Public Class frmAbcCasos
         If dr.HasRows Then
             Do While dr.Read
                 rows += 1
-                DpFechaCreacion.Value = CDate(Format(dr.Item("FechaCreacion"), "dd/MM/yyyy"))
+                DpFechaCreacion.Value = CDate(dr.Item("FechaCreacion")).Date
                 TxtFolioCaso.Text = Trim(dr.Item("Caso"))
                 TxtDescripcion.Text = Trim(dr.Item("Descripcion"))
                 TxtIdCliente.Text = Trim(dr.Item("Id_Cliente"))
@@ -106,7 +106,7 @@ Partial Public Class frmAbcCasos
 
                 txtGeneroCaso.Text = dr.Item("Genera")
                 lblEstatus.Text = Trim(dr.Item("EstatusCaso"))
-                DpFechaVence.Value = CDate(Format(dr.Item("FechaVence"), "dd/MM/yyyy"))
+                DpFechaVence.Value = CDate(dr.Item("FechaVence")).Date
                 TxtUsuario.Text = Trim(dr.Item("Id_Usuario"))
                 TxtFum.Text = Format(dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss")
                 txtServicio.Text = dr.Item("ServicioTaller")
@@ -218,7 +218,7 @@ L8:
                                 Format(dr.Item("Fecha"), "dd/MM/yyyy"),
                                 Trim(dr.Item("Empleado")), dr.Item("HrInicio"),
                                 dr.Item("HrFin"), Trim((dr.Item("Descripcion"))),
-                                Trim(IIf((IsDBNull(dr.Item("Servicio"))), "", (dr.Item("Servicio")))), Format(dr.Item("fum"), "dd/MM/yyyy hh:mm:ss"), Trim(dr.Item("Usuario"))})
+                                Trim(IIf((IsDBNull(dr.Item("Servicio"))), "", (dr.Item("Servicio")))), Format(dr.Item("fum"), "dd/MM/yyyy HH:mm:ss"), Trim(dr.Item("Usuario"))})
 
             Loop
 

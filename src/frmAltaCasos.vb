@@ -200,7 +200,7 @@ ys:
 
         TxtDescripcion.Text = ""
         TxtMovimiento.Text = ""
-        TxtFum.Text = Format(Date.Today, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Today, "dd/MM/yyyy HH:mm:ss")
         TxtUsuario.Text = Trim(Glb_Usuario)
         TxtDescripcion.Text = ""
         ' Today's date is assigned directly, with no time of day.

@@ -52,7 +52,7 @@ Partial Public Class frmOrdenServicio
 
         ' iOpcEx1 stays 0 while the fields below are cleared and returns to 1 at the end.
         iOpcEx1 = 0
-        DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFecha.Value = Date.Today
         TxtConcepto.Text = ""
 
         txtMovimiento.Text = ""
@@ -92,7 +92,7 @@ Partial Public Class frmOrdenServicio
 
         iOpcEx1 = 0
 
-        dpFechaMO.Value = Format(Date.Today, "dd/MM/yyyy")
+        dpFechaMO.Value = Date.Today
 
         ' Start and end are equal, so the default interval is zero hours, matching the zero hours
         ' and amounts set below.

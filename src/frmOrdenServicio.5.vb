@@ -250,6 +250,7 @@ Err_AgregarMO:
         TotalesOrdenes()
         Exit Sub
 Err_Renamed:
+        If Not iReader Is Nothing Then iReader.Close()
         iReader = Nothing
         Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGridBitacora)")
