@@ -269,9 +269,11 @@ Public Class MaquinariaTests
                   v.CmbUbicacion.Text = "MONTERREY"
                   Cuadro(v, "pictureBox1").Image = New Bitmap(16, 16)
                   v.CmdInsertar.PerformClick()
+                  ' Aceptar again on the same window updates the listing just inserted.
+                  v.CmdInsertar.PerformClick()
                   v.CmdCancelar.PerformClick()
-              End Sub, "OK")
-        Assert.Equal({"La maquinaria se inserto exitosamente."}, Mensajes)
+              End Sub, "OK", "OK")
+        Assert.Equal({"La maquinaria se inserto exitosamente.", "La maquinaria se modifico exitosamente."}, Mensajes)
         Assert.Equal("150000 PESOS 2020 1200 MONTERREY true false", Escalar("SELECT Precio || ' ' || Moneda || ' ' || Anio || ' ' || Horas || ' ' || Ubicacion || ' ' || (ImgFrontal IS NOT NULL) || ' ' || (ImgTrasera IS NOT NULL) FROM MaquinariaEnVenta WHERE Id_MaquinariaEnVta = @p0", Id))
         Venta(Sub(v)
                   v.TxtPrecio.Text = "175000"

@@ -118,6 +118,12 @@ Public Class ComisionesTests
             Assert.Equal("220.00", Totales.Cells("ColComision").Value)
             Assert.Equal("F-COM-1", Forma.Grid.Rows(0).Cells("ColFacturaActual").Value)
             Assert.Equal(FormatCurrency(220, 2), Forma.txtComision.Text)
+            ' A month without labour leaves no totals of the earlier query.
+            Forma.DpFechaIni.Value = #4/1/2026#
+            Forma.DpFechaFin.Value = #4/30/2026#
+            Clic(Forma, "cmdRefrescar")
+            Assert.Equal(0, Forma.Grid.Rows.Count)
+            Assert.Equal("", Forma.txtTotalMO.Text & Forma.txtComision.Text)
         Finally
             Escalar("DELETE FROM Facturas WHERE Movimiento = 'F-COM-1'")
             Escalar("DELETE FROM PedidosTallerMO WHERE Pedido = 'PT-COM-1'")
