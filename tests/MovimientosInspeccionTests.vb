@@ -115,6 +115,10 @@ Public Class MovimientosInspeccionTests
         Responder(Elegir(Serie)) : Clic(F, "BtnBuscarMaq")
         Responder(Elegir(Chofer)) : Clic(F, "btnBuscaFolioInsMaq")
         Assert.Equal("Saltillo", F.txtACiudad.Text)
+        ' Leaving the picker without a checklist clears what the earlier one filled in.
+        Responder(CType(Sub(d As Form) Clic(d, "CmdCancelar"), Action(Of Form))) : Clic(F, "btnBuscaFolioInsMaq")
+        Assert.Equal("", F.txtChofer.Text & F.txtACiudad.Text)
+        Responder(Elegir(Chofer)) : Clic(F, "btnBuscaFolioInsMaq")
         Assert.True(F.rbOtro.Checked)
         F.CmbE_S.Text = "SALIDA"
         F.CboTipoMovimiento.SelectedValue = 2
