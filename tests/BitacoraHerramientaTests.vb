@@ -80,7 +80,7 @@ Public Class BitacoraHerramientaTests
     ' ---------------------------------------------------------------- FrmBitacora
 
     <Fact>
-    Public Sub B1_BuscaPorFechaEmpleadoClasificacionTipoYMovimiento()
+    Public Sub BitacoraBuscaPorFechaEmpleadoClasificacionTipoYMovimiento()
         Registro(2, 2, "08:00", "12:00", "PERMISO MEDIO DIA")
         Registro(2, 3, "13:00", "15:00", "CURSO DE HIDRAULICA")
         Registro(1, 1, "09:00", "11:00", "AJUSTE DE VALVULAS", "ST0100000041")
@@ -110,7 +110,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub B2_EligeElEmpleadoDelFiltro()
+    Public Sub BitacoraEligeElEmpleadoDelFiltro()
         Dim F = Bitacora()
         Responder(EligeEmpleado("2"))
         F.cmdBuscaEmpleadoFiltro.PerformClick()
@@ -124,7 +124,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub B3_AgregaUnRegistroDeServicioDeTaller()
+    Public Sub BitacoraAgregaUnRegistroDeServicioDeTaller()
         Dim F = Bitacora()
         Clic(F, "CmdNuevo")
         Responder(EligeEmpleado("1"))
@@ -157,7 +157,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub B3_RechazaCamposFaltantesYHorasEncimadas()
+    Public Sub BitacoraRechazaCamposFaltantesYHorasEncimadas()
         Registro(1, 3, "08:00", "10:00", "CURSO DE SEGURIDAD")
         Dim F = Bitacora()
         Clic(F, "CmdNuevo")
@@ -185,7 +185,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub B4_ModificaUnRegistro()
+    Public Sub BitacoraModificaUnRegistro()
         Dim Id = Registro(1, 2, "08:00", "09:00", "CITA MEDICA")
         Dim F = Bitacora()
         F.dpInicio.Value = Dia : F.dpFin.Value = Dia
@@ -207,7 +207,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub B5_EliminaSoloConPermisoDelSupervisor()
+    Public Sub BitacoraEliminaSoloConPermisoDelSupervisor()
         Dim Id = Registro(2, 3, "08:00", "09:00", "PLATICA DE SEGURIDAD")
         Dim F = Bitacora()
         F.dpInicio.Value = Dia : F.dpFin.Value = Dia
@@ -226,7 +226,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub B6_ExportaElGridAExcel()
+    Public Sub BitacoraExportaElGridAExcel()
         Registro(2, 3, "08:00", "09:00", "CURSO DE SOLDADURA")
         Dim F = Bitacora()
         F.dpInicio.Value = Dia : F.dpFin.Value = Dia
@@ -237,7 +237,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub B8_CancelaYSale()
+    Public Sub BitacoraCancelaYSale()
         Dim F = Bitacora()
         Clic(F, "CmdNuevo")
         Assert.True(F.FrmDatos.Visible)
@@ -253,7 +253,7 @@ Public Class BitacoraHerramientaTests
     ' ---------------------------------------------------------------- FrmAsigHerramienta
 
     <Fact>
-    Public Sub A1_ListaActivasEInactivasPorEmpleadoYArticulo()
+    Public Sub AsignacionListaActivasEInactivasPorEmpleadoYArticulo()
         Asignacion("HER-TORQUI-42", 1, 1)
         Asignacion("HER-TORQUI-42", 1, 0)
         Asignacion("HER-LLAVES-41", 1, 1)
@@ -274,7 +274,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub A2_EligeElEmpleadoDelFiltro()
+    Public Sub AsignacionEligeElEmpleadoDelFiltro()
         Dim F = Herramienta()
         Responder(EligeEmpleado("3"))
         F.cmdBuscaEmpleadoFiltro.PerformClick()
@@ -287,7 +287,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub A3_EligeLaHerramientaDelFiltro()
+    Public Sub AsignacionEligeLaHerramientaDelFiltro()
         Dim F = Herramienta()
         Dim Listados As List(Of String) = Nothing
         Responder(Eligiendo(Of FrmSelArtTaldedex)(Sub(s)
@@ -311,7 +311,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub A4_AsignaUnaHerramienta()
+    Public Sub AsignaUnaHerramienta()
         Dim F = Herramienta()
         Clic(F, "CmdNuevo")
         Responder(EligeEmpleado("3"))
@@ -332,7 +332,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub A4_RechazaMasDeLoDisponible()
+    Public Sub AsignacionRechazaMasDeLoDisponible()
         Dim F = Herramienta()
         Clic(F, "CmdNuevo")
         Responder(EligeEmpleado("3"))
@@ -352,7 +352,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub A5_ModificaLaAsignacionCargadaAunqueSeElijaOtroRenglon()
+    Public Sub ModificaLaAsignacionCargadaAunqueSeElijaOtroRenglon()
         Dim Id = Asignacion("HER-LLAVES-41", 1, 1)
         Dim Otro = Asignacion("HER-TORQUI-42", 1, 1)
         Dim F = Herramienta()
@@ -373,7 +373,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub A6_DesactivaConElSupervisor()
+    Public Sub AsignacionDesactivaConElSupervisor()
         Dim Id = Asignacion("HER-LLAVES-41", 1, 1)
         Dim F = Herramienta()
         F.txtId_EmpleadoFiltro.Text = "3"
@@ -387,7 +387,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub A7_ExportaElGridAExcel()
+    Public Sub AsignacionExportaElGridAExcel()
         Asignacion("HER-TORQUI-42", 1, 1)
         Dim F = Herramienta()
         F.txtId_EmpleadoFiltro.Text = "3"
@@ -398,7 +398,7 @@ Public Class BitacoraHerramientaTests
     End Sub
 
     <Fact>
-    Public Sub A9_CancelaYSale()
+    Public Sub AsignacionCancelaYSale()
         Dim F = Herramienta()
         Clic(F, "CmdNuevo")
         Assert.True(F.FrmDatos.Visible)

@@ -8,7 +8,7 @@ Imports System.IO
 Public Class MaquinariaTests
     Implements IDisposable
 
-    Private ReadOnly Serie As String = "T5-" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    Private ReadOnly Serie As String = "MQ-" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Escalar("DELETE FROM MovimientosMaquinaria WHERE Movimiento = @p0", Serie)

@@ -8,7 +8,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Public Class MovimientosInspeccionTests
     Implements IDisposable
 
-    Private ReadOnly Serie As String = "T6-" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+    Private ReadOnly Serie As String = "MV-" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
     Private ReadOnly Contrato As String = "K" & Serie
     Private ReadOnly Chofer As String = "Chofer " & Serie
     Private ReadOnly IdMaq As Integer
@@ -20,8 +20,8 @@ Public Class MovimientosInspeccionTests
         Try
             IdMaq = Escalar("INSERT INTO Maquinaria (Id_Cliente, Id_Marca, Id_Modelo, Serie) SELECT '000001', (SELECT min(Id_Marca) FROM Marcas), min(Id_Modelo), @p0 FROM ModeloMaquinaria RETURNING Id_Maquinaria", Serie)
             Modelo = Escalar("SELECT Mo.Modelo FROM Maquinaria M JOIN ModeloMaquinaria Mo ON Mo.Id_Modelo = M.Id_Modelo WHERE M.Id_Maquinaria = @p0", IdMaq)
-            Folio = Escalar("INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Fecha, Horas, DeCiudad, ACiudad, Chofer, TipoTransporte) SELECT 'T6', coalesce(max(Folio), 0) + 1, @p0, now(), 10, 'Monterrey', 'Saltillo', @p1, 'OTRO' FROM InspeccionMaq WHERE Serie = 'T6' RETURNING Folio", IdMaq, Chofer)
-            Escalar("INSERT INTO Folios_InspeccionMAQ (Serie, Folio, Id_Empleado) VALUES ('T6', @p0, 1)", Folio)
+            Folio = Escalar("INSERT INTO InspeccionMaq (Serie, Folio, Id_Maquinaria, Fecha, Horas, DeCiudad, ACiudad, Chofer, TipoTransporte) SELECT 'MV', coalesce(max(Folio), 0) + 1, @p0, now(), 10, 'Monterrey', 'Saltillo', @p1, 'OTRO' FROM InspeccionMaq WHERE Serie = 'MV' RETURNING Folio", IdMaq, Chofer)
+            Escalar("INSERT INTO Folios_InspeccionMAQ (Serie, Folio, Id_Empleado) VALUES ('MV', @p0, 1)", Folio)
             Escalar("INSERT INTO Contratos (Contrato, Id_Cliente, Descripcion) VALUES (@p0, '000001', 'Prueba')", Contrato)
         Catch
             Dispose()
@@ -36,8 +36,8 @@ Public Class MovimientosInspeccionTests
         If IdMaq = 0 Then Exit Sub
         Escalar("DELETE FROM MovimientosMaquinaria WHERE Id_Maquinaria = @p0", IdMaq)
         Escalar("DELETE FROM ServiciosContratoInspeccion WHERE Id_Maquinaria = @p0", IdMaq)
-        Escalar("DELETE FROM Folios_InspeccionMAQ WHERE Serie = 'T6' AND Folio = @p0", Folio)
-        Escalar("DELETE FROM InspeccionMaq WHERE Serie = 'T6' AND Folio = @p0", Folio)
+        Escalar("DELETE FROM Folios_InspeccionMAQ WHERE Serie = 'MV' AND Folio = @p0", Folio)
+        Escalar("DELETE FROM InspeccionMaq WHERE Serie = 'MV' AND Folio = @p0", Folio)
         Escalar("DELETE FROM Contratos WHERE Contrato = @p0", Contrato)
         Escalar("DELETE FROM Maquinaria WHERE Id_Maquinaria = @p0", IdMaq)
     End Sub
@@ -56,7 +56,7 @@ Public Class MovimientosInspeccionTests
     End Function
 
     Private Function NuevoMovimiento(Optional estatus As String = "CAPTURA") As String
-        Dim Mov = SP_InsertaMovtosMaquinaria({"DZA", "000001", IdMaq, "E", "TRASLADO", "Solicita", "Autoriza", "Concepto " & Serie, "Luis Soto", Format(Date.Today, "dd/MM/yyyy"), "T6", Folio, Folio, "Comentario"})(1)
+        Dim Mov = SP_InsertaMovtosMaquinaria({"DZA", "000001", IdMaq, "E", "TRASLADO", "Solicita", "Autoriza", "Concepto " & Serie, "Luis Soto", Format(Date.Today, "dd/MM/yyyy"), "MV", Folio, Folio, "Comentario"})(1)
         Escalar("UPDATE MovimientosMaquinaria SET Estatus = @p1 WHERE Movimiento = @p0", Mov, estatus)
         Return Mov
     End Function
@@ -94,7 +94,7 @@ Public Class MovimientosInspeccionTests
 
     ' ---- movimientos ----
     <Fact>
-    Public Sub MM1_ListaMovimientosDeLaSerie()
+    Public Sub ListaMovimientosDeLaSerie()
         Dim Captura = NuevoMovimiento()
         Dim Actualizado = NuevoMovimiento("ACTUALIZADO")
         Dim F = ListaMovimientos()
@@ -108,7 +108,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub MM2_NuevoMovimientoConClienteMaquinaYCheckList()
+    Public Sub NuevoMovimientoConClienteMaquinaYCheckList()
         Dim F = AbrirDesdeMenu(Of FrmMovimientosMaquinaria)("Movimientos de Maquinaria")
         Clic(F, "cmdNuevo")
         Responder(Elegir("000001")) : Clic(F, "BtnBuscaCliente")
@@ -126,12 +126,12 @@ Public Class MovimientosInspeccionTests
         F.TxtSolicita.Text = "Ventas"
         Responder("OK") : Clic(F, "CmdAceptar")
         Assert.Contains("Ha Sido Dado De Alta Correctamente", Mensajes.Single)
-        Assert.Equal(1L, Escalar("SELECT count(*) FROM MovimientosMaquinaria WHERE Id_Maquinaria = @p0 AND Estatus = 'CAPTURA' AND Entrada_Salida = 'S' AND TipoMovimiento = 'TRASLADO' AND Concepto = 'Traslado a obra' AND Id_Cliente = '000001' AND SerieCheckList = 'T6' AND FolioCheckList = @p1 AND Fecha::date = current_date", IdMaq, Folio))
+        Assert.Equal(1L, Escalar("SELECT count(*) FROM MovimientosMaquinaria WHERE Id_Maquinaria = @p0 AND Estatus = 'CAPTURA' AND Entrada_Salida = 'S' AND TipoMovimiento = 'TRASLADO' AND Concepto = 'Traslado a obra' AND Id_Cliente = '000001' AND SerieCheckList = 'MV' AND FolioCheckList = @p1 AND Fecha::date = current_date", IdMaq, Folio))
         Assert.True(F.SSTab.TabPages.Contains(F.TabConsulta))
     End Sub
 
     <Fact>
-    Public Sub MM3_ModificaMovimientoEnCaptura()
+    Public Sub ModificaMovimientoEnCaptura()
         Dim Mov = NuevoMovimiento()
         Dim F = ListaMovimientos()
         Clic(F, "cmdModificar")
@@ -142,7 +142,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub MM4_ConsultaMovimiento()
+    Public Sub ConsultaMovimiento()
         NuevoMovimiento()
         Dim F = ListaMovimientos()
         Clic(F, "cmdConsultar")
@@ -155,7 +155,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub MM5_ConfirmaMovimientoDesdeLaLista()
+    Public Sub ConfirmaMovimientoDesdeLaLista()
         Dim Mov = NuevoMovimiento()
         Dim F = ListaMovimientos()
         Responder("OK")
@@ -172,7 +172,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub MM6_ImprimeMovimientoConfirmado()
+    Public Sub ImprimeMovimientoConfirmado()
         Dim Mov = NuevoMovimiento("ACTUALIZADO")
         Dim F = ListaMovimientos()
         Clic(F, "CmdReporte")
@@ -183,7 +183,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub MM7_FiltroDeCliente()
+    Public Sub FiltroDeCliente()
         Dim F = AbrirDesdeMenu(Of FrmMovimientosMaquinaria)("Movimientos de Maquinaria")
         Responder(Elegir("000001")) : Clic(F, "cmdBuscaClienteFiltro")
         Assert.Equal("000001", F.txtId_ClienteFiltro.Text)
@@ -191,7 +191,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub MM10_CancelaYSale()
+    Public Sub CancelaYSale()
         Dim F = AbrirDesdeMenu(Of FrmMovimientosMaquinaria)("Movimientos de Maquinaria")
         Clic(F, "cmdNuevo")
         F.TxtConcepto.Text = "no se guarda"
@@ -222,7 +222,7 @@ Public Class MovimientosInspeccionTests
 
     ' ---- inspeccion diaria ----
     <Fact>
-    Public Sub C1_ListaInspeccionesDelContrato()
+    Public Sub ListaInspeccionesDelContrato()
         Dim Id = NuevaInspeccion()
         Dim F = ListaInspecciones()
         Dim Fila = F.Grid.Rows.Cast(Of DataGridViewRow).Single
@@ -232,7 +232,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub C2_FiltraPorLaMaquinaElegida()
+    Public Sub FiltraPorLaMaquinaElegida()
         NuevaInspeccion()
         Dim F = AbrirDesdeMenu(Of FrmInspeccionDiaria)("Inspeccion Diaria")
         Responder("OK", Elegir(Serie)) : F.BtnBuscaMaquinaria.PerformClick()
@@ -247,7 +247,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub C3_RegistraInspeccionNueva()
+    Public Sub RegistraInspeccionNueva()
         Dim F = AbrirDesdeMenu(Of FrmInspeccionDiaria)("Inspeccion Diaria")
         Clic(F, "CmdNuevo")
         Responder(Elegir("000001")) : F.BtnBuscaCliente.PerformClick()
@@ -265,7 +265,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub C4_ModificaInspeccion()
+    Public Sub ModificaInspeccion()
         Dim Id = NuevaInspeccion()
         Dim F = ListaInspecciones()
         Clic(F, "CmdModificar")
@@ -277,7 +277,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub C5_ConsultaInspeccion()
+    Public Sub ConsultaInspeccion()
         NuevaInspeccion()
         Dim F = ListaInspecciones()
         Clic(F, "CmdConsultar")
@@ -289,7 +289,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub C6_CancelaInspeccion()
+    Public Sub CancelaInspeccion()
         Dim Id = NuevaInspeccion()
         Dim F = ListaInspecciones()
         Responder("Yes", "OK") : Clic(F, "CmdEliminar")
@@ -297,7 +297,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub C7_ImprimeInspeccion()
+    Public Sub ImprimeInspeccion()
         NuevaInspeccion()
         Dim F = ListaInspecciones()
         Clic(F, "CmdReporte")
@@ -307,7 +307,7 @@ Public Class MovimientosInspeccionTests
     End Sub
 
     <Fact>
-    Public Sub C8_CancelaLimpiaYSale()
+    Public Sub CancelaLimpiaYSale()
         Dim F = AbrirDesdeMenu(Of FrmInspeccionDiaria)("Inspeccion Diaria")
         Clic(F, "CmdNuevo")
         F.TxtId_Cliente.Text = "000001" : F.txtExtrasInicio.Text = "5" : F.txtMttoCorrectivo.Text = "x"

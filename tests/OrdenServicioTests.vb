@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>
 ''' Service orders (frmOrdenServicio) as the menu opens them, on this test's own service
-''' ZT10-SERV (client 000001), its labour order MOZT10 and its SERVICIO TALLER case.
+''' ZORD-SERV (client 000001), its labour order MOZORD and its SERVICIO TALLER case.
 ''' </summary>
 Public Class OrdenServicioTests
     Implements IDisposable
@@ -11,10 +11,10 @@ Public Class OrdenServicioTests
 
     Public Sub New()
         Limpia()
-        Dim Maquina = Escalar("INSERT INTO Maquinaria (Id_Cliente, Serie) VALUES ('000001', 'ZT10-SERIE') RETURNING Id_Maquinaria")
-        Escalar("INSERT INTO RecepcionMaquinaria (Movimiento, Id_Maquinaria, Concepto) VALUES ('ZT10-SERV', @p0, 'SERVICIO DE PRUEBA')", Maquina)
-        Escalar("INSERT INTO PedidosTaller (Pedido, Movimiento, Tipo, Estatus) VALUES ('MOZT10', 'ZT10-SERV', 'MO', 'ACTUALIZAD')")
-        Caso = Escalar("INSERT INTO Casos (id_Cliente, ServicioTaller, TipoCaso, EstatusCaso, Descripcion) VALUES ('000001', 'ZT10-SERV', 'SERVICIO TALLER', 'ACTIVO', 'caso de prueba i10') RETURNING Caso")
+        Dim Maquina = Escalar("INSERT INTO Maquinaria (Id_Cliente, Serie) VALUES ('000001', 'ZORD-SERIE') RETURNING Id_Maquinaria")
+        Escalar("INSERT INTO RecepcionMaquinaria (Movimiento, Id_Maquinaria, Concepto) VALUES ('ZORD-SERV', @p0, 'SERVICIO DE PRUEBA')", Maquina)
+        Escalar("INSERT INTO PedidosTaller (Pedido, Movimiento, Tipo, Estatus) VALUES ('MOZORD', 'ZORD-SERV', 'MO', 'ACTUALIZAD')")
+        Caso = Escalar("INSERT INTO Casos (id_Cliente, ServicioTaller, TipoCaso, EstatusCaso, Descripcion) VALUES ('000001', 'ZORD-SERV', 'SERVICIO TALLER', 'ACTIVO', 'caso de prueba i10') RETURNING Caso")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -22,12 +22,12 @@ Public Class OrdenServicioTests
     End Sub
 
     Private Sub Limpia()
-        Escalar("DELETE FROM PedidosTallerMO WHERE Pedido = 'MOZT10' OR Orden IN (SELECT Orden FROM OrdenesServicio WHERE Concepto LIKE 'PRUEBA I10%')")
-        Escalar("DELETE FROM OrdenesServicio WHERE Concepto LIKE 'PRUEBA I10%'")
+        Escalar("DELETE FROM PedidosTallerMO WHERE Pedido = 'MOZORD' OR Orden IN (SELECT Orden FROM OrdenesServicio WHERE Concepto LIKE 'PRUEBA ORD%')")
+        Escalar("DELETE FROM OrdenesServicio WHERE Concepto LIKE 'PRUEBA ORD%'")
         Escalar("DELETE FROM Casos WHERE Descripcion = 'caso de prueba i10'")
-        Escalar("DELETE FROM PedidosTaller WHERE Pedido = 'MOZT10'")
-        Escalar("DELETE FROM RecepcionMaquinaria WHERE Movimiento = 'ZT10-SERV'")
-        Escalar("DELETE FROM Maquinaria WHERE Serie = 'ZT10-SERIE'")
+        Escalar("DELETE FROM PedidosTaller WHERE Pedido = 'MOZORD'")
+        Escalar("DELETE FROM RecepcionMaquinaria WHERE Movimiento = 'ZORD-SERV'")
+        Escalar("DELETE FROM Maquinaria WHERE Serie = 'ZORD-SERIE'")
     End Sub
 
     ''' <summary>
@@ -35,13 +35,13 @@ Public Class OrdenServicioTests
     ''' </summary>
     Private Sub CreaOrden(orden As String, folio As Integer, estatus As String, accion As String, Optional empleado As Integer = 1, Optional dias As Integer = 0)
         Escalar("INSERT INTO OrdenesServicio (Orden, Folio, Id_Empresa, Tipo, Fecha, Id_Empleado, Concepto, FolioCaso, MovimientoTaller, PedidoTaller, Estatus, tempAccion)" &
-                " VALUES (@p0, @p1, 'DZA', 'FACTURABLE', now() - make_interval(days => @p2), @p3, 'PRUEBA I10 ' || @p0, @p4, 'ZT10-SERV', 'MOZT10', @p5, @p6)",
+                " VALUES (@p0, @p1, 'DZA', 'FACTURABLE', now() - make_interval(days => @p2), @p3, 'PRUEBA ORD ' || @p0, @p4, 'ZORD-SERV', 'MOZORD', @p5, @p6)",
                 orden, folio, dias, empleado, Caso, estatus, accion)
     End Sub
 
     Private Sub CreaManoDeObra(orden As String, inicio As String, fin As String, horas As Decimal)
         Escalar("INSERT INTO PedidosTallerMO (Pedido, Renglon, Movimiento, Orden, Fecha, Clasificacion, Tipo, Descripcion, HrInicio, HrFin, Horas, HorasFacturables, Id_Empleado, Estatus)" &
-                " VALUES ('MOZT10', (SELECT Coalesce(max(Renglon), 0) + 1 FROM PedidosTallerMO WHERE Pedido = 'MOZT10'), 'ZT10-SERV', @p0, CURRENT_DATE, 'PREVENTIVO', 'MECANICA', 'revision', @p1, @p2, @p3, @p3, 1, 'Activo')",
+                " VALUES ('MOZORD', (SELECT Coalesce(max(Renglon), 0) + 1 FROM PedidosTallerMO WHERE Pedido = 'MOZORD'), 'ZORD-SERV', @p0, CURRENT_DATE, 'PREVENTIVO', 'MECANICA', 'revision', @p1, @p2, @p3, @p3, 1, 'Activo')",
                 orden, inicio, fin, horas)
     End Sub
 
@@ -82,8 +82,8 @@ Public Class OrdenServicioTests
 
     <Fact>
     Public Sub ListaLasOrdenesDelEmpleadoYDelCliente()
-        CreaOrden("ZT10-OS1", -1, "CAPTURA", "EJECUTAR")
-        CreaOrden("ZT10-OS2", -2, "EJECUCION", "COMPROBAR", empleado:=2)
+        CreaOrden("ZORD-OS1", -1, "CAPTURA", "EJECUTAR")
+        CreaOrden("ZORD-OS2", -2, "EJECUCION", "COMPROBAR", empleado:=2)
         Dim Forma = Abrir()
         Forma.txtId_EmpleadoFiltro.Text = "2"
         Manejar(Forma, "txtId_EmpleadoFiltro_LostFocus")
@@ -93,19 +93,19 @@ Public Class OrdenServicioTests
 
         Assert.Equal("Pedro Lopez", Forma.txtEmpleadoFiltro.Text)
         Assert.Equal("Constructora Alfa", Forma.TxtNombreClienteConsulta.Text)
-        Assert.Equal({"ZT10-OS2"}, Ordenes(Forma))
+        Assert.Equal({"ZORD-OS2"}, Ordenes(Forma))
         Dim Fila = Forma.Grid.Rows(0)
         Assert.Equal("COMPROBAR", Fila.Cells("ColAccion").Value)
         Assert.Equal("EJECUCION", Fila.Cells("ColEstatus").Value)
         Assert.Equal("Pedro Lopez", Fila.Cells("ColEmpleado").Value)
         Assert.Equal(CStr(Caso), Fila.Cells("ColReferencia").Value)
-        Assert.Equal("ZT10-SERV", Fila.Cells("ColServicioTaller").Value)
+        Assert.Equal("ZORD-SERV", Fila.Cells("ColServicioTaller").Value)
         Assert.Equal("Constructora Alfa", Fila.Cells("ColNombreCliente").Value)
     End Sub
 
     <Fact>
     Public Sub ListaLasOrdenesDelServicioQueLaAbre()
-        CreaOrden("ZT10-OS1", -1, "FINALIZADO", "", dias:=60)
+        CreaOrden("ZORD-OS1", -1, "FINALIZADO", "", dias:=60)
         Dim Lista As List(Of String) = Nothing
         Responder(New Action(Of Form)(Sub(f)
                                           Lista = Ordenes(CType(f, frmOrdenServicio))
@@ -114,9 +114,9 @@ Public Class OrdenServicioTests
         ' as FrmServicioTaller's cmdMO_Click opens it
         Dim Forma = Global.dalneZa.My.MyProject.Forms.frmOrdenServicio
         Forma.CboFiltrar.Text = "SERVICIO TALLER"
-        Forma.TxtFiltro.Text = "ZT10-SERV"
+        Forma.TxtFiltro.Text = "ZORD-SERV"
         Forma.ShowDialog()
-        Assert.Equal({"ZT10-OS1"}, Lista)
+        Assert.Equal({"ZORD-OS1"}, Lista)
     End Sub
 
     <Fact>
@@ -126,7 +126,7 @@ Public Class OrdenServicioTests
         Forma.cboTipoOS.Text = "FACTURABLE"
         Forma.TxtId_Empleado.Text = "1"
         Manejar(Forma, "TxtId_Empleado_LostFocus")
-        Forma.TxtConcepto.Text = "PRUEBA I10 NUEVA"
+        Forma.TxtConcepto.Text = "PRUEBA ORD NUEVA"
         Responder(New Action(Of Form)(Sub(f)
                                           Dim Sel = CType(f, frmSelCasoServicio)
                                           Sel.Grid.CurrentCell = Sel.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("ColCaso").Value = Caso).Cells(0)
@@ -134,7 +134,7 @@ Public Class OrdenServicioTests
                                       End Sub))
         Forma.BtnBuscarCaso.PerformClick()
         Assert.Equal(CStr(Caso), Forma.lblCaso.Text)
-        Assert.Equal("ZT10-SERV", Forma.lblServicioTaller.Text)
+        Assert.Equal("ZORD-SERV", Forma.lblServicioTaller.Text)
         Assert.Equal("caso de prueba i10", Forma.lblAsuntoCaso.Text)
 
         Responder("OK")
@@ -143,8 +143,8 @@ Public Class OrdenServicioTests
         Dim Orden = Forma.txtMovimiento.Text
         Assert.Equal({"La Orden de Servicio " & Orden & "   Ha Sido Generada Correctamente"}, Mensajes)
         Assert.Equal(Caso, Escalar("SELECT FolioCaso FROM OrdenesServicio WHERE Orden = @p0", Orden))
-        Assert.Equal("CAPTURA|EJECUTAR|ZT10-SERV|MOZT10|1|DZA", Escalar("SELECT concat_ws('|', Estatus, tempAccion, MovimientoTaller, PedidoTaller, Id_Empleado, Id_Empresa) FROM OrdenesServicio WHERE Orden = @p0", Orden))
-        Assert.Equal("MOZT10", Forma.lblPedidoMO.Text)
+        Assert.Equal("CAPTURA|EJECUTAR|ZORD-SERV|MOZORD|1|DZA", Escalar("SELECT concat_ws('|', Estatus, tempAccion, MovimientoTaller, PedidoTaller, Id_Empleado, Id_Empresa) FROM OrdenesServicio WHERE Orden = @p0", Orden))
+        Assert.Equal("MOZORD", Forma.lblPedidoMO.Text)
         Assert.True(Forma.FrameArticulos.Enabled)
     End Sub
 
@@ -152,8 +152,8 @@ Public Class OrdenServicioTests
     Public Sub AgregaYEliminaLaManoDeObraDeLaOrden()
         ' an order of the seed's service, whose labour order MO0100000081 holds a line of 2.00 hours
         Escalar("INSERT INTO OrdenesServicio (Orden, Folio, Id_Empresa, Tipo, Fecha, Id_Empleado, Concepto, FolioCaso, MovimientoTaller, PedidoTaller, Estatus, tempAccion)" &
-                " VALUES ('ZT10-OS1', -1, 'DZA', 'FACTURABLE', now(), 1, 'PRUEBA I10 ZT10-OS1', 81, 'ST0100000081', 'MO0100000081', 'CAPTURA', 'EJECUTAR')")
-        Dim Forma = Modifica("ZT10-OS1")
+                " VALUES ('ZORD-OS1', -1, 'DZA', 'FACTURABLE', now(), 1, 'PRUEBA ORD ZORD-OS1', 81, 'ST0100000081', 'MO0100000081', 'CAPTURA', 'EJECUTAR')")
+        Dim Forma = Modifica("ZORD-OS1")
         Forma.dtpHrInicio.Text = "08:00"
         Forma.dtpHrFin.Text = "10:45"
         Forma.txtPrecioVta.Text = "150"
@@ -165,24 +165,24 @@ Public Class OrdenServicioTests
 
         Assert.Empty(Mensajes)
         Assert.Equal(1, Forma.GridMO.Rows.Count)
-        Assert.Equal("08:00|10:45|2.75|412.50|66.00|478.50|1|ST0100000081", Escalar("SELECT concat_ws('|', HrInicio, HrFin, Horas, ImportePrecioVenta, ImpIvaPrecioVenta, SubtotalPrecioVenta, Id_Empleado, Movimiento) FROM PedidosTallerMO WHERE Orden = 'ZT10-OS1' AND Pedido = 'MO0100000081' AND Estatus = 'Activo'"))
-        Assert.Equal("1|2.75", Escalar("SELECT concat_ws('|', Renglones, Horas) FROM OrdenesServicio WHERE Orden = 'ZT10-OS1'"))
+        Assert.Equal("08:00|10:45|2.75|412.50|66.00|478.50|1|ST0100000081", Escalar("SELECT concat_ws('|', HrInicio, HrFin, Horas, ImportePrecioVenta, ImpIvaPrecioVenta, SubtotalPrecioVenta, Id_Empleado, Movimiento) FROM PedidosTallerMO WHERE Orden = 'ZORD-OS1' AND Pedido = 'MO0100000081' AND Estatus = 'Activo'"))
+        Assert.Equal("1|2.75", Escalar("SELECT concat_ws('|', Renglones, Horas) FROM OrdenesServicio WHERE Orden = 'ZORD-OS1'"))
         Assert.Equal(4.75D, Escalar("SELECT TotalHorasReales FROM RecepcionMaquinaria WHERE Movimiento = 'ST0100000081'"))
         Assert.Equal("2.75", Forma.Txt_E_TotHorasR.Text)
 
         Forma.GridMO.CurrentCell = Forma.GridMO.Rows(0).Cells("ColRenglon")
         Boton(Forma, "BtnEliminarMO").PerformClick()
         Assert.Equal(0, Forma.GridMO.Rows.Count)
-        Assert.Equal("Eliminado", Escalar("SELECT Estatus FROM PedidosTallerMO WHERE Orden = 'ZT10-OS1'"))
-        Assert.Equal(0, Escalar("SELECT Renglones FROM OrdenesServicio WHERE Orden = 'ZT10-OS1'"))
+        Assert.Equal("Eliminado", Escalar("SELECT Estatus FROM PedidosTallerMO WHERE Orden = 'ZORD-OS1'"))
+        Assert.Equal(0, Escalar("SELECT Renglones FROM OrdenesServicio WHERE Orden = 'ZORD-OS1'"))
         Assert.Equal("2.00", Escalar("SELECT TotalHorasReales::text FROM RecepcionMaquinaria WHERE Movimiento = 'ST0100000081'"))
     End Sub
 
     <Fact>
     Public Sub RechazaManoDeObraQueSeEmpalmaConOtra()
-        CreaOrden("ZT10-OS1", -1, "CAPTURA", "EJECUTAR")
-        CreaManoDeObra("ZT10-OS1", "09:00", "10:00", 1D)
-        Dim Forma = Modifica("ZT10-OS1")
+        CreaOrden("ZORD-OS1", -1, "CAPTURA", "EJECUTAR")
+        CreaManoDeObra("ZORD-OS1", "09:00", "10:00", 1D)
+        Dim Forma = Modifica("ZORD-OS1")
         Forma.dtpHrInicio.Text = "09:30"
         Forma.dtpHrFin.Text = "11:00"
         Forma.txtPrecioVta.Text = "100"
@@ -190,13 +190,13 @@ Public Class OrdenServicioTests
         Responder("OK")
         Boton(Forma, "BtnAgregarMO").PerformClick()
         Assert.Equal({"Ya existe un Registro en el Pedido Taller de MO con un periodo de tiempo interferido con el que se desea registrar, Verifica la informacion"}, Mensajes)
-        Assert.Equal(1L, Escalar("SELECT count(*) FROM PedidosTallerMO WHERE Pedido = 'MOZT10'"))
+        Assert.Equal(1L, Escalar("SELECT count(*) FROM PedidosTallerMO WHERE Pedido = 'MOZORD'"))
     End Sub
 
     <Fact>
     Public Sub CalculaLasHorasConRelojesDe24Horas()
-        CreaOrden("ZT10-OS1", -1, "CAPTURA", "EJECUTAR")
-        Dim Forma = Modifica("ZT10-OS1")
+        CreaOrden("ZORD-OS1", -1, "CAPTURA", "EJECUTAR")
+        Dim Forma = Modifica("ZORD-OS1")
         Forma.dtpHrInicio.Text = "13:00"
         Forma.dtpHrFin.Text = "15:30"
         Assert.Equal("2.5", Forma.txtHrsReales.Text)
@@ -223,35 +223,35 @@ Public Class OrdenServicioTests
 
     <Fact>
     Public Sub ModificaLaOrdenEnCaptura()
-        CreaOrden("ZT10-OS1", -1, "CAPTURA", "EJECUTAR")
-        Dim Forma = Modifica("ZT10-OS1")
-        Forma.TxtConcepto.Text = "PRUEBA I10 CAMBIADA"
+        CreaOrden("ZORD-OS1", -1, "CAPTURA", "EJECUTAR")
+        Dim Forma = Modifica("ZORD-OS1")
+        Forma.TxtConcepto.Text = "PRUEBA ORD CAMBIADA"
         Responder("Yes", "OK")
         Boton(Forma, "CmdAceptar").PerformClick()
-        Assert.Contains("La Ordenes de Servcio ZT10-OS1  se ha modificado satisfactoriamente", Mensajes)
-        Assert.Equal("PRUEBA I10 CAMBIADA", Escalar("SELECT Concepto FROM OrdenesServicio WHERE Orden = 'ZT10-OS1'"))
+        Assert.Contains("La Ordenes de Servcio ZORD-OS1  se ha modificado satisfactoriamente", Mensajes)
+        Assert.Equal("PRUEBA ORD CAMBIADA", Escalar("SELECT Concepto FROM OrdenesServicio WHERE Orden = 'ZORD-OS1'"))
     End Sub
 
     <Fact>
     Public Sub NoModificaUnaOrdenEnEjecucion()
-        CreaOrden("ZT10-OS1", -1, "EJECUCION", "COMPROBAR")
+        CreaOrden("ZORD-OS1", -1, "EJECUCION", "COMPROBAR")
         Dim Forma = Abrir()
-        Selecciona(Forma, "ZT10-OS1")
+        Selecciona(Forma, "ZORD-OS1")
         Responder("OK")
         Boton(Forma, "cmdModificar").PerformClick()
-        Assert.Equal({"El Documento Seleccionado : ZT10-OS1 No Presenta un Estatus de Captura, no es Posible Modificarlo"}, Mensajes)
+        Assert.Equal({"El Documento Seleccionado : ZORD-OS1 No Presenta un Estatus de Captura, no es Posible Modificarlo"}, Mensajes)
         Assert.Equal("", Forma.txtMovimiento.Text)
     End Sub
 
     <Fact>
     Public Sub ConsultaLaOrdenConSuManoDeObra()
-        CreaOrden("ZT10-OS1", -1, "EJECUCION", "COMPROBAR")
-        CreaManoDeObra("ZT10-OS1", "08:00", "09:30", 1.5D)
+        CreaOrden("ZORD-OS1", -1, "EJECUCION", "COMPROBAR")
+        CreaManoDeObra("ZORD-OS1", "08:00", "09:30", 1.5D)
         Dim Forma = Abrir()
-        Selecciona(Forma, "ZT10-OS1")
+        Selecciona(Forma, "ZORD-OS1")
         Boton(Forma, "cmdConsultar").PerformClick()
         Assert.Same(Forma.TabCaptura, Forma.SSTab.SelectedTab)
-        Assert.Equal("ZT10-OS1", Forma.txtMovimiento.Text)
+        Assert.Equal("ZORD-OS1", Forma.txtMovimiento.Text)
         Assert.Equal("Juan Perez", Forma.TxtNomEmpleado.Text)
         Assert.Equal("000001-Constructora Alfa", Forma.lblCliente.Text)
         Assert.Equal("08:00", Forma.GridMO.Rows.Cast(Of DataGridViewRow).Single.Cells("ColInicio").Value)
@@ -261,54 +261,54 @@ Public Class OrdenServicioTests
 
     <Fact>
     Public Sub CancelaLaOrden()
-        CreaOrden("ZT10-OS1", -1, "CAPTURA", "EJECUTAR")
+        CreaOrden("ZORD-OS1", -1, "CAPTURA", "EJECUTAR")
         Dim Forma = Abrir()
-        Selecciona(Forma, "ZT10-OS1")
+        Selecciona(Forma, "ZORD-OS1")
         Responder("Yes", "OK")
         Boton(Forma, "cmdEliminar").PerformClick()
         Assert.Contains("La Orden de Servicio se cancelo satisfactoriamente ", Mensajes)
-        Assert.Equal("CANCELADO", Escalar("SELECT Estatus FROM OrdenesServicio WHERE Orden = 'ZT10-OS1'"))
+        Assert.Equal("CANCELADO", Escalar("SELECT Estatus FROM OrdenesServicio WHERE Orden = 'ZORD-OS1'"))
     End Sub
 
     <Fact>
     Public Sub AvanzaElEstatusConElBotonDelRenglon()
-        CreaOrden("ZT10-OS1", -1, "CAPTURA", "EJECUTAR")
+        CreaOrden("ZORD-OS1", -1, "CAPTURA", "EJECUTAR")
         Dim Forma = Abrir()
-        Dim Fila = Selecciona(Forma, "ZT10-OS1")
+        Dim Fila = Selecciona(Forma, "ZORD-OS1")
         Forma.Grid.CurrentCell = Fila.Cells("ColAccion")
         Responder("Yes")
         Manejar(Forma, "Grid_CellContentClick", New DataGridViewCellEventArgs(Forma.ColAccion.Index, Fila.Index))
-        Assert.Equal({"¿Deseas EJECUTAR  la Orden de Servicio ZT10-OS1? "}, Mensajes)
-        Assert.Equal("EJECUCION|COMPROBAR", Escalar("SELECT Estatus || '|' || tempAccion FROM OrdenesServicio WHERE Orden = 'ZT10-OS1'"))
+        Assert.Equal({"¿Deseas EJECUTAR  la Orden de Servicio ZORD-OS1? "}, Mensajes)
+        Assert.Equal("EJECUCION|COMPROBAR", Escalar("SELECT Estatus || '|' || tempAccion FROM OrdenesServicio WHERE Orden = 'ZORD-OS1'"))
         Assert.Equal("COMPROBAR", Forma.Grid.Rows(0).Cells("ColAccion").Value)
     End Sub
 
     <Fact>
     Public Sub ImprimeLaOrden()
-        CreaOrden("ZT10-OS1", -1, "EJECUCION", "COMPROBAR")
-        CreaManoDeObra("ZT10-OS1", "08:00", "09:30", 1.5D)
+        CreaOrden("ZORD-OS1", -1, "EJECUCION", "COMPROBAR")
+        CreaManoDeObra("ZORD-OS1", "08:00", "09:30", 1.5D)
         Dim Forma = Abrir()
-        Selecciona(Forma, "ZT10-OS1")
+        Selecciona(Forma, "ZORD-OS1")
         Responder("Yes")
         Boton(Forma, "CmdReporteDetallado").PerformClick()
         Dim Reporte = Application.OpenForms.OfType(Of FrmReporte).Last
         Dim Grid = CType(Reporte.Visor.Controls("Grid"), DataGridView)
         Assert.Contains("OrdenServicio.rpt", Reporte.Visor.Controls("Encabezado").Text)
-        Assert.Equal("ZT10-OS1", Grid.Rows.Cast(Of DataGridViewRow).Single.Cells("Orden").Value)
+        Assert.Equal("ZORD-OS1", Grid.Rows.Cast(Of DataGridViewRow).Single.Cells("Orden").Value)
         Assert.Equal("revision", Grid.Rows(0).Cells("Descripcion").Value)
         Reporte.Close()
     End Sub
 
     <Fact>
     Public Sub ExportaLasOrdenesAExcel()
-        CreaOrden("ZT10-OS1", -1, "CAPTURA", "EJECUTAR")
+        CreaOrden("ZORD-OS1", -1, "CAPTURA", "EJECUTAR")
         Dim Forma = Abrir()
-        Selecciona(Forma, "ZT10-OS1")
+        Selecciona(Forma, "ZORD-OS1")
         Dim Antes = Now.AddSeconds(-1)
         Responder("Yes")
         Boton(Forma, "BtnExportarAExcel").PerformClick()
         Dim Archivo = New DirectoryInfo(Excel.Application.Carpeta).GetFiles("*.xls").Where(Function(a) a.LastWriteTime >= Antes).OrderBy(Function(a) a.LastWriteTime).Last
-        Assert.Contains(File.ReadAllLines(Archivo.FullName), Function(l) l.Contains("ZT10-OS1") AndAlso l.Contains("EJECUTAR"))
+        Assert.Contains(File.ReadAllLines(Archivo.FullName), Function(l) l.Contains("ZORD-OS1") AndAlso l.Contains("EJECUTAR"))
     End Sub
 
     <Fact>
