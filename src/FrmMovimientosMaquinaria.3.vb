@@ -30,9 +30,8 @@ Partial Public Class FrmMovimientosMaquinaria
         Resetear()
         Call ResetTABS()
 
-        ' The fractional seconds are dropped, so 14:05:09.734 becomes
-        ' 14:05:09. The date is built from its parts, so the current culture does not
-        ' affect the order of day and month.
+        ' The fractional seconds are dropped, so 14:05:09.734 becomes 14:05:09. The date is built
+        ' from its parts, so the current culture does not affect the order of day and month.
         Dim dAhora As Date = Date.Now
         DpFecha.Value = New Date(dAhora.Year, dAhora.Month, dAhora.Day, dAhora.Hour, dAhora.Minute, dAhora.Second)
 
