@@ -668,7 +668,7 @@ L0:
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnFiltroArticulo.Click
+    Private Sub BtnFiltroArticulo_Click(sender As Object, e As EventArgs) Handles BtnFiltroArticulo.Click
         On Error Resume Next
 
 

@@ -1045,10 +1045,9 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handles BtnBuscaMaquina. Button1 is handled by Button1_Click_1. It
-    ''' fills the data tab from the same selector globals as the filter search.
+    ''' Fills the data tab from the same selector globals as the filter search.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBuscaMaquina.Click
+    Private Sub BtnBuscaMaquina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBuscaMaquina.Click
         On Error Resume Next
         If TxtId_Cliente.Text.Trim.Length <= 0 Then
             MsgBox("Indica el Id De Cliente Para Seleccionar la Unidad", MsgBoxStyle.Information, "Atencion")
@@ -1067,7 +1066,7 @@ L0:
     ''' Handles ChkTodasDiaria. Unticking it clears all seven daily checks, including any ticked one
     ''' by one.
     ''' </summary>
-    Private Sub CheckBox24_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkTodasDiaria.CheckedChanged
+    Private Sub ChkTodasDiaria_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkTodasDiaria.CheckedChanged
         If ChkTodasDiaria.Checked = True Then
             ChkAceite.Checked = True
             ChkAnticongelante.Checked = True
@@ -1087,7 +1086,7 @@ L0:
         End If
     End Sub
 
-    Private Sub CheckBox12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkSopleteoFiltro.CheckedChanged
+    Private Sub ChkSopleteoFiltro_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkSopleteoFiltro.CheckedChanged
 
     End Sub
 
@@ -1118,7 +1117,7 @@ L0:
         End If
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkFrenos.CheckedChanged
+    Private Sub ChkFrenos_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkFrenos.CheckedChanged
 
     End Sub
 
@@ -1151,7 +1150,7 @@ L0:
     ''' Handles BtnBuscaEmpleado. An id of zero or less leaves the id box blank, so CmdAceptar_Click
     ''' stops with "Ingrese el empleado".
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBuscaEmpleado.Click
+    Private Sub BtnBuscaEmpleado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBuscaEmpleado.Click
         On Error Resume Next
 
         frmSelEmpleado.ShowDialog()
@@ -1170,7 +1169,7 @@ L0:
     ''' <summary>
     ''' The contract comes only from the selector, through Glb_Contrato.
     ''' </summary>
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
 
         frmSelContrato.ShowDialog()

@@ -255,7 +255,7 @@ Partial Public Class FrmMaquinaria
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles CmdVenta.Click
+    Private Sub CmdVenta_Click(sender As Object, e As EventArgs) Handles CmdVenta.Click
         If Grid.Rows.Count < 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Celda Invalida")
             Exit Sub

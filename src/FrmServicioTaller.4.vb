@@ -159,7 +159,7 @@ Partial Public Class FrmServicioTaller
     ''' Reports according to the selected tab. The tab name is compared upper-cased, so the designer
     ''' name's case does not matter.
     ''' </summary>
-    Private Sub BtnReporteResumido_Click(sender As Object, e As EventArgs) Handles CmdReporte.Click
+    Private Sub CmdReporte_Click(sender As Object, e As EventArgs) Handles CmdReporte.Click
         Dim TabSelecionada As String
 
         TabSelecionada = SSTab.SelectedTab.Name.Trim.ToUpper

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class frmAbcCasos
     Inherits System.Windows.Forms.Form
 
-    Private Sub TxtIdCliente_LostFocus(sender As Object, e As System.EventArgs) Handles TxtIdClienteConsulta.LostFocus
+    Private Sub TxtIdClienteConsulta_LostFocus(sender As Object, e As System.EventArgs) Handles TxtIdClienteConsulta.LostFocus
         ' An empty box counts as non-numeric, so both fields are cleared and no lookup is made.
         If IsNumeric(TxtIdClienteConsulta.Text) = False Then
             TxtIdClienteConsulta.Text = ""
@@ -326,7 +326,7 @@ L8:
 
     End Sub
 
-    Private Sub BtnModificarCaso_Click(sender As System.Object, e As System.EventArgs) Handles CmdModificarCaso.Click
+    Private Sub CmdModificarCaso_Click(sender As System.Object, e As System.EventArgs) Handles CmdModificarCaso.Click
         ' With an empty grid there is no current cell to read, so the method stops here.
         If Grid.Rows.Count < 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
@@ -410,7 +410,7 @@ L8:
 
     End Sub
 
-    Private Sub CmdEliminar_Click(sender As System.Object, e As System.EventArgs) Handles CmdCancelar.Click
+    Private Sub CmdCancelar_Click(sender As System.Object, e As System.EventArgs) Handles CmdCancelar.Click
         ' With an empty grid there is no current cell to read, so the method stops here.
         If Grid.Rows.Count < 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
@@ -423,7 +423,7 @@ L8:
         Columna = Grid.CurrentCell.ColumnIndex
     End Sub
 
-    Private Sub TxtFolioCasoOrigen_LostFocus(sender As System.Object, e As System.EventArgs) Handles TxtFiltro.LostFocus
+    Private Sub TxtFiltro_LostFocus(sender As System.Object, e As System.EventArgs) Handles TxtFiltro.LostFocus
         If IsNumeric(TxtFiltro.Text) = False Then
             TxtFiltro.Text = ""
             Exit Sub

@@ -12,7 +12,7 @@ Public Class frmCerrarCasoCRM
         EstatusCasoNew = ""
     End Sub
 
-    Private Sub Opt_CheckedChanged(sender As Object, e As EventArgs) Handles OptActivo.CheckedChanged, OptDetenido.CheckedChanged, OptCancelado.CheckedChanged, OptRechazado.CheckedChanged, OptFinalizado.CheckedChanged
+    Private Sub OptActivo_CheckedChanged(sender As Object, e As EventArgs) Handles OptActivo.CheckedChanged, OptDetenido.CheckedChanged, OptCancelado.CheckedChanged, OptRechazado.CheckedChanged, OptFinalizado.CheckedChanged
         If sender.Checked Then txtNuevoEstatus.Text = sender.Text
     End Sub
 

@@ -590,7 +590,7 @@ Err:
 
     End Sub
 
-    Private Sub txtFolio_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMovimiento.TextChanged
+    Private Sub txtMovimiento_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMovimiento.TextChanged
 
     End Sub
 

@@ -91,7 +91,7 @@ Public Class CasosTests
         Manejar(F, "chkTipoTodos_Click")
         Assert.False(F.chkTipoProblema.Checked)
         F.TxtIdClienteConsulta.Text = "000001"
-        Manejar(F, "TxtIdCliente_LostFocus")
+        Manejar(F, "TxtIdClienteConsulta_LostFocus")
         Assert.Equal("Constructora Alfa", F.txtNomCliente.Text)
         F.CmdRefrescar.PerformClick()
         Dim Folios = F.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ColFolio").Value)).ToList
@@ -251,10 +251,10 @@ Public Class CasosTests
     End Sub
 
     <Fact>
-    Public Sub EliminarSinCasosPideCelda()
+    Public Sub CancelarSinCasosPideCelda()
         Dim F = AbrirDesdeMenu(Of frmAbcCasos)("Casos CRM")
         Responder("OK")
-        Manejar(F, "CmdEliminar_Click")
+        Manejar(F, "CmdCancelar_Click")
         Assert.Contains("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", Mensajes)
     End Sub
 
