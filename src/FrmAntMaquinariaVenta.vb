@@ -434,7 +434,7 @@ Err_:
     ''' CargaDatosVenta must run after it, or the stored location it writes into CmbUbicacion.Text
     ''' would be overwritten.
     ''' </summary>
-    Private Sub FrmMaquinariaVenta_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmAntMaquinariaVenta_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CmbMoneda.SelectedIndex = 0
 
         ' At this point the combo still has its two designer items, so index 0 exists.

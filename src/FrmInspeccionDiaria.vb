@@ -442,7 +442,7 @@ L0:
     ''' dtTemp supplies only the column names for DisplayMember and ValueMember. Its names "Id" and
     ''' "Clasificaicon" must stay identical to dtTemp2's or the binding fails.
     ''' </summary>
-    Private Sub FrmMaquinaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmInspeccionDiaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         iChange = 0
         FormateaGrid()
 
@@ -475,7 +475,7 @@ L0:
     ''' Keeps fixed 40-pixel margins. A 620-high form with a 65-high FrameOpciones gives SSTab 515.
     ''' With FrameConsultas at 120, that leaves the grid 355. Resize errors are ignored.
     ''' </summary>
-    Private Sub FrmMaquinaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub FrmInspeccionDiaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         SSTab.Height = Me.Height - FrameOpciones.Height - 40
         Grid.Height = SSTab.Height - FrameConsultas.Height - 40

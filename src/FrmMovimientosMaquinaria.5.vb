@@ -192,48 +192,48 @@ Partial Public Class FrmMovimientosMaquinaria
         txtAEdo.Text = ""
         txtAPais.Text = ""
         dpFechaChekList.Value = Now.Date
-        Dim cnn As SqlCommand = New SqlCommand(sSql, Glb_cnnServer())
+        Dim Cmd As SqlCommand = New SqlCommand(sSql, Glb_cnnServer())
         ' The values go in as parameters, not as part of the SQL text.
-        cnn.Parameters.AddWithValue("@Serie", sSerieBusca)
-        cnn.Parameters.AddWithValue("@Folio", sFolioBusca)
-        Dim drVentas As SqlDataReader
-        drVentas = cnn.ExecuteReader()
+        Cmd.Parameters.AddWithValue("@Serie", sSerieBusca)
+        Cmd.Parameters.AddWithValue("@Folio", sFolioBusca)
+        Dim drCheckList As SqlDataReader
+        drCheckList = Cmd.ExecuteReader()
         ' When no row matches, the boxes stay cleared and the function still returns True. Each
         ' row read overwrites the boxes, so the last row is the one that stays.
-        If drVentas.HasRows Then
-            Do While drVentas.Read()
-                txtSerieInspeccionMaq.Text = drVentas.Item("Serie")
-                txtFolioInspeccionMaq.Text = drVentas.Item("Folio")
-                txtResponsableCheckList.Text = drVentas.Item("Responsable").ToString()
+        If drCheckList.HasRows Then
+            Do While drCheckList.Read()
+                txtSerieInspeccionMaq.Text = drCheckList.Item("Serie")
+                txtFolioInspeccionMaq.Text = drCheckList.Item("Folio")
+                txtResponsableCheckList.Text = drCheckList.Item("Responsable").ToString()
 
-                txtDeDir.Text = drVentas.Item("DeDir")
-                txtDeCiudad.Text = drVentas.Item("DeCiudad")
-                txtDeEdo.Text = drVentas.Item("DeEdo")
-                txtDePais.Text = drVentas.Item("DePais")
+                txtDeDir.Text = drCheckList.Item("DeDir")
+                txtDeCiudad.Text = drCheckList.Item("DeCiudad")
+                txtDeEdo.Text = drCheckList.Item("DeEdo")
+                txtDePais.Text = drCheckList.Item("DePais")
 
-                txtADir.Text = drVentas.Item("ADir")
-                txtACiudad.Text = drVentas.Item("ACiudad")
-                txtAEdo.Text = drVentas.Item("AEdo")
-                txtAPais.Text = drVentas.Item("APais")
+                txtADir.Text = drCheckList.Item("ADir")
+                txtACiudad.Text = drCheckList.Item("ACiudad")
+                txtAEdo.Text = drCheckList.Item("AEdo")
+                txtAPais.Text = drCheckList.Item("APais")
 
-                dpFechaChekList.Value = drVentas.Item("Fecha")
+                dpFechaChekList.Value = drCheckList.Item("Fecha")
 
-                txtChofer.Text = drVentas.Item("Chofer")
-                txtPlacasTransporte.Text = drVentas.Item("Placas")
-                txtTransporte.Text = drVentas.Item("Transporte")
-                txtHoras.Text = drVentas.Item("Horas")
+                txtChofer.Text = drCheckList.Item("Chofer")
+                txtPlacasTransporte.Text = drCheckList.Item("Placas")
+                txtTransporte.Text = drCheckList.Item("Transporte")
+                txtHoras.Text = drCheckList.Item("Horas")
 
-                If UCase(Trim(drVentas.Item("TipoTransporte"))) = "PROPIO" Then
+                If UCase(Trim(drCheckList.Item("TipoTransporte"))) = "PROPIO" Then
                     rbPropio.Checked = True
                     rbCliente.Checked = False
                     rbOtro.Checked = False
                     rbNinguno.Checked = False
-                ElseIf UCase(Trim(drVentas.Item("TipoTransporte"))) = "CLIENTE" Then
+                ElseIf UCase(Trim(drCheckList.Item("TipoTransporte"))) = "CLIENTE" Then
                     rbPropio.Checked = False
                     rbCliente.Checked = True
                     rbOtro.Checked = False
                     rbNinguno.Checked = False
-                ElseIf UCase(Trim(drVentas.Item("TipoTransporte"))) = "OTRO" Then
+                ElseIf UCase(Trim(drCheckList.Item("TipoTransporte"))) = "OTRO" Then
                     rbPropio.Checked = False
                     rbCliente.Checked = False
                     rbOtro.Checked = True
@@ -246,15 +246,15 @@ Partial Public Class FrmMovimientosMaquinaria
                 End If
             Loop
         End If
-        drVentas.Close()
-        drVentas = Nothing
+        drCheckList.Close()
+        drCheckList = Nothing
 
         Return True
 ' Error path only. The message shows Err.Description and the function returns False; the normal
 ' path leaves at Return True above.
 L0:
-        If Not drVentas Is Nothing Then drVentas.Close()
-        drVentas = Nothing
+        If Not drCheckList Is Nothing Then drCheckList.Close()
+        drCheckList = Nothing
         TraerFolioCheckList = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (TraerFolioCheckList)")
     End Function

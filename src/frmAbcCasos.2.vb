@@ -55,13 +55,13 @@ Partial Public Class frmAbcCasos
         CmdSalir.Enabled = True
     End Sub
 
-    Private Sub frmAbcCasosCRM_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmAbcCasos_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If iOpcExterna = 1 Then
         End If
     End Sub
 
 
-    Private Sub frmAbcCasosCRM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmAbcCasos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormateaGrid()
 
         Conexiones.CargaUsuarios(CboGenero, True, "id")
@@ -94,7 +94,7 @@ Partial Public Class frmAbcCasos
         End If
     End Sub
 
-    Private Sub frmAbcCasosCRM_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmAbcCasos_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' With On Error Resume Next, any assignment below that raises an error is skipped and the
         ' rest still run, so one failing control does not stop the others from being resized.
         On Error Resume Next

@@ -194,12 +194,12 @@ Partial Public Class frmAbcCasos
         ' iOpt is 0, so the second argument is not read.
         iSQL = EstableceSql(0, 0)
 
-        Dim SqlCmeComando As SqlCommand
+        Dim SqlComando As SqlCommand
         Dim SqlLector As SqlClient.SqlDataReader
 
         Me.Cursor = Cursors.WaitCursor
-        SqlCmeComando = New SqlCommand(iSQL, Glb_cnnServer)
-        SqlLector = SqlCmeComando.ExecuteReader
+        SqlComando = New SqlCommand(iSQL, Glb_cnnServer)
+        SqlLector = SqlComando.ExecuteReader
         Dim iReg As Integer = 0
 
         Dim sAsignado As String = ""
@@ -322,7 +322,7 @@ SalirTabla:
         On Error GoTo SalirTabla
 
 
-        Dim SqlCmeComando As SqlCommand
+        Dim SqlComando As SqlCommand
         Dim SqlLector As SqlClient.SqlDataReader
 
         iSQL = ""
@@ -338,10 +338,10 @@ SalirTabla:
         iSQL = iSQL & " Order By Pd.Renglon Asc   "
 
         Me.Cursor = Cursors.WaitCursor
-        SqlCmeComando = New SqlCommand(iSQL, Glb_cnnServer)
+        SqlComando = New SqlCommand(iSQL, Glb_cnnServer)
         ' The service number is trimmed before it is bound.
-        SqlCmeComando.Parameters.AddWithValue("@Servicio", sServicio.Trim)
-        SqlLector = SqlCmeComando.ExecuteReader
+        SqlComando.Parameters.AddWithValue("@Servicio", sServicio.Trim)
+        SqlLector = SqlComando.ExecuteReader
         GridArti.Rows.Clear()
         If SqlLector.HasRows Then
             Do While SqlLector.Read
@@ -406,12 +406,12 @@ SalirTabla:
         iSQL = iSQL & " Where Caso = @Caso     "
         iSQL = iSQL & " Order By id                            "
 
-        Dim SqlCmeComando As SqlCommand
+        Dim SqlComando As SqlCommand
         Dim SqlLector As SqlClient.SqlDataReader
 
-        SqlCmeComando = New SqlCommand(iSQL, Glb_cnnServer)
-        SqlCmeComando.Parameters.AddWithValue("@Caso", Trim(FolioCaso))
-        SqlLector = SqlCmeComando.ExecuteReader
+        SqlComando = New SqlCommand(iSQL, Glb_cnnServer)
+        SqlComando.Parameters.AddWithValue("@Caso", Trim(FolioCaso))
+        SqlLector = SqlComando.ExecuteReader
         Dim iReg As Integer = 0
         Me.Cursor = Cursors.WaitCursor
         Dim Imagen As Image
@@ -464,12 +464,12 @@ SalirTabla:
         iSQL = iSQL & " Where Caso = @Caso     "
         iSQL = iSQL & " Order By id                            "
 
-        Dim SqlCmeComando As SqlCommand
+        Dim SqlComando As SqlCommand
         Dim SqlLector As SqlClient.SqlDataReader
 
-        SqlCmeComando = New SqlCommand(iSQL, Glb_cnnServer)
-        SqlCmeComando.Parameters.AddWithValue("@Caso", Trim(FolioCaso))
-        SqlLector = SqlCmeComando.ExecuteReader
+        SqlComando = New SqlCommand(iSQL, Glb_cnnServer)
+        SqlComando.Parameters.AddWithValue("@Caso", Trim(FolioCaso))
+        SqlLector = SqlComando.ExecuteReader
         Dim iReg As Integer = 0
         Me.Cursor = Cursors.WaitCursor
         Dim Imagen As Image

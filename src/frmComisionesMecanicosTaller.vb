@@ -17,7 +17,7 @@ Public Class frmComisionesMecanicosTaller
     Private dtDetalleComisiones As New DataTable("DetalleComisiones")
 
 
-    Private Sub frmAbcEmpleados_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmComisionesMecanicosTaller_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormateaGrid()
         ' This runs only once per form instance; adding the same column names a second time throws
         ' DuplicateNameException.
@@ -53,7 +53,7 @@ Public Class frmComisionesMecanicosTaller
     End Sub
 
 
-    Private Sub frmAbcEmpleados_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
+    Private Sub frmComisionesMecanicosTaller_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         ' Errors while resizing are ignored so that resizing never shows a message.
         On Error Resume Next
 

@@ -107,7 +107,7 @@ Partial Public Class frmOrdenServicio
         iOpcEx1 = 1
     End Sub
 
-    Private Sub frmPedidosVentas_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOrdenServicio_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         FormateaGrid()
 
@@ -135,7 +135,7 @@ Partial Public Class frmOrdenServicio
         End If
 
     End Sub
-    Private Sub frmPedidosVentas_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmOrdenServicio_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' Any failing assignment is skipped and the next line still runs, so a control keeps its
         ' previous height if its own assignment fails.
         On Error Resume Next
