@@ -10,13 +10,14 @@ Public Module Conexiones
     Private cnnServer As SqlConnection
 
     ''' <summary>
-    ''' The program's connection, open at each access (callers Dispose it and use it again).
+    ''' The program's connection, open at each access. Callers Dispose it and use it again, so a
+    ''' connection that is no longer open is replaced by a new one.
     ''' </summary>
     Public Function Glb_cnnServer() As SqlConnection
-        If cnnServer Is Nothing Then
+        If cnnServer Is Nothing OrElse cnnServer.State <> ConnectionState.Open Then
             cnnServer = New SqlConnection(ConfigurationManager.ConnectionStrings("Taller").ConnectionString)
+            cnnServer.Open()
         End If
-        If cnnServer.State <> ConnectionState.Open Then cnnServer.Open()
         Return cnnServer
     End Function
 
