@@ -249,7 +249,7 @@ Partial Public Class FrmMaquinaria
 
 L1:
         Me.Cursor = Cursors.Default
-        Trans.Rollback()
+        If Not Trans Is Nothing Then Trans.Rollback()
         bTrans = False
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( ActualizaMaquinaria )")
         Return bTrans

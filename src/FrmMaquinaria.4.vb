@@ -124,6 +124,7 @@ Partial Public Class FrmMaquinaria
                     cont = drArt.Item("C")
                 Loop
             End If
+            drArt.Close()
         End If
 
         Glb_cnnServer.Dispose()
@@ -325,11 +326,11 @@ Partial Public Class FrmMaquinaria
 
         sqlTran.Commit()
         Exit Function
-' Reached on any error after On Error GoTo. The transaction is undone and the caller sees False,
-' so the form is not reset.
+' Reached on any error after On Error GoTo. The transaction, once begun, is undone and the caller
+' sees False, so the form is not reset.
 L0:
         Me.Cursor = Cursors.Default
-        sqlTran.Rollback()
+        If Not sqlTran Is Nothing Then sqlTran.Rollback()
         InsertarMaquinaria = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( InsertarMaquinaria )")
     End Function
