@@ -151,6 +151,7 @@ Partial Public Class FrmServicioTaller
         Else
             bRes = True
         End If
+        rdFac.Close()
 
         sSql = ""
         sSql = sSql & " Select Articulo From Pedidosdet pd inner join pedidos p on pd.pedido=p.pedido  "
@@ -165,8 +166,6 @@ Partial Public Class FrmServicioTaller
             While rdpro.Read
                 bRes = False
             End While
-        Else
-            bRes = True
         End If
 
 ' Both readers are closed before returning because they run on the shared Glb_cnnServer
