@@ -632,9 +632,9 @@ L0:
         '  verifica que no exista otro servicio en el mismo periodo de tiempo
 
         Sql = ""
-        ' Overlap check for the same employee and day. Only the new start time is tested against
-        ' each existing entry, and both ends count. With an existing entry from 08:00 to 10:00, a
-        ' start of 09:30 or 10:00 is rejected, while 07:00 to 09:00 passes.
+        ' Overlap check for the same employee and day: two ranges overlap when each one starts
+        ' before the other ends. With an existing entry from 08:00 to 10:00, 07:00 to 09:00 is
+        ' rejected, while 10:00 to 11:00 passes.
         Sql += " Select COUNT(*) from Bitacora  B "
         Sql = Sql & " Where  B.Id_Empleado = @Id_Empleado"
         ' The date is matched by year, month and day separately, so any time part stored in Fecha
@@ -642,11 +642,12 @@ L0:
         Sql = Sql & " And YEAR(B.FECHA)=" & DpFecha.Value.Year
         Sql = Sql & " And MONTH(B.FECHA)=" & DpFecha.Value.Month
         Sql = Sql & " And DAY(B.FECHA)=" & DpFecha.Value.Day
-        Sql = Sql & " And @HrInicio >= B.HrInicio And  @HrInicio <= B.HrFin "
+        Sql = Sql & " And @HrInicio < B.HrFin And  @HrFin > B.HrInicio "
 
         Dim Cmd As New SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Id_Empleado", TxtId_Empleado.Text)
         Cmd.Parameters.AddWithValue("@HrInicio", TxtInicio.Text.Trim)
+        Cmd.Parameters.AddWithValue("@HrFin", TxtFin.Text.Trim)
         Dim iResp As Integer = Cmd.ExecuteScalar
 
         If iResp > 0 Then

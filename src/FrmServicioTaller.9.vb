@@ -79,13 +79,13 @@ Partial Public Class FrmServicioTaller
         '********************************************************************
         sSql = ""
         sSql = sSql & " Select COUNT(*) from PedidosTallerMO  M "
-        sSql = sSql & " Where  M.Id_Empleado = @Id_Empleado"
+        sSql = sSql & " Where  M.Id_Empleado = @Id_Empleado And M.Estatus = 'Activo'"
         sSql = sSql & " And YEAR(M.FECHA)=" & DpFecha.Value.Year
         sSql = sSql & " And MONTH(M.FECHA)=" & DpFecha.Value.Month
         sSql = sSql & " And DAY(M.FECHA)=" & DpFecha.Value.Day
-        ' An entry is counted only when the new start is at or after its HrInicio and the new end
-        ' is at or before its HrFin. The times are compared as the picker text inside SQL.
-        sSql = sSql & " And '" & dtpHrInicio.Text & "' >= M.HrInicio And  '" & dtpHrFin.Text & "' <= M.HrFin "
+        ' Two ranges overlap when each one starts before the other ends. The times are the
+        ' pickers' 24-hour HH:mm text.
+        sSql = sSql & " And '" & dtpHrInicio.Text & "' < M.HrFin And  '" & dtpHrFin.Text & "' > M.HrInicio "
 
         Dim Cmd2 As New SqlCommand(sSql, Conexiones.Glb_cnnServer)
         Cmd2.Parameters.AddWithValue("@Id_Empleado", TxtId_Empleado.Text)

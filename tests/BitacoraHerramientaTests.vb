@@ -174,6 +174,12 @@ Public Class BitacoraHerramientaTests
         Responder("OK")
         Clic(F, "BtnAgregar")
         Assert.Equal({"Ya existe un Registro de Bitacora con un periodo de tiempo interferido con el que se desea registrar, Verifica la informacion"}, Mensajes)
+        ' a range that starts before the entry and ends inside it overlaps too
+        F.TxtInicio.Text = "07:00"
+        F.TxtFin.Text = "08:30"
+        Responder("OK")
+        Clic(F, "BtnAgregar")
+        Assert.Equal({"Ya existe un Registro de Bitacora con un periodo de tiempo interferido con el que se desea registrar, Verifica la informacion"}, Mensajes)
 
         F.CboClasificacion.SelectedValue = 1
         F.TxtInicio.Text = "11:00"
