@@ -384,6 +384,7 @@ SalirTabla:
 
         Exit Sub
 SalirTabla:
+        If Not SqlLector Is Nothing Then SqlLector.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, vbOKOnly, "Error (RellenaGridPedidosArti)")
     End Sub
