@@ -521,6 +521,9 @@ L0:
         If TxtModeloFiltro.Text <> "" Then
             sSql = sSql & " and MM.modelo = @Modelo"
         End If
+        If Val(TxtIdMaquinariaFiltro.Text) > 0 Then
+            sSql = sSql & " and S.Id_Maquinaria = @Id_Maquinaria"
+        End If
         Dim cmd As New SqlClient.SqlCommand(sSql, Glb_cnnServer)
         If TxtContratoFiltro.Text <> "" Then
             ' Contract and client match anywhere in the text: typing "AB" searches "%AB%". The
@@ -534,6 +537,9 @@ L0:
         End If
         If TxtModeloFiltro.Text <> "" Then
             cmd.Parameters.AddWithValue("@Modelo", TxtModeloFiltro.Text)
+        End If
+        If Val(TxtIdMaquinariaFiltro.Text) > 0 Then
+            cmd.Parameters.AddWithValue("@Id_Maquinaria", CInt(Val(TxtIdMaquinariaFiltro.Text)))
         End If
         Dim dr As SqlClient.SqlDataReader
         dr = cmd.ExecuteReader()

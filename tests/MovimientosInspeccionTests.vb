@@ -239,7 +239,17 @@ Public Class MovimientosInspeccionTests
         Assert.Equal(CStr(IdMaq), F.TxtIdMaquinariaFiltro.Text)
         Assert.Equal(Modelo, F.TxtModeloFiltro.Text)
         F.TxtContratoFiltro.Text = Contrato
-        Clic(F, "CmdRefrescar")
+        ' another machine of the same model in the contract is not listed
+        Dim Otra As Integer = Escalar("INSERT INTO Maquinaria (Id_Cliente, Id_Marca, Id_Modelo, Serie) SELECT Id_Cliente, Id_Marca, Id_Modelo, @p1 FROM Maquinaria WHERE Id_Maquinaria = @p0 RETURNING Id_Maquinaria", IdMaq, Serie & "B")
+        Escalar("INSERT INTO ServiciosContratoInspeccion (Contrato, Id_Maquinaria, Id_Empleado, Fecha, Id_Usuario, Fum) VALUES (@p0, @p1, 1, now(), 1, now())", Contrato, Otra)
+        Try
+            Responder()
+            Clic(F, "CmdRefrescar")
+            Assert.Empty(Mensajes)
+        Finally
+            Escalar("DELETE FROM ServiciosContratoInspeccion WHERE Id_Maquinaria = @p0", Otra)
+            Escalar("DELETE FROM Maquinaria WHERE Id_Maquinaria = @p0", Otra)
+        End Try
         Assert.Equal(1, F.Grid.Rows.Count)
         F.TxtModeloFiltro.Text = "OTRO MODELO"
         Clic(F, "CmdRefrescar")
