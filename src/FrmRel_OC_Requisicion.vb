@@ -263,7 +263,7 @@ L0:
         sSql = sSql & " Select d.Pedido,D.articulo,d.Renglon,d.Descripcion,d.pedida as ArtTotales,d.recibida as ArtRecepcionados,d.cantpendiente as ArtSinRecepcionar,"
         sSql = sSql & " coalesce((select sum(Cantidad) From RelOC_Requisicion R Where  D.pedido =R.Pedido and D.articulo =r.ArticuloOC and D.renglon=r.renglonOc),0) as ArtRelacionados"
         sSql = sSql & " from pedidosdet d  "
-        sSql = sSql & " where d.id_empresa='MIDAZA' "
+        sSql = sSql & " where d.id_empresa=@Id_Empresa "
         sSql = sSql & " and d.pedido =@Pedido"
         sSql = sSql & " ) X"
 
@@ -282,6 +282,7 @@ L0:
 
         ckComand = New SqlClient.SqlCommand(sSql, Glb_cnnServer)
         ckComand.Parameters.AddWithValue("@Pedido", "" & Pedido)
+        ckComand.Parameters.AddWithValue("@Id_Empresa", "" & Glb_Id_Empresa)
         ckReader = ckComand.ExecuteReader()
 
         If ckReader.HasRows Then

@@ -70,7 +70,7 @@ Public Class RequisicionesComisionesTests
 
     <Fact>
     Public Sub ListaOrdenesDeMasDeCienRenglones()
-        Escalar("INSERT INTO PedidosDet (Pedido, Renglon, Id_Empresa, Articulo, Descripcion, Pedida) SELECT 'OC-T120', g, 'MIDAZA', 'A' || g, 'Art', 1 FROM generate_series(1, 120) g")
+        Escalar("INSERT INTO PedidosDet (Pedido, Renglon, Id_Empresa, Articulo, Descripcion, Pedida) SELECT 'OC-T120', g, 'DZA', 'A' || g, 'Art', 1 FROM generate_series(1, 120) g")
         Try
             Dim Forma = AbrirRelacion()
             Responder()
