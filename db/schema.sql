@@ -413,7 +413,7 @@ CREATE TABLE ServiciosContratoInspeccion (
 -- tables. Casos is also read by FrmServicioTaller/frmOrdenServicio, so it is created IF NOT EXISTS.
 CREATE TABLE Casos (
     Caso serial,
-    FechaCreacion date NOT NULL DEFAULT CURRENT_DATE,
+    FechaCreacion timestamp NOT NULL DEFAULT CURRENT_DATE,
     Id_Empresa citext NOT NULL DEFAULT '',
     Sucursal citext NOT NULL DEFAULT '',
     Id_Cliente citext NOT NULL DEFAULT '',

@@ -580,7 +580,11 @@ L0:
             Exit Sub
         End If
 
-        Dim Cantidad As Integer = Integer.Parse(txtCantidad.Text)
+        Dim Cantidad As Integer
+        If Not Integer.TryParse(txtCantidad.Text, Cantidad) Then
+            MsgBox("Por favor ingrese una cantidad entera.", MsgBoxStyle.Information, "Agregar informacion")
+            Exit Sub
+        End If
         Dim CantDis As Integer = CInt(Double.Parse(txtDisponible.Text))
         Dim Total As Integer = CantDis - Cantidad
 
@@ -617,6 +621,8 @@ L0:
     End Sub
 
     Private Sub txtCantidad_LostFocus(sender As Object, e As EventArgs) Handles txtCantidad.LostFocus
+        ' An empty or non-whole quantity, or no article yet, is left for the add button to report.
+        If Not Integer.TryParse(txtCantidad.Text, Nothing) Or Not IsNumeric(txtDisponible.Text) Then Exit Sub
         Dim Cantidad As Integer = Integer.Parse(txtCantidad.Text)
         Dim CantDis As Integer = CInt(Double.Parse(txtDisponible.Text))
         Dim Total As Integer = CantDis - Cantidad

@@ -413,7 +413,7 @@ L0:
             End If
 
             If chk_EsPropia.Checked = True Then
-                If txtFamiliaMnueva.Text.Trim().Length <= 0 Then
+                If IIf(CboClasificacion.SelectedValue = 1, txtFamiliaMnueva.Text, txtFamiliaMusada.Text).Trim().Length <= 0 Then
                     MsgBox("Debes seleccionar la familia de la estructura de almacen a la que corresponde el articulo que se generara", vbInformation, "Familia de Articulo Incorrecta")
                     Exit Sub
                 Else

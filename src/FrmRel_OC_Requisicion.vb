@@ -235,6 +235,8 @@ L0:
         If sOC_Sel.Trim.Length > 0 Then
             txtOC.Text = sOC_Sel
             TxtConcepto.Text = sConcepto_OC_Sel
+            ' The reloaded grid holds no mark, so no line of the last order stays held.
+            iRowSelOC = -1
 
             RellenaGridDetallePedidos(sOC_Sel)
         End If

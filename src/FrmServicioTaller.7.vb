@@ -179,6 +179,7 @@ L0:
 ' On any error the message is shown and the current bRes is returned, so callers cannot tell a
 ' failed check from a real answer.
 L1:
+        If Not rdFac Is Nothing Then rdFac.Close()
         If Not rdpro Is Nothing Then rdpro.Close()
         rdpro = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error al Verificar Serivicio Facturado Completo")

@@ -374,7 +374,7 @@ ERR_VerificarMOenServicio:
     Private Sub txtHrsFacturables_TextChanged(sender As Object, e As EventArgs) Handles txtHrsFacturables.TextChanged
         ' A lone decimal point is skipped because CDbl cannot convert "." while the user is still
         ' typing a number.
-        If Trim(txtPrecioVta.Text) <> "." Then
+        If Trim(txtHrsFacturables.Text) <> "." Then
             If Len(Trim(txtHrsFacturables.Text)) > 0 And Len(Trim(txtPrecioVta.Text)) > 0 Then
                 ' Total price is billable hours times the hourly price; 2.75 hours at 150 gives
                 ' 412.5.

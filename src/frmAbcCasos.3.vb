@@ -108,7 +108,7 @@ Partial Public Class frmAbcCasos
         iSQL = iSQL & " ( Select nombre   From Nom_Empleados N where N.id_empleado = Casos.id_MecanicoResponsable) As MecanicoResponsable, "
         iSQL = iSQL & " Casos.Fum, Casos.id_Usuario,          "
         iSQL = iSQL & " Casos.ChecaVence, Casos.FechaVence,   "
-        iSQL = iSQL & " ( Select nombre  From Gob_Usuarios N Where N.id = Casos.genera) As UsuarioGenera "
+        iSQL = iSQL & " Coalesce(( Select nombre  From Gob_Usuarios N Where N.id = Casos.genera),'') As UsuarioGenera "
         ' The join in the Where clause leaves out cases whose id_Cliente has no row in Clientes.
         iSQL = iSQL & " From Clientes C, Casos       "
         iSQL = iSQL & " Where Casos.Id_Cliente = C.id_Cliente "
@@ -165,10 +165,9 @@ Partial Public Class frmAbcCasos
             End If
 
             If chkPorFechas.Checked = True Then
-                ' Both bounds are dates with no time, so the end bound is midnight at the start of
-                ' the DpFechaFin day.
+                ' The end bound is the last second of the DpFechaFin day.
                 iSQL = iSQL & " And Casos.FechaCreacion  >= '" & Format(DpFechaIni.Value, "yyyy/MM/dd") & "'      "
-                iSQL = iSQL & " And Casos.FechaCreacion  <= '" & Format(DpFechaFin.Value, "yyyy/MM/dd") & "'      "
+                iSQL = iSQL & " And Casos.FechaCreacion  <= '" & Format(DpFechaFin.Value, "yyyy/MM/dd") & " 23:59:59'      "
             End If
             ' Newest case numbers come first.
             iSQL = iSQL & " Order By Caso Desc    "

@@ -29,9 +29,9 @@ Partial Public Class frmAbcCasos
         ' 1900/01/01 instead of a null.
         Sql = Sql & " AsignadoA, Id_MecanicoResponsable,  coalesce(Se.FechaRecepcion ,'') as FechaRecepcion ,"
         Sql = Sql & " coalesce(convert(nvarchar(10),Se.Id_Maquinaria),'') as id_maquinaria, coalesce(Se.marca,'') as Marca,coalesce(Se.tipomaquinaria,'') as TipoMaquinaria,coalesce(Se.modelo,'') as Modelo,coalesce(Se.Serie,'') as Serie,     "
-        Sql = Sql & " ( Select nombre  From Gob_Usuarios N where N.id = Casos.Asignadoa) As Responsable,  "
+        Sql = Sql & " coalesce(( Select nombre  From Gob_Usuarios N where N.id = Casos.Asignadoa),'') As Responsable,  "
         Sql = Sql & " coalesce(( Select nombre  From Nom_Empleados N where N.id_empleado = Se.id_empleado),'') As Mecanico,  "
-        Sql = Sql & " ( Select nombre  From Gob_Usuarios N Where N.id = Casos.genera) As Genera  ,"
+        Sql = Sql & " coalesce(( Select nombre  From Gob_Usuarios N Where N.id = Casos.genera),'') As Genera  ,"
         ' MAX picks a single invoice folio when the order has several detail lines.
         Sql = Sql & " COALESCE((Select MAX(D.Factura)  "
         Sql = Sql & " FROM  PedidosTallerDet D  "
@@ -109,10 +109,9 @@ Partial Public Class frmAbcCasos
         End If
         'FILTRAR POR FECHAS
         If chkPorFechas.Checked Then
-            ' Both bounds are midnight of the picked day, so the range is inclusive only for
-            ' creation values with no time part.
+            ' The end bound is the last second of the DpFechaFin day.
             Sql = Sql & " And Casos.FechaCreacion  >= '" & Format(CDate(DpFechaIni.Value), "yyyy/MM/dd") & "'      "
-            Sql = Sql & " And Casos.FechaCreacion  <= '" & Format(CDate(DpFechaFin.Value), "yyyy/MM/dd") & "'      "
+            Sql = Sql & " And Casos.FechaCreacion  <= '" & Format(CDate(DpFechaFin.Value), "yyyy/MM/dd") & " 23:59:59'      "
         End If
         Sql = Sql & " Order By Caso Desc    "
 

@@ -343,7 +343,14 @@ Public Class BitacoraHerramientaTests
         Clic(F, "CmdNuevo")
         Responder(EligeEmpleado("3"))
         F.BtnBuscaEmpleado.PerformClick()
+        ' leaving the quantity before an article is chosen, or with a decimal quantity
+        Manejar(F, "txtCantidad_LostFocus")
         EligeArticulo(F, "HER-TORQUI-42")
+        F.txtCantidad.Text = "1.5"
+        Manejar(F, "txtCantidad_LostFocus")
+        Responder("OK")
+        Clic(F, "BtnAgregar")
+        Assert.Equal({"Por favor ingrese una cantidad entera."}, Mensajes)
         F.txtCantidad.Text = CStr(CInt(F.txtDisponible.Text) + 1)
         Responder("OK")
         Clic(F, "BtnAgregar")

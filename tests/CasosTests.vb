@@ -93,6 +93,11 @@ Public Class CasosTests
         F.TxtIdClienteConsulta.Text = "000001"
         Manejar(F, "TxtIdClienteConsulta_LostFocus")
         Assert.Equal("Constructora Alfa", F.txtNomCliente.Text)
+        ' made this afternoon by a user no longer in the catalogue, in a range that ends today
+        Escalar("UPDATE Casos SET FechaCreacion = current_date + time '15:00', Genera = -1 WHERE Caso = @p0", CInt(Caso))
+        F.chkPorFechas.Checked = True
+        F.DpFechaIni.Value = Date.Today
+        F.DpFechaFin.Value = Date.Today
         F.CmdRefrescar.PerformClick()
         Dim Folios = F.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("ColFolio").Value)).ToList
         Assert.Contains(Caso, Folios)

@@ -110,6 +110,25 @@ Public Class MaquinariaTests
     End Sub
 
     <Fact>
+    Public Sub AltaDeUnidadUsadaSinFamiliaDeNueva()
+        Escalar("UPDATE ModeloMaquinaria SET MNuevaFamilia = '' WHERE Id_Modelo = 2")
+        Try
+            Dim F = Catalogo()
+            Clic(F, "CmdNuevo")
+            F.chk_EsPropia.Checked = True
+            Escoge(F, "RETROEXCAVADORA", "CATERPILLAR", "416F")
+            F.CboClasificacion.SelectedValue = 2
+            F.TxtSerie.Text = Serie
+            Responder("OK")
+            Clic(F, "CmdAceptar")
+            Assert.Equal({"La Maquinaria  Ha Sido Dado De Alta Satisfactoriamente"}, Mensajes)
+            Assert.Equal("MAQ USA RETRU", Escalar("SELECT Division || ' ' || Depto || ' ' || Familia FROM alm.Articulos WHERE Articulo = @p0", "M" & Serie))
+        Finally
+            Escalar("UPDATE ModeloMaquinaria SET MNuevaFamilia = 'RETRN' WHERE Id_Modelo = 2")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AltaRechazaLosDatosQueFaltan()
         Dim F = Catalogo()
         Clic(F, "CmdNuevo")
