@@ -622,8 +622,8 @@ L0:
 
     Private Sub txtCantidad_LostFocus(sender As Object, e As EventArgs) Handles txtCantidad.LostFocus
         ' An empty or non-whole quantity, or no article yet, is left for the add button to report.
-        If Not Integer.TryParse(txtCantidad.Text, Nothing) Or Not IsNumeric(txtDisponible.Text) Then Exit Sub
-        Dim Cantidad As Integer = Integer.Parse(txtCantidad.Text)
+        Dim Cantidad As Integer
+        If Not Integer.TryParse(txtCantidad.Text, Cantidad) Or Not IsNumeric(txtDisponible.Text) Then Exit Sub
         Dim CantDis As Integer = CInt(Double.Parse(txtDisponible.Text))
         Dim Total As Integer = CantDis - Cantidad
 
